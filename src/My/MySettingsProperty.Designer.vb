@@ -1,0 +1,21 @@
+Option Strict On
+Option Explicit On
+
+
+Namespace My
+End Namespace
+
+Namespace My
+    
+    <Global.Microsoft.VisualBasic.HideModuleNameAttribute(),  _
+     Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+    Friend Module MySettingsProperty
+        
+        <Global.System.ComponentModel.Design.HelpKeywordAttribute("My.Settings")>  _
+        Friend ReadOnly Property Settings() As Global.MetaDoc.My.MySettings
+            Get
+                Return Global.MetaDoc.My.MySettings.Default
+            End Get
+        End Property
+    End Module
+End Namespace

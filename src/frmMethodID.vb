@@ -1,0 +1,95 @@
+Public Class frmMethodID
+  ''' <summary>
+  ''' Shared, so the result outlives Dispose and can be read through getKeyDesc after the dialog
+  ''' closes; every instance shares it.
+  ''' </summary>
+  Public Shared sKeyDesc As String = ""
+  Public Shared sKdelim As String = "£"
+  Public Shared bUpdate As Boolean = False
+  Sub New()
+
+    ' This call is required by the Windows Form Designer.
+    InitializeComponent()
+    sKeyDesc = ""
+    ' Add any initialization after the InitializeComponent() call.
+
+  End Sub
+
+  Sub New(ByVal sKeyToEdit As String)
+
+    ' This call is required by the Windows Form Designer.
+    InitializeComponent()
+    ' Add any initialization after the InitializeComponent() call.
+    sKeyDesc = sKeyToEdit
+  End Sub
+
+  Private Sub frmMethodID_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Dim m As Integer = 0
+    Dim arr As String()
+    If sKeyDesc = "" Then
+      Exit Sub
+    End If
+    ' The entry must hold the delimiter, since arr(1) is read: "None£soil" gives thesaurus "None"
+    ' and keywords "soil".
+    arr = Split(sKeyDesc, sKdelim)
+    m = cboxThesaurus.FindStringExact(arr(0))
+    ' A name not in the list is only typed in, so SelectedIndex stays -1 and OK stays disabled
+    ' until a listed thesaurus is picked.
+    If m = -1 Then
+      cboxThesaurus.SelectedText = arr(0)
+    Else
+      cboxThesaurus.SelectedIndex = m
+    End If
+    txtKeywords.Text = arr(1)
+  End Sub
+
+  Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
+    If txtKeywords.Text = "" Then
+      MessageBox.Show("Need some keywords!", "Insufficient information", _
+                          MessageBoxButtons.OK, MessageBoxIcon.Error)
+      Exit Sub
+    End If
+    If cboxThesaurus.Text = "" Then
+      cboxThesaurus.Text = "None"
+    End If
+    bUpdate = True
+    ' Same layout Load splits, for example "None£soil".
+    sKeyDesc = cboxThesaurus.Text + sKdelim + txtKeywords.Text
+    Me.Dispose()
+  End Sub
+
+  Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
+    bUpdate = False
+    Me.Dispose()
+  End Sub
+
+  Private Sub txtKeywords_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtKeywords.TextChanged
+    validateOK()
+  End Sub
+
+  Public Function getUpdated() As Boolean
+    Return bUpdate
+  End Function
+
+  Public Function getKeyDesc() As String
+    Return sKeyDesc
+  End Function
+
+  Private Sub cboxThesaurus_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboxThesaurus.SelectedIndexChanged
+    validateOK()
+  End Sub
+
+  Private Sub validateOK()
+    ' Trim keeps whitespace-only keywords from enabling OK.
+    If txtKeywords.Text.Trim = "" Or cboxThesaurus.SelectedIndex = -1 Then
+      btnOK.Enabled = False
+    Else
+      btnOK.Enabled = True
+    End If
+  End Sub
+  
+  Private Sub button_example_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles button_example.Click
+    Dim d As New dialog_help("MethodID")
+    d.ShowDialog()
+  End Sub
+End Class

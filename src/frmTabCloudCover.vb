@@ -1,0 +1,28 @@
+Public Class frmTabCloudCover
+
+    Dim editnode As New EditXML
+    Private Sub frmTabCloudCover_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Leave
+        editXMLFile()
+    End Sub
+
+    Public Sub editXMLFile()
+        Dim cloudValue As String = ""
+
+        If rdoCloudUnk.Checked Then
+            cloudValue = "Unknown"
+        End If
+
+        If rdoCloud.Checked Then
+            ' NumericUpDown keeps its default range of 0 to 100, so 35 percent is written as "35".
+            cloudValue = numCloud.Value.ToString
+        End If
+
+        ' Not reported leaves the value empty, but the cloud node is still edited.
+        editnode.Edit("/metadata/dataqual/cloud", cloudValue)
+    End Sub
+
+    Private Sub button_example_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles button_example.Click
+        Dim form_ As New dialog_help("CloudCover")
+        form_.ShowDialog()
+    End Sub
+End Class
