@@ -1,0 +1,56 @@
+Imports System.Reflection
+
+''' <summary>
+''' Answers the modal windows (message boxes and dialogs) that a step of a test opens, as a
+''' user would, from a timer that runs inside the modal loop.
+''' </summary>
+Friend Module UI
+
+    ''' <summary>The caption and text of each message box closed by the last Answering call.</summary>
+    Public Messages As New List(Of String)
+
+    ''' <summary>
+    ''' Runs action. Each modal window it opens is handed to answer (True when it was dealt
+    ''' with); any other window is closed with reply as its result.
+    ''' </summary>
+    Public Function Answering(ByVal action As Action, Optional ByVal reply As DialogResult = DialogResult.OK,
+                              Optional ByVal answer As Func(Of Form, Boolean) = Nothing) As List(Of String)
+        Messages = New List(Of String)
+        Dim seen As New HashSet(Of Form)
+        For Each f As Form In Application.OpenForms
+            seen.Add(f)
+        Next
+        Dim t As New Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                   If seen.Contains(f) OrElse Not f.Visible OrElse Not f.Modal Then Continue For
+                                   seen.Add(f)
+                                   If answer IsNot Nothing AndAlso answer(f) Then Continue For
+                                   Messages.Add(f.Text & ": " & MessageText(f))
+                                   f.DialogResult = reply
+                               Next
+                           End Sub
+        t.Start()
+        Try
+            action()
+        Finally
+            t.Stop()
+            t.Dispose()
+        End Try
+        Return Messages
+    End Function
+
+    Private Function MessageText(ByVal f As Form) As String
+        Dim fi As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+        If fi Is Nothing Then Return ""
+        Return CStr(fi.GetValue(f))
+    End Function
+
+    ''' <summary>Calls a Private routine of obj by name.</summary>
+    Public Function CallPrivate(ByVal obj As Object, ByVal name As String, ByVal ParamArray args() As Object) As Object
+        Dim t As Type = If(TypeOf obj Is Type, CType(obj, Type), obj.GetType())
+        Dim m As MethodInfo = t.GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance Or BindingFlags.Static)
+        Return m.Invoke(If(TypeOf obj Is Type, Nothing, obj), args)
+    End Function
+
+End Module
