@@ -1,21 +1,21 @@
 Imports System.Reflection
 
+' Windows Forms wants one thread at a time: the tests run one after another.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>
 ''' Answers the modal windows (message boxes and dialogs) that a step of a test opens, as a
 ''' user would, from a timer that runs inside the modal loop.
 ''' </summary>
 Friend Module UI
 
-    ''' <summary>The caption and text of each message box closed by the last Answering call.</summary>
-    Public Messages As New List(Of String)
-
     ''' <summary>
     ''' Runs action. Each modal window it opens is handed to answer (True when it was dealt
-    ''' with); any other window is closed with reply as its result.
+    ''' with); any other window is closed with reply as its result. Returns the caption and text of each window closed so.
     ''' </summary>
     Public Function Answering(ByVal action As Action, Optional ByVal reply As DialogResult = DialogResult.OK,
                               Optional ByVal answer As Func(Of Form, Boolean) = Nothing) As List(Of String)
-        Messages = New List(Of String)
+        Dim messages As New List(Of String)
         Dim seen As New HashSet(Of Form)
         For Each f As Form In Application.OpenForms
             seen.Add(f)
@@ -26,7 +26,7 @@ Friend Module UI
                                    If seen.Contains(f) OrElse Not f.Visible OrElse Not f.Modal Then Continue For
                                    seen.Add(f)
                                    If answer IsNot Nothing AndAlso answer(f) Then Continue For
-                                   Messages.Add(f.Text & ": " & MessageText(f))
+                                   messages.Add(f.Text & ": " & MessageText(f))
                                    f.DialogResult = reply
                                Next
                            End Sub
@@ -37,7 +37,7 @@ Friend Module UI
             t.Stop()
             t.Dispose()
         End Try
-        Return Messages
+        Return messages
     End Function
 
     Private Function MessageText(ByVal f As Form) As String
