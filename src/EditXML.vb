@@ -183,7 +183,7 @@ Public Class EditXML
                 ' Citations are written in reverse order. Each one's larger work flag and larger
                 ' work citation are fetched with the same index j.
                 For j = oGeolage.GCiteCount To 1 Step -1
-                    sNewGeol &= createCiteInfo(oGeolage.Item(j), oGeolage.GCbFetchLWC(j), oGeolage.GCiteFetchLWC(j))
+                    sNewGeol &= createCiteInfo(oGeolage.GCiteFetch(j), oGeolage.GCbFetchLWC(j), oGeolage.GCiteFetchLWC(j))
                 Next
                 sNewGeol &= "</geolcit></geolage></sngdate>"
             Next
@@ -194,7 +194,7 @@ Public Class EditXML
             sNewGeol &= "<geolest>" & oGeolage.Estim & "</geolest><geolun>"
             sNewGeol &= oGeolage.Uncert & "</geolun><geolexpl>" & oGeolage.Explain & "</geolexpl><geolcit>"
             For j = oGeolage.GCiteCount To 1 Step -1
-                sNewGeol &= createCiteInfo(oGeolage.Item(j), oGeolage.GCbFetchLWC(j), oGeolage.GCiteFetchLWC(j))
+                sNewGeol &= createCiteInfo(oGeolage.GCiteFetch(j), oGeolage.GCbFetchLWC(j), oGeolage.GCiteFetchLWC(j))
             Next
             sNewGeol &= "</geolcit></geolage></sngdate></timeinfo>"
         ElseIf boolRange = True Then 'range of times
@@ -204,14 +204,14 @@ Public Class EditXML
             sNewGeol &= "<geolest>" & oGeolBeg.Estim & "</geolest><geolun>"
             sNewGeol &= oGeolBeg.Uncert & "</geolun><geolexpl>" & oGeolBeg.Explain & "</geolexpl><geolcit>"
             For j = oGeolBeg.GCiteCount To 1 Step -1
-                sNewGeol &= createCiteInfo(oGeolBeg.Item(j), oGeolBeg.GCbFetchLWC(j), oGeolBeg.GCiteFetchLWC(j))
+                sNewGeol &= createCiteInfo(oGeolBeg.GCiteFetch(j), oGeolBeg.GCbFetchLWC(j), oGeolBeg.GCiteFetchLWC(j))
             Next
             sNewGeol &= "</geolcit></geolage></beggeol>"
             sNewGeol &= "<endgeol><geolage><geolscal>" & oGeolEnd.TimeScale & "</geolscal>"
             sNewGeol &= "<geolest>" & oGeolEnd.Estim & "</geolest><geolun>"
             sNewGeol &= oGeolEnd.Uncert & "</geolun><geolexpl>" & oGeolEnd.Explain & "</geolexpl><geolcit>"
             For k = oGeolEnd.GCiteCount To 1 Step -1
-                sNewGeol &= createCiteInfo(oGeolEnd.Item(k), oGeolEnd.GCbFetchLWC(k), oGeolEnd.GCiteFetchLWC(k))
+                sNewGeol &= createCiteInfo(oGeolEnd.GCiteFetch(k), oGeolEnd.GCbFetchLWC(k), oGeolEnd.GCiteFetchLWC(k))
             Next
             sNewGeol &= "</geolcit></geolage></endgeol>"
             sNewGeol &= "</rngdates></timeinfo>"
@@ -243,7 +243,7 @@ Public Class EditXML
             ' Each address string must split into at least six fields in the order type, address,
             ' city, state, postal, country, as in "t£a£c£s£p£n". Fewer fields throw
             ' IndexOutOfRangeException, and extra fields are ignored.
-            strDataArray = objDataContact.Item(i - 1).Split(CChar(sPdelim)) 'make string into array of strings
+            strDataArray = objDataContact.AddrFetch(i - 1).Split(CChar(sPdelim)) 'make string into array of strings
             sContact &= "<cntaddr>" 'initiate address
             sContact &= "<addrtype>" & strDataArray(0) & "</addrtype>" 'address type
             sContact &= "<address>" & strDataArray(1) & "</address>" 'address

@@ -2,7 +2,7 @@ Partial Public Class frmBrowseGraphic
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Shared, so the result outlives this form and getBrowseG still returns it after Dispose.
+    ''' Shared, so the result outlives this form and getBrowseG still returns it after Close.
     ''' </summary>
     Public Shared sBrowseG As String
     Public Shared sDelim As String = "£"
@@ -93,13 +93,13 @@ Partial Public Class frmBrowseGraphic
         ' splits.
         sBrowseG = txtFilename.Text & sDelim & txtDescribe.Text & sDelim & sAr(0)
 
-        Me.Dispose()
+        Me.Close()
     End Sub
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
         'user has clicked cancel button - close this form,but do not save any data
         bUpdate = False
 
-        Me.Dispose()
+        Me.Close()
 
     End Sub
     Private Sub txtFilename_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtFilename.TextChanged

@@ -123,12 +123,12 @@ Public Class frmContact
         oNew.Instructions = txtInstructions.Text.Trim
         conInfo = oNew
         bUpdate = True
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
         bUpdate = False
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Public Function getUpdated() As Boolean

@@ -210,13 +210,13 @@ Public Class frmGPoly
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
 
         ' The caller reads the result later through getChanged and getPolyCol.
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
         ' This only clears the flag; edits already written to sPolyCol stay in place.
         bChange = False
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub txtOuter_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtOuter.TextChanged

@@ -49,12 +49,12 @@ Public Class frmKeywords
         ' For example "None£water" & vbCrLf & "soil", with no line break at the end.
         sKeys = sThesaurus & sPdelim & String.Join(sKdelim, cKeys.ToArray)
         bChanged = True
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
         bChanged = False
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Public Function getChanged() As Boolean

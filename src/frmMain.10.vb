@@ -1,3 +1,5 @@
+Imports System.Xml
+
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
@@ -6,10 +8,53 @@ Partial Public Class frmMain
 
 #Region "TAB CONTENT CLEARING SUBROUTINES"
     ''' <summary>
+    ''' Empties every tab and the data the tabs write, so New and Open start from an empty record.
+    ''' </summary>
+    Private Sub InitialDOM()
+        clrIDinfo()
+        initDQ()
+        initSPDO()
+        initSpRef()
+        initEA()
+        initDI()
+        initMR()
+    End Sub
+
+    ''' <summary>
     ''' Relies on every shared tab form f11 to f17 having been assigned. A field that is still
     ''' Nothing causes a NullReferenceException partway through, leaving the earlier tabs cleared.
     ''' </summary>
     Private Sub clrIDinfo()
+        frmTabBasicInfo.objCitation = New CiteInfo
+        frmTabBasicInfo.objCitationLWork = New CiteInfo
+        frmTabBasicInfo.bCitationLWork = False
+        frmTabBasicInfo.IDtimeper = New Collection
+        frmTabSpatialDomain.sDataSetGPoly = New Specialized.StringCollection
+        frmTabSpatialDomain.sCountGPoly = New Specialized.StringCollection
+        frmTabKeywords.sKeyTheme = New Specialized.StringCollection
+        frmTabKeywords.sKeyPlace = New Specialized.StringCollection
+        frmTabKeywords.sKeyStratum = New Specialized.StringCollection
+        frmTabKeywords.sKeyTemporal = New Specialized.StringCollection
+        frmTabTaxonomy.sTaxKeywords = New Specialized.StringCollection
+        frmTabTaxonomy.citeTaxSys = New Collection
+        frmTabTaxonomy.boolTaxSys = New Collection
+        frmTabTaxonomy.citeTaxSysLWC = New Collection
+        frmTabTaxonomy.sTaxSysMods = New Specialized.StringCollection
+        frmTabTaxonomy.citeTaxIDRef = New Collection
+        frmTabTaxonomy.boolTaxIDRef = New Collection
+        frmTabTaxonomy.citeTaxIDRefLWC = New Collection
+        frmTabTaxonomy.cntTaxID = New Collection
+        frmTabTaxonomy.sVSpecimen = New Specialized.StringCollection
+        frmTabTaxonomy.cntVouchers = New Collection
+        frmTabTaxonomy.TaxaClasses = New Collection
+        frmTabTaxonomy.xmlTaxonClass = New XmlDocument
+        frmTabAccess.objDataContact = New ContactInfo
+        frmTabAnalyticalTools.idTools = New Collection
+        frmTabMiscellaneous.sBrowseGraphics = New Specialized.StringCollection
+        frmTabMiscellaneous.XRefBase = New Collection
+        frmTabMiscellaneous.bXRefLWC = New Collection
+        frmTabMiscellaneous.XRefLarge = New Collection
+
         f11.txtIDCiteAuth.Clear()
         f11.txtIDCiteDate.Clear()
         f11.txtIDCiteTitle.Clear()
@@ -44,7 +89,7 @@ Partial Public Class frmMain
 
         f14.txtTaxCover.Text = ""
         f14.txtTaxProc.Text = ""
-        f14.txtTaxCover.Text = ""
+        f14.txtTaxComplete.Text = ""
         f14.lboxTaxKey.Items.Clear()
         f14.lboxTaxSys.Items.Clear()
         f14.lboxTaxIDRef.Items.Clear()
@@ -86,6 +131,7 @@ Partial Public Class frmMain
         f23.lboxHPosAcc.Items.Clear()
         f23.txtVertAccRpt.Text = ""
         frmTabPositionalAccuracy.sVPosAcc = New Specialized.StringCollection
+        frmTabPositionalAccuracy.sHPosAcc = New Specialized.StringCollection
         f23.lboxVPosAcc.Items.Clear()
 
         frmTabLineage.cMethods = New Collection
@@ -173,7 +219,7 @@ Partial Public Class frmMain
         ' remaining lower indices valid. The root node itself stays. Throws if the tree has no
         ' root node.
         For i As Integer = f51.treeview_elements.Nodes.Item(0).Nodes.Count - 1 To 0 Step -1
-            f51.treeview_elements.Nodes.Remove(f51.treeview_elements.Nodes.Item(0).Nodes.Item(i))
+            f51.treeview_elements.Nodes.Item(0).Nodes.RemoveAt(i)
         Next
 
         frmTabOverviewDescription.cEAttrOver = New Collection
@@ -216,6 +262,145 @@ Partial Public Class frmMain
 
 
 #Region "Menu and Tool Bar"
+
+    Private Sub tool_New_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tool_New.Click
+        runFileNew()
+    End Sub
+
+    Private Sub Open_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenToolStripMenuItem.Click, tool_Open.Click
+        runFileOpen()
+    End Sub
+
+    Private Sub Save_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveToolStripMenuItem.Click, tool_Save.Click
+        runSave()
+    End Sub
+
+    Private Sub SaveAsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveAsToolStripMenuItem.Click
+        runSaveAs()
+    End Sub
+
+    Private Sub XMLStylesheetToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles XMLStylesheetToolStripMenuItem.Click
+        runXMLstyle()
+    End Sub
+
+    Private Sub ExportHTMLToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExportHTMLToolStripMenuItem.Click
+        runExportHTML()
+    End Sub
+
+    Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
+        Me.Close()
+    End Sub
+
+    ''' <summary>
+    ''' However the window is closed, a changed record asks to be saved first; Cancel keeps the
+    ''' window open.
+    ''' </summary>
+    Private Sub frmMain_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        If runFileClose() = 0 Then e.Cancel = True
+    End Sub
+
+    Private Sub LocalToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LocalToolStripMenuItem.Click
+        localTime()
+    End Sub
+
+    Private Sub LocalDifferentToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LocalDifferentToolStripMenuItem.Click
+        differTime()
+    End Sub
+
+    Private Sub UniversalToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UniversalToolStripMenuItem1.Click
+        univTime()
+    End Sub
+
+    Private Sub Help_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MetavistHelpToolStripMenuItem.Click, tool_Help.Click
+        Dim FileHelp As New dialog_help("Main")
+        FileHelp.ShowDialog()
+    End Sub
+
+    Private Sub ITISImportHelpToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ITISImportHelpToolStripMenuItem.Click
+        Dim FileHelp As New dialog_help("ITISImport")
+        FileHelp.ShowDialog()
+    End Sub
+
+    Private Sub About_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutToolStripMenuItem.Click, tool_About.Click
+        MessageBox.Show(My.Application.Info.Title & vbCrLf & "Version " & My.Application.Info.Version.ToString, _
+            "About " & My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Information)
+    End Sub
+
+    ''' <summary>
+    ''' Writes every tab into the record, then lists by path the elements that hold no value.
+    ''' </summary>
+    Private Sub Verify_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VerifyToolStripMenuItem.Click, tool_verify.Click
+        Dim sEmpty As String = ""
+        runEditXMLFiles()
+        For Each xNode As XmlNode In xmlDoc.SelectNodes("//*[not(*) and normalize-space(.) = '']")
+            Dim sPath As String = ""
+            Dim xPart As XmlNode = xNode
+            Do While xPart IsNot Nothing AndAlso xPart.NodeType = XmlNodeType.Element
+                sPath = "/" & xPart.Name & sPath
+                xPart = xPart.ParentNode
+            Loop
+            sEmpty &= sPath & vbCrLf
+        Next
+        If sEmpty = "" Then
+            MessageBox.Show("No element of the record is empty.", "Verify", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        Else
+            MessageBox.Show("These elements are still empty:" & vbCrLf & sEmpty, "Verify", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Sets iSaveType: 1 saves files that refer to the XML stylesheet, 2 saves plain XML.
+    ''' </summary>
+    Private Sub SettingsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SettingsToolStripMenuItem.Click
+        Select Case MessageBox.Show("Save files with a reference to the XML stylesheet?" & vbCrLf & _
+                "No saves plain XML, with no stylesheet.", "Settings", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question)
+            Case DialogResult.Yes
+                iSaveType = 1
+            Case DialogResult.No
+                iSaveType = 2
+        End Select
+    End Sub
+
+    ''' <summary>
+    ''' Reads the newest version number from the address set as "updateurl" in App.config (an
+    ''' XML document with a version element) and compares it with this program's version.
+    ''' </summary>
+    Private Sub CheckForUpdatesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckForUpdatesToolStripMenuItem.Click
+        Dim xmlVersion As New XmlDocument
+        Dim vNewest As Version
+        Dim vThis As Version = My.Application.Info.Version
+        Try
+            xmlVersion.Load(configAddress("updateurl"))
+            vNewest = New Version(xmlVersion.SelectSingleNode("//version").InnerText.Trim)
+        Catch ex As Exception
+            MessageBox.Show("The newest version number could not be read." & vbCrLf & ex.Message, "Check for Updates", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End Try
+        If vNewest > vThis Then
+            MessageBox.Show("A newer version, " & vNewest.ToString & ", is available. This is version " & vThis.ToString & ".", "Check for Updates", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        Else
+            MessageBox.Show("This version, " & vThis.ToString & ", is the newest.", "Check for Updates", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Opens the survey page set as "surveyurl" in App.config with the system's browser.
+    ''' </summary>
+    Private Sub UsabilitySurveyToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UsabilitySurveyToolStripMenuItem.Click
+        Try
+            Process.Start(configAddress("surveyurl"))
+        Catch ex As Exception
+            MessageBox.Show("The survey page could not be opened." & vbCrLf & ex.Message, "Usability Survey", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' An address from App.config; a relative one is taken from the program's folder.
+    ''' </summary>
+    Private Function configAddress(ByVal sKey As String) As String
+        Dim sAddress As String = System.Configuration.ConfigurationManager.AppSettings(sKey)
+        Return New Uri(New Uri(Application.StartupPath & "/"), sAddress).AbsoluteUri
+    End Function
     'toolbar
     Private Sub form_buttonShowHideMenu_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles form_buttonShowHideMenu.Click
         ' The button's own text holds the toggle state, so the Show and Hide handlers must keep

@@ -533,16 +533,16 @@ Partial Public Class frmMain
         ' if the file is named and the user wants to save, save to the name of the file being saved
         ' if it isn't named, save to a new file and name the file
         If isFileNamed = False Then
-            SaveFileDialog1.ShowDialog()
+            If SaveFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
             isFileNamed = True
-            If strFileToSave <> "" Then runFileSave(SaveFileDialog1.FileName)
+            runFileSave(SaveFileDialog1.FileName)
         Else
             runFileSave("")
         End If
         isFileModified = False
     End Sub
     Private Sub runSaveAs()
-        SaveFileDialog1.ShowDialog()
+        If SaveFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
         isFileNamed = True
 
         If SaveFileDialog1.FileName <> "" Then
@@ -552,15 +552,16 @@ Partial Public Class frmMain
     End Sub
     ''' <summary>
     ''' All tab forms write their fields through editXMLFile first, so the copy below holds the
-    ''' latest edits. An empty strFileRef saves in place. Otherwise the working file is copied,
-    ''' overwriting any existing file, and strFileToSave then points at the new file for later
-    ''' saves.
+    ''' latest edits and the current stylesheet instruction. An empty strFileRef, or the file
+    ''' already worked on, saves in place. Otherwise the working file is copied, overwriting any
+    ''' existing file, and strFileToSave then points at the new file for later saves.
     ''' </summary>
     Private Sub runFileSave(ByVal strFileRef As String)
+        applyStylesheet()
         runEditXMLFiles()
 
         If strFileRef <> "" Then
-            My.Computer.FileSystem.CopyFile(strFileToSave, strFileRef, True)
+            If Path.GetFullPath(strFileRef) <> Path.GetFullPath(strFileToSave) Then My.Computer.FileSystem.CopyFile(strFileToSave, strFileRef, True)
             strFileToSave = strFileRef
         End If
 
@@ -604,6 +605,11 @@ Partial Public Class frmMain
         f71.editXMLFile()
         f73.editXMLFile()
 
+        ' The record's time convention, which runFileOpen reads back from mettc.
+        Dim editNode As New EditXML
+        editNode.Remove("/metadata/metainfo", "mettc")
+        editNode.Add("/metadata/metainfo", "/metstdv", "mettc", New String() {"local time", "local time with time differential factor", "universal time"}(intTimeStyle - 1))
+
     End Sub
     Private Sub runFileOpen()
         xmlInputDOM = New xmlDocument
@@ -619,10 +625,10 @@ Partial Public Class frmMain
                 Exit Sub
             End Try
 
-            runFileNew()
+            If runFileClose() = 0 Then Exit Sub
+            runFileInitialize(True)
 
-            ' This must follow runFileNew, because runFileInitialize resets strFileToSave to
-            ' "temp.xml".
+            ' This must follow runFileInitialize, which resets strFileToSave to "temp.xml".
             strFileToSave = OpenFileDialog1.FileName
 
             Dim strFileSelected As String = ""
@@ -717,8 +723,16 @@ Partial Public Class frmMain
 
 
             ' openNBII reads from xmlInputDOM, so it needs the load above and must run after
-            ' runFileNew has reset the forms.
+            ' runFileInitialize has reset the forms.
             openNBII()
+            ' Every tab is written into the working document at once, kept in temp.xml until an
+            ' edit or Save writes the whole document to the opened file.
+            strFileToSave = "temp.xml"
+            applyStylesheet()
+            runEditXMLFiles()
+            strFileToSave = OpenFileDialog1.FileName
+            isFileNamed = True
+            isFileModified = False
 
         End If
     End Sub
@@ -743,7 +757,7 @@ Partial Public Class frmMain
         If Len(strCurHref) > 0 Then
             ' the style sheet is specified in the "href" variable
             ' handle the URL if there is one
-            If strCurHref.StartsWith("'http://") Or strCurHref.StartsWith("'file:///") Then
+            If strCurHref.StartsWith("'http://") Or strCurHref.StartsWith("'https://") Or strCurHref.StartsWith("'file:///") Then
                 strNewStylesheet = strCurHref
             Else
                 MessageBox.Show("modifying stylesheet path", "output", MessageBoxButtons.OK)
@@ -761,6 +775,39 @@ Partial Public Class frmMain
 
         End If
         xmlHeader.LoadXml(strXMLstyle)
+    End Sub
+
+    ''' <summary>
+    ''' Puts the stylesheet instruction of xmlHeader into the working document, or none with the
+    ''' all-xml save setting (iSaveType 2). A new record has no header yet and keeps the
+    ''' stylesheet it was made with.
+    ''' </summary>
+    Private Sub applyStylesheet()
+        Dim xOld As XmlNode = xmlDoc.SelectSingleNode("/processing-instruction('xml-stylesheet')")
+        Dim xNew As XmlNode
+        If xmlHeader.DocumentElement Is Nothing Then xmlHeader.LoadXml(strStylesheet1 & strCurHref & strStylesheet2 & "<metadata/>")
+        xNew = xmlHeader.SelectSingleNode("/processing-instruction('xml-stylesheet')")
+        If xOld IsNot Nothing Then xmlDoc.RemoveChild(xOld)
+        If xNew IsNot Nothing And iSaveType <> 2 Then xmlDoc.InsertBefore(xmlDoc.ImportNode(xNew, True), xmlDoc.DocumentElement)
+    End Sub
+
+    ''' <summary>
+    ''' Writes all tabs into the working document and saves it as HTML through the current
+    ''' stylesheet, or through NBII_classic.xsl beside the program when the record names none or
+    ''' it can't be read.
+    ''' </summary>
+    Private Sub runExportHTML()
+        Dim xslt As New Xsl.XslCompiledTransform
+        runEditXMLFiles()
+        If SaveHTMLDialog.ShowDialog() <> DialogResult.OK Then Exit Sub
+        Try
+            xslt.Load(strCurHref.Trim("'"c, ControlChars.Quote).Replace("file:///", ""))
+        Catch ex As Exception
+            xslt.Load(Path.Combine(Application.StartupPath, "NBII_classic.xsl"))
+        End Try
+        Using oWriter As XmlWriter = XmlWriter.Create(SaveHTMLDialog.FileName, xslt.OutputSettings)
+            xslt.Transform(xmlDoc, oWriter)
+        End Using
     End Sub
     ''' <summary>
     ''' Each section's first match is reloaded into a fragment document, so the open routine sees

@@ -95,7 +95,7 @@ Partial Public Class frmMain
         If xmlList.Count > 0 Then 'Vertical Positional Accuracy subsection
 			
 			'Get report
-			xmlNode = xmlList(0).SelectNodes("vertaccrr")
+			xmlNode = xmlList(0).SelectNodes("vertaccr")
 			If xmlNode.Count > 0 Then
 				f23.txtVertAccRpt.Text = xmlNode(0).InnerText.Trim
 			End If
@@ -302,7 +302,7 @@ Partial Public Class frmMain
         Dim Source As SourceClass
         Dim s4, s5, s6 As String
         Dim xmlTmp As XmlDocument
-        Dim bValid As Boolean
+        Dim bValid, bBoth As Boolean
 
         Dim citeSrc As CiteInfo
         Dim boolSrcLWC As Boolean
@@ -406,8 +406,12 @@ L1:
                 s2 = xmlSub(0).OuterXml
                 xmlTI.LoadXml(s2)
                 openTimeInfo(xmlTI, tiSrc, cTypes)
-                Source.boolRange = tiSrc.boolRange
-                Source.boolSingle = tiSrc.boolSingle
+                ' The lineage writer reads createTimeInfo's flags, where multiple dates are (True,
+                ' True) and an unknown period (False, False): equal flags are turned over, as
+                ' openDistrib does.
+                bBoth = tiSrc.boolSingle = tiSrc.boolRange
+                Source.boolRange = tiSrc.boolRange Xor bBoth
+                Source.boolSingle = tiSrc.boolSingle Xor bBoth
                 Source.Gregorian = tiSrc.Gregorian
                 Source.TimePeriod = cTypes
             End If

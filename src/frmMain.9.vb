@@ -888,4 +888,157 @@ Partial Public Class frmMain
         Next
         Return strInput
     End Function
+    ''' <summary>
+    ''' Reads a cntinfo element into a new ContactInfo. Several address lines of one cntaddr are
+    ''' joined by line breaks, since they are written back as one address.
+    ''' </summary>
+    Private Sub openContact(ByVal sCntInfo As String, ByRef oCon As ContactInfo)
+        Dim xmlCon As New XmlDocument
+        Dim xNode As XmlNode
+        Dim sAddress As String
+        oCon = New ContactInfo
+        xmlCon.LoadXml(sCntInfo)
+        xNode = xmlCon.SelectSingleNode("/cntinfo/cntperp")
+        oCon.PrimaryPerson = xNode IsNot Nothing
+        If xNode Is Nothing Then xNode = xmlCon.SelectSingleNode("/cntinfo/cntorgp")
+        If xNode IsNot Nothing Then
+            oCon.Person = nodeText(xNode, "cntper")
+            oCon.Organization = nodeText(xNode, "cntorg")
+        End If
+        xNode = xmlCon.DocumentElement
+        oCon.Position = nodeText(xNode, "cntpos")
+        For Each xAddr As XmlNode In xNode.SelectNodes("cntaddr")
+            sAddress = ""
+            For Each xLine As XmlNode In xAddr.SelectNodes("address")
+                If sAddress <> "" Then sAddress &= vbCrLf
+                sAddress &= xLine.InnerText.Trim
+            Next
+            oCon.AddressAdd(nodeText(xAddr, "addrtype") & sPdelim & sAddress & sPdelim & nodeText(xAddr, "city") & sPdelim & _
+                nodeText(xAddr, "state") & sPdelim & nodeText(xAddr, "postal") & sPdelim & nodeText(xAddr, "country"))
+        Next
+        oCon.VoiceTel = nodeText(xNode, "cntvoice")
+        oCon.TDDtel = nodeText(xNode, "cnttdd")
+        oCon.FaxTel = nodeText(xNode, "cntfax")
+        oCon.Email = nodeText(xNode, "cntemail")
+        oCon.Hours = nodeText(xNode, "hours")
+        oCon.Instructions = nodeText(xNode, "cntinst")
+    End Sub
+
+    ''' <summary>
+    ''' The trimmed text of the first child element called sName, or "" when there is none.
+    ''' </summary>
+    Private Function nodeText(ByVal xParent As XmlNode, ByVal sName As String) As String
+        Dim xNode As XmlNode = xParent.SelectSingleNode(sName)
+        If xNode Is Nothing Then Return ""
+        Return xNode.InnerText.Trim
+    End Function
+
+    ''' <summary>
+    ''' Reads a timeinfo element into cTime: SngDateTime items for calendar dates, GeolAge items
+    ''' for geologic ages (oTime.Gregorian tells which). The flags of oTime give the kind of
+    ''' period: single date (True, False), range (False, True, always two items), multiple dates
+    ''' (False, False), unknown (True, True) with no items. A timeinfo with no date, or with the
+    ''' single calendar date "Unknown", is unknown.
+    ''' </summary>
+    Private Sub openTimeInfo(ByVal xmlTI As XmlDocument, ByRef oTime As SourceClass, ByRef cTime As Collection)
+        Dim xList As XmlNodeList
+        Dim xRange As XmlNode
+        oTime.Gregorian = xmlTI.SelectNodes("//geolage").Count = 0
+        oTime.boolSingle = True
+        oTime.boolRange = True
+        xRange = xmlTI.SelectSingleNode("/timeinfo/rngdates")
+        If xRange IsNot Nothing Then
+            oTime.boolSingle = False
+            If oTime.Gregorian Then
+                cTime.Add(readSngDateTime(xRange, "begdate", "begtime"))
+                cTime.Add(readSngDateTime(xRange, "enddate", "endtime"))
+            Else
+                cTime.Add(readGeolAge(xRange.SelectSingleNode("beggeol/geolage")))
+                cTime.Add(readGeolAge(xRange.SelectSingleNode("endgeol/geolage")))
+            End If
+            Exit Sub
+        End If
+        xList = xmlTI.SelectNodes("/timeinfo/mdattim/sngdate")
+        If xList.Count > 0 Then
+            oTime.boolSingle = False
+        Else
+            xList = xmlTI.SelectNodes("/timeinfo/sngdate")
+            If xList.Count = 0 Then Exit Sub
+            If nodeText(xList(0), "caldate") = "Unknown" Then Exit Sub
+        End If
+        oTime.boolRange = False
+        For Each xDate As XmlNode In xList
+            If oTime.Gregorian Then
+                cTime.Add(readSngDateTime(xDate, "caldate", "time"))
+            Else
+                cTime.Add(readGeolAge(xDate.SelectSingleNode("geolage")))
+            End If
+        Next
+    End Sub
+
+    Private Function readSngDateTime(ByVal xParent As XmlNode, ByVal sDate As String, ByVal sTime As String) As SngDateTime
+        Dim oDate As New SngDateTime
+        Dim s1 As String = nodeText(xParent, sTime)
+        oDate.SngDate = nodeText(xParent, sDate)
+        If s1 <> "" Then chkTime(s1)
+        oDate.TimeOfDay = s1
+        Return oDate
+    End Function
+
+    ''' <summary>
+    ''' Reads a geolage element, its citations stored through GCiteAdd, GCiteUpdate and
+    ''' GLWCUpdate as frmMethod stores method citations.
+    ''' </summary>
+    Private Function readGeolAge(ByVal xAge As XmlNode) As GeolAge
+        Dim oAge As New GeolAge
+        Dim xmlTmp As New XmlDocument
+        Dim oCite As CiteInfo = Nothing
+        Dim oLWC As CiteInfo = Nothing
+        Dim bValid, bLWC As Boolean
+        Dim k As Integer
+        If xAge Is Nothing Then Return oAge
+        oAge.TimeScale = nodeText(xAge, "geolscal")
+        oAge.Estim = nodeText(xAge, "geolest")
+        oAge.Uncert = nodeText(xAge, "geolun")
+        oAge.Explain = nodeText(xAge, "geolexpl")
+        For Each xCite As XmlNode In xAge.SelectNodes("geolcit/citeinfo")
+            xmlTmp.LoadXml(xCite.OuterXml)
+            openCite(xmlTmp, oCite, bValid)
+            If Not bValid Then Continue For
+            bLWC = False
+            oLWC = New CiteInfo
+            If xCite.SelectSingleNode("lworkcit/citeinfo") IsNot Nothing Then
+                xmlTmp.LoadXml(xCite.SelectSingleNode("lworkcit/citeinfo").OuterXml)
+                openCite(xmlTmp, oLWC, bLWC)
+            End If
+            oAge.GCiteAdd()
+            k = oAge.GCiteCount
+            oAge.GCiteUpdate(oCite, k)
+            oAge.GLWCUpdate(bLWC, oLWC, k)
+        Next
+        Return oAge
+    End Function
+
+    ''' <summary>
+    ''' Checks a time of day against the record's time convention (intTimeStyle): hh, hhmm,
+    ''' hhmmss or hhmmssss, followed by +hhmm or -hhmm for local time with time differential
+    ''' factor, or by Z for universal time. "Unknown" passes; any other time that does not fit is
+    ''' reported and becomes "Unknown".
+    ''' </summary>
+    Private Sub chkTime(ByRef sTime As String)
+        Dim sPattern As String = "^\d\d(\d\d(\d\d(\d\d)?)?)?"
+        Select Case intTimeStyle
+            Case 2
+                sPattern &= "[+-]\d{4}$"
+            Case 3
+                sPattern &= "Z$"
+            Case Else
+                sPattern &= "$"
+        End Select
+        sTime = sTime.Trim
+        If sTime = "Unknown" Or System.Text.RegularExpressions.Regex.IsMatch(sTime, sPattern) Then Exit Sub
+        MessageBox.Show(sTime & "  is not a time of day in the form of the time convention." & vbCrLf & _
+            "Time set to Unknown.", "Time error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        sTime = "Unknown"
+    End Sub
 End Class

@@ -101,9 +101,38 @@ Partial Public Class frmMain
     Public Shared isFileModified As Boolean = False ' Is the current document  in need of saving?
     Public Shared isFileNamed As Boolean = False ' Is the current document associated with a default filename?
 
+    ''' <summary>
+    ''' The time convention of the record: 1 local time, 2 local time with time differential
+    ''' factor, 3 universal time. Citation dialogs ask for publication times in this form.
+    ''' </summary>
+    Public Shared intTimeStyle As Integer = 1
+
     Public Function getTimeStyle() As Integer
         Return intTimeStyle
     End Function
+
+    Private Sub localTime()
+        setTimeStyle(1, LocalToolStripMenuItem)
+    End Sub
+
+    Private Sub differTime()
+        setTimeStyle(2, LocalDifferentToolStripMenuItem)
+    End Sub
+
+    Private Sub univTime()
+        setTimeStyle(3, UniversalToolStripMenuItem1)
+    End Sub
+
+    ''' <summary>
+    ''' Sets the time convention and checks its menu item only.
+    ''' </summary>
+    Private Sub setTimeStyle(ByVal iStyle As Integer, ByVal oItem As ToolStripMenuItem)
+        intTimeStyle = iStyle
+        LocalToolStripMenuItem.Checked = False
+        LocalDifferentToolStripMenuItem.Checked = False
+        UniversalToolStripMenuItem1.Checked = False
+        oItem.Checked = True
+    End Sub
 
 #Region "Load"
     ''' <summary>

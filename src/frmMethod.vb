@@ -80,7 +80,7 @@ Public Class frmMethod
         If iNum > 0 Then
             ' Citations are read from 1 to CiteCount because oMethod numbers them from 1.
             For i = 1 To iNum
-                oCite = oMethod.Item(i)
+                oCite = oMethod.FetchCite(i)
                 sWork = oCite.Author & ":  " & oCite.Title
                 lboxCite.Items.Add(sWork)
             Next i
@@ -168,8 +168,8 @@ Public Class frmMethod
     Private Sub btnAddCite_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddCite.Click
         Dim oDlg As frmCiteInfo
         Dim iCount As Integer = 0
-        ' intTimeStyle on frmMetaMain is passed through to the citation dialog.
-        Dim iStyl As Integer = frmMetaMain.intTimeStyle
+        ' The main window's time style is passed through to the citation dialog.
+        Dim iStyl As Integer = frmMain.getTimeStyle()
         Dim sWork As String = ""
 
         oCite = New CiteInfo
@@ -208,10 +208,10 @@ Public Class frmMethod
             Exit Sub
         End If
 
-        iStyl = frmMetaMain.intTimeStyle
+        iStyl = frmMain.getTimeStyle()
         ' Citations in oMethod are numbered from 1, while list box rows start at 0, so row iSel is
         ' citation iSel + 1.
-        oCite = oMethod.Item(iSel + 1)
+        oCite = oMethod.FetchCite(iSel + 1)
         bLWC = oMethod.FetchLWC_b(iSel + 1)
         oLWC = oMethod.FetchLWC(iSel + 1)
         oDlg = New frmCiteInfo(oCite, oLWC, bLWC, iStyl)

@@ -1,6 +1,6 @@
 Public Class frmMethodID
   ''' <summary>
-  ''' Shared, so the result outlives Dispose and can be read through getKeyDesc after the dialog
+  ''' Shared, so the result outlives the dialog and can be read through getKeyDesc after it
   ''' closes; every instance shares it.
   ''' </summary>
   Public Shared sKeyDesc As String = ""
@@ -55,12 +55,12 @@ Public Class frmMethodID
     bUpdate = True
     ' Same layout Load splits, for example "None£soil".
     sKeyDesc = cboxThesaurus.Text + sKdelim + txtKeywords.Text
-    Me.Dispose()
+    Me.Close()
   End Sub
 
   Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
     bUpdate = False
-    Me.Dispose()
+    Me.Close()
   End Sub
 
   Private Sub txtKeywords_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtKeywords.TextChanged

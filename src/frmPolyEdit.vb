@@ -29,7 +29,7 @@ Public Class frmPolyEdit
     Public sPointPairs As New System.Collections.Specialized.StringCollection
     ''' <summary>
     ''' These fields are Shared, so the caller can still read the result through the getters after
-    ''' Dispose. The two-argument constructor does not reset bUpdate or iCount, so they keep their
+    ''' Close. The two-argument constructor does not reset bUpdate or iCount, so they keep their
     ''' last values.
     ''' </summary>
     Public Shared sEditType As String = ""
@@ -74,7 +74,7 @@ Public Class frmPolyEdit
             txtGring.Text = sPolyDesc
         Else
             MessageBox.Show("Error in PolyEditType", "Polygon Edit error", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            Dispose()
+            Close()
         End If
     End Sub
 
@@ -207,12 +207,12 @@ Public Class frmPolyEdit
         Else
             bUpdate = False
         End If
-        Dispose()
+        Close()
     End Sub
 
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
         bUpdate = False
-        Dispose()
+        Close()
     End Sub
 
     Private Sub lboxGPoint_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lboxGPoint.SelectedIndexChanged

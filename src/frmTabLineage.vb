@@ -64,7 +64,7 @@ Public Class frmTabLineage
             Dim j As Integer
             For j = tmpMeth.CiteCount To 1 Step -1
                 tmpstring = tmpstring & "<methcite>"
-                tmpstring = tmpstring & EditNode.createCiteInfo(tmpMeth.Cite(j), tmpMeth.FetchLWC_b(j), tmpMeth.FetchLWC(j))
+                tmpstring = tmpstring & EditNode.createCiteInfo(tmpMeth.FetchCite(j), tmpMeth.FetchLWC_b(j), tmpMeth.FetchLWC(j))
                 tmpstring = tmpstring + "</methcite>"
             Next j
 

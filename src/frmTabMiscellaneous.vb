@@ -143,7 +143,7 @@ Public Class frmTabMiscellaneous
         XRefLarge.Add(XrefLWCData)
 
         'Put information into display box
-        sXrefvariable = Left(XrefData.Author, 25) & "   " & Left(XrefData.Title, 25)
+        sXrefvariable = Strings.Left(XrefData.Author, 25) & "   " & Strings.Left(XrefData.Title, 25)
         Me.lboxXRef.Items.Add(sXrefvariable)
     End Sub
 
@@ -188,7 +188,7 @@ Public Class frmTabMiscellaneous
                 XRefLarge.Remove(iVariableindexNUM + 2)
 
                 '  put the name into display listbox
-                sVariableStream = Left(XrefData.Author, 25) & "   " & Left(XrefData.Title, 25)
+                sVariableStream = Strings.Left(XrefData.Author, 25) & "   " & Strings.Left(XrefData.Title, 25)
                 Me.lboxXRef.Items.Insert(iVariableindexNUM, sVariableStream)
                 iConstant = iVariableindexNUM + 1
                 'remove the old information

@@ -6,10 +6,9 @@ Public Class frmTabRasterInformation
     End Sub
 
     Public Sub editXMLFile()
-        ' Both blocks are cleared on every leave, so repeated leaves never duplicate rastinfo and
-        ' a non-Raster method leaves none.
+        ' rastinfo is cleared on every leave, so repeated leaves never duplicate it and a
+        ' non-Raster method leaves none.
         editnode.Remove("/metadata/spdoinfo", "rastinfo")
-        editnode.Remove("/metadata/spdoinfo", "ptvctinf")
 
         If frmMain.f31.cboxDirect.SelectedItem = "Raster" Then
             Dim rastinfo As String = ""

@@ -73,12 +73,12 @@ Public Class frmTaxKey
         ' "None£fungi" & vbCrLf & "lichens".
         sTaxKeys = sTaxSource & sPdelim & txtTaxKeys.Text
         bUpdate = True
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
         bUpdate = False
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Public Function getUpdated() As Boolean

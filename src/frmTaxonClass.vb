@@ -88,12 +88,12 @@ Public Class frmTaxonClass
         oTaxRank.RankName = cboxRName.Text
         oTaxRank.RankValue = txtRValue.Text
         oTaxRank.CommonName = txtCommon.Text
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
         bUpdate = False
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub txtRValue_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtRValue.TextChanged

@@ -72,14 +72,14 @@ Public Class frmVouchers
         ' Only OK sets this True, so callers check getUpdated before using the other values.
         bUpdate = True
 
-        Me.Dispose()
+        Me.Close()
 
     End Sub
 
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
 
         bUpdate = False
-        Me.Dispose()
+        Me.Close()
 
     End Sub
 

@@ -14,6 +14,8 @@ Public Class frmXMLchangeStyle
         InitializeComponent()
 
         strOldHref = strHrefIn
+        ' Closing the window without a button keeps the stylesheet as it was.
+        strNewHref = strHrefIn
 
     End Sub
 

@@ -25,7 +25,11 @@ Friend Module UI
                                For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
                                    If seen.Contains(f) OrElse Not f.Visible OrElse Not f.Modal Then Continue For
                                    seen.Add(f)
-                                   If answer IsNot Nothing AndAlso answer(f) Then Continue For
+                                   Try
+                                       If answer IsNot Nothing AndAlso answer(f) Then Continue For
+                                   Catch ex As Exception
+                                       messages.Add(ex.ToString())
+                                   End Try
                                    messages.Add(f.Text & ": " & MessageText(f))
                                    f.DialogResult = reply
                                Next
@@ -44,6 +48,39 @@ Friend Module UI
         Dim fi As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
         If fi Is Nothing Then Return ""
         Return CStr(fi.GetValue(f))
+    End Function
+
+    ''' <summary>
+    ''' The program's main window (the default instance, as the program starts it), shown, with
+    ''' the working directory where the program's files are.
+    ''' </summary>
+    Public Function MainWindow() As frmMain
+        IO.Directory.SetCurrentDirectory(AppDomain.CurrentDomain.BaseDirectory)
+        Dim f As frmMain = MetaDoc.My.MyProject.Forms.frmMain
+        If Not f.Visible Then f.Show()
+        Return f
+    End Function
+
+    ''' <summary>
+    ''' Answers a file dialog as a user does: types the path into its file name box and presses
+    ''' its Open or Save button.
+    ''' </summary>
+    Public Function ChooseFile(ByVal w As Form, ByVal sPath As String) As Boolean
+        If Not w.GetType().FullName.EndsWith("CommonDialog+DialogForm") Then Return False
+        Dim all = Descendants(w)
+        all.OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = sPath
+        Dim btnGo = all.OfType(Of Button).First(Function(b) b.Text.Contains("Open") Or b.Text.Contains("Save"))
+        w.BeginInvoke(New MethodInvoker(AddressOf btnGo.PerformClick))
+        Return True
+    End Function
+
+    Private Function Descendants(ByVal c As Control) As List(Of Control)
+        Dim result As New List(Of Control)
+        For Each child As Control In c.Controls
+            result.Add(child)
+            result.AddRange(Descendants(child))
+        Next
+        Return result
     End Function
 
     ''' <summary>Calls a Private routine of obj by name.</summary>
