@@ -40,6 +40,8 @@ Partial Class frmTabSpatialDomain
         Me.cboxIDaltDistU = New System.Windows.Forms.ComboBox
         Me.lblGPoly = New System.Windows.Forms.Label
         Me.lboxGPoly = New System.Windows.Forms.ListBox
+        Me.btnAddGPoly = New System.Windows.Forms.Button
+        Me.btnEditGPoly = New System.Windows.Forms.Button
         Me.btnDelGPoly = New System.Windows.Forms.Button
         Me.button_example = New System.Windows.Forms.Button
         CType(Me.numWestBC, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -222,15 +224,35 @@ Partial Class frmTabSpatialDomain
         Me.lboxGPoly.Size = New System.Drawing.Size(420, 95)
         Me.lboxGPoly.TabIndex = 17
         '
+        'btnAddGPoly
+        '
+        Me.btnAddGPoly.Image = My.Resources.Resources.file_new_16x16
+        Me.btnAddGPoly.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btnAddGPoly.Location = New System.Drawing.Point(596, 250)
+        Me.btnAddGPoly.Name = "btnAddGPoly"
+        Me.btnAddGPoly.Size = New System.Drawing.Size(75, 23)
+        Me.btnAddGPoly.TabIndex = 18
+        Me.btnAddGPoly.Text = "Add"
+        '
+        'btnEditGPoly
+        '
+        Me.btnEditGPoly.Image = My.Resources.Resources.file_edit_16x16
+        Me.btnEditGPoly.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btnEditGPoly.Location = New System.Drawing.Point(596, 279)
+        Me.btnEditGPoly.Name = "btnEditGPoly"
+        Me.btnEditGPoly.Size = New System.Drawing.Size(75, 23)
+        Me.btnEditGPoly.TabIndex = 19
+        Me.btnEditGPoly.Text = "Edit"
+        '
         'btnDelGPoly
         '
         Me.btnDelGPoly.Enabled = False
         Me.btnDelGPoly.Image = My.Resources.Resources.file_del_16x16
         Me.btnDelGPoly.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.btnDelGPoly.Location = New System.Drawing.Point(596, 250)
+        Me.btnDelGPoly.Location = New System.Drawing.Point(596, 308)
         Me.btnDelGPoly.Name = "btnDelGPoly"
         Me.btnDelGPoly.Size = New System.Drawing.Size(75, 23)
-        Me.btnDelGPoly.TabIndex = 18
+        Me.btnDelGPoly.TabIndex = 20
         Me.btnDelGPoly.Text = "Delete"
         '
         'button_example
@@ -242,7 +264,7 @@ Partial Class frmTabSpatialDomain
         Me.button_example.Location = New System.Drawing.Point(613, 12)
         Me.button_example.Name = "button_example"
         Me.button_example.Size = New System.Drawing.Size(110, 48)
-        Me.button_example.TabIndex = 19
+        Me.button_example.TabIndex = 21
         Me.button_example.Text = "EXAMPLE"
         Me.button_example.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.button_example.UseVisualStyleBackColor = True
@@ -255,6 +277,8 @@ Partial Class frmTabSpatialDomain
         Me.ControlBox = False
         Me.Controls.Add(Me.button_example)
         Me.Controls.Add(Me.btnDelGPoly)
+        Me.Controls.Add(Me.btnEditGPoly)
+        Me.Controls.Add(Me.btnAddGPoly)
         Me.Controls.Add(Me.lboxGPoly)
         Me.Controls.Add(Me.lblGPoly)
         Me.Controls.Add(Me.cboxIDaltDistU)
@@ -303,6 +327,8 @@ Partial Class frmTabSpatialDomain
     Friend WithEvents cboxIDaltDistU As System.Windows.Forms.ComboBox
     Friend WithEvents lblGPoly As System.Windows.Forms.Label
     Friend WithEvents lboxGPoly As System.Windows.Forms.ListBox
+    Friend WithEvents btnAddGPoly As System.Windows.Forms.Button
+    Friend WithEvents btnEditGPoly As System.Windows.Forms.Button
     Friend WithEvents btnDelGPoly As System.Windows.Forms.Button
     Friend WithEvents button_example As System.Windows.Forms.Button
 End Class

@@ -47,6 +47,63 @@ Public Class frmTabSpatialDomain
         Return sXml
     End Function
 
+    ''' <summary>
+    ''' List row of a polygon: the kind and the first 32 characters of its outer ring.
+    ''' </summary>
+    Private Function rowText(ByVal sKind As String, ByVal sData As String) As String
+        Return (sKind & ": " & Microsoft.VisualBasic.Left(sData, 32)).Replace(frmMain.sPdelim, "  ")
+    End Function
+
+    Private Sub btnAddGPoly_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddGPoly.Click
+        Dim gDialog As New frmGPoly()
+        Dim sPoly As StringCollection
+
+        gDialog.ShowDialog()
+        sPoly = gDialog.getPolyCol()
+        If gDialog.getChanged() And sPoly.Count >= 2 Then
+            For Each sItem As String In sPoly
+                sDataSetGPoly.Add(sItem)
+            Next
+            sCountGPoly.Add(((sPoly.Count - 2) \ 2).ToString)
+            lboxGPoly.Items.Add(rowText(sPoly(0), sPoly(1)))
+            editXMLFile()
+        End If
+    End Sub
+
+    Private Sub btnEditGPoly_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEditGPoly.Click
+        Dim k As Integer = lboxGPoly.SelectedIndex
+        Dim i, iStart, iOld As Integer
+        Dim sPoly As New StringCollection
+        Dim gDialog As frmGPoly
+
+        ' With a single polygon, it is edited even when nothing is selected.
+        If lboxGPoly.Items.Count = 1 Then k = 0
+        If k = -1 Then
+            MessageBox.Show("No G-polygon selected for editing", "Selection error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End If
+
+        ' frmGPoly edits the collection it is given, even on Cancel, so it gets a copy.
+        iStart = polyStart(k)
+        iOld = 2 + 2 * CInt(sCountGPoly(k))
+        For i = iStart To iStart + iOld - 1
+            sPoly.Add(sDataSetGPoly(i))
+        Next
+        gDialog = New frmGPoly(sPoly)
+        gDialog.ShowDialog()
+        If gDialog.getChanged() And sPoly.Count >= 2 Then
+            For i = 1 To iOld
+                sDataSetGPoly.RemoveAt(iStart)
+            Next
+            For i = sPoly.Count - 1 To 0 Step -1
+                sDataSetGPoly.Insert(iStart, sPoly(i))
+            Next
+            sCountGPoly(k) = ((sPoly.Count - 2) \ 2).ToString
+            lboxGPoly.Items(k) = rowText(sPoly(0), sPoly(1))
+            editXMLFile()
+        End If
+    End Sub
+
     Private Sub btnDelGPoly_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDelGPoly.Click
         Dim k As Integer = lboxGPoly.SelectedIndex
         Dim i, iStart As Integer
