@@ -298,9 +298,9 @@ Public Class frmAttributes
         ' combo is parentNodes(n + 1). This only holds while recursiveTreeView adds to both lists
         ' in step.
         frmTabDetailedDescription.selectedNode4Add = CType(parentNodes(combo_parentnode.SelectedIndex + 1), TreeNode)
-        ' Dispose rather than Close. bUpdate and oAttrib are Shared, so the caller can still read
-        ' getUpdated and getAttrib afterwards.
-        Dispose()
+        ' Close, not Dispose: under Mono a modal dialog that disposes itself leaves the other
+        ' windows disabled. bUpdate and oAttrib are Shared, so getUpdated and getAttrib still work.
+        Close()
 
     End Sub
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click

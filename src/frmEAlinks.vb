@@ -57,16 +57,16 @@ Public Class frmEAlinks
 
     ' Get the root information
     If sRootType = "entity" Then
-        EAclass = frmMetaMain.cEAentity.Item(iRootIndex)
+        EAclass = frmTabDetailedDescription.cEAentities.Item(iRootIndex)
         coll = EAclass.AttribColl
 
         ' Read through the collection Of attributes listing the labels
         iMaxitems = coll.Count
-        ' The collection holds indexes into frmMetaMain.cEAttribs, not the attributes themselves;
+        ' The collection holds indexes into frmTabDetailedDescription.cEAttribs, not the attributes themselves;
         ' Collection is 1-based, and an empty one skips the loop.
         For iItem = 1 To iMaxitems
             iIndex = coll(iItem)
-            AttC = frmMetaMain.cEAttribs.Item(iIndex)
+            AttC = frmTabDetailedDescription.cEAttribs.Item(iIndex)
             sListitem = AttC.Label
 
             lboxBranch.Items.Add(sListitem)
@@ -75,12 +75,12 @@ Public Class frmEAlinks
     ElseIf sRootType = "domain" Then
         ' cEAdomtype and cEAdomains share an index, and the type string picks the class the domain
         ' entry is read as. Any type other than "enum" is read as a range.
-        sDomType = frmMetaMain.cEAdomtype.Item(iRootIndex)
+        sDomType = frmTabDetailedDescription.cEAdomtypes.Item(iRootIndex)
         If sDomType = "enum" Then
-            Dom = frmMetaMain.cEAdomains.Item(iRootIndex)
+            Dom = frmTabDetailedDescription.cEAdomains.Item(iRootIndex)
             coll = Dom.MoreAttributes
         Else
-            Rng = frmMetaMain.cEAdomains.Item(iRootIndex)
+            Rng = frmTabDetailedDescription.cEAdomains.Item(iRootIndex)
             coll = Rng.MoreAttributes
         End If
 
@@ -88,7 +88,7 @@ Public Class frmEAlinks
         iMaxitems = coll.Count
         For iItem = 1 To iMaxitems
             iIndex = coll(iItem)
-            AttC = frmMetaMain.cEAttribs.Item(iIndex)
+            AttC = frmTabDetailedDescription.cEAttribs.Item(iIndex)
             sListitem = AttC.Label
 
             lboxBranch.Items.Add(sListitem)
@@ -96,28 +96,28 @@ Public Class frmEAlinks
 
     Else
         ' Read through the collection Of domains listing the values
-        AttC = frmMetaMain.cEAttribs.Item(iRootIndex)
+        AttC = frmTabDetailedDescription.cEAttribs.Item(iRootIndex)
         coll = AttC.DomainValues
         iMaxitems = coll.Count
         For iItem = 1 To iMaxitems
             iIndex = coll(iItem)
-            sDomType = frmMetaMain.cEAdomtype.Item(iIndex)
+            sDomType = frmTabDetailedDescription.cEAdomtypes.Item(iIndex)
             Select Case sDomType
 
                 Case "enum"
-                    Dom = frmMetaMain.cEAdomains.Item(iIndex)
+                    Dom = frmTabDetailedDescription.cEAdomains.Item(iIndex)
                     sListitem = "Enumerated: " & Dom.DomainValue
                 Case "range"
-                    Rng = frmMetaMain.cEAdomains.Item(iIndex)
+                    Rng = frmTabDetailedDescription.cEAdomains.Item(iIndex)
                     sListitem = "Range: " & "min" & " = " & Rng.DomMinimum & "  max" & " = " & Rng.DomMaximum
                 Case "codeset"
                     ' Codeset entries are stored as plain strings; only the text before the first
                     ' sPdelim is shown.
-                    sListitem = frmMetaMain.cEAdomains.Item(iIndex)
+                    sListitem = frmTabDetailedDescription.cEAdomains.Item(iIndex)
                     sCodeElements = Split(sListitem, sPdelim)
                     sListitem = "Codeset: " & sCodeElements(0)
                 Case "unrep"
-                    sListitem = frmMetaMain.cEAdomains.Item(iIndex)
+                    sListitem = frmTabDetailedDescription.cEAdomains.Item(iIndex)
                     ' Entries longer than 60 characters are cut; shorter ones appear whole.
                     sListitem = "Unrepresentable: " & Strings.Left(sListitem, 60)
                 Case Else

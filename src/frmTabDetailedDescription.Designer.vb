@@ -24,7 +24,10 @@ Partial Class frmTabDetailedDescription
     Private Sub InitializeComponent()
         Dim TreeNode1 As System.Windows.Forms.TreeNode = New System.Windows.Forms.TreeNode("ROOT")
         Me.treeview_elements = New System.Windows.Forms.TreeView
+        Me.btnNew = New System.Windows.Forms.Button
+        Me.btnEdit = New System.Windows.Forms.Button
         Me.btnDelete = New System.Windows.Forms.Button
+        Me.btnLinks = New System.Windows.Forms.Button
         Me.Label97 = New System.Windows.Forms.Label
         Me.button_example = New System.Windows.Forms.Button
         Me.SuspendLayout()
@@ -39,6 +42,36 @@ Partial Class frmTabDetailedDescription
         Me.treeview_elements.Nodes.AddRange(New System.Windows.Forms.TreeNode() {TreeNode1})
         Me.treeview_elements.Size = New System.Drawing.Size(500, 400)
         Me.treeview_elements.TabIndex = 25
+        '
+        'btnNew
+        '
+        Me.btnNew.Image = My.Resources.Resources.file_new_16x16
+        Me.btnNew.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btnNew.Location = New System.Drawing.Point(275, 439)
+        Me.btnNew.Name = "btnNew"
+        Me.btnNew.Size = New System.Drawing.Size(75, 23)
+        Me.btnNew.TabIndex = 28
+        Me.btnNew.Text = "New"
+        '
+        'btnEdit
+        '
+        Me.btnEdit.Enabled = False
+        Me.btnEdit.Image = My.Resources.Resources.file_edit_16x16
+        Me.btnEdit.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btnEdit.Location = New System.Drawing.Point(356, 439)
+        Me.btnEdit.Name = "btnEdit"
+        Me.btnEdit.Size = New System.Drawing.Size(75, 23)
+        Me.btnEdit.TabIndex = 29
+        Me.btnEdit.Text = "Edit"
+        '
+        'btnLinks
+        '
+        Me.btnLinks.Enabled = False
+        Me.btnLinks.Location = New System.Drawing.Point(12, 439)
+        Me.btnLinks.Name = "btnLinks"
+        Me.btnLinks.Size = New System.Drawing.Size(100, 23)
+        Me.btnLinks.TabIndex = 30
+        Me.btnLinks.Text = "Attachments"
         '
         'btnDelete
         '
@@ -82,6 +115,9 @@ Partial Class frmTabDetailedDescription
         Me.ClientSize = New System.Drawing.Size(666, 492)
         Me.ControlBox = False
         Me.Controls.Add(Me.button_example)
+        Me.Controls.Add(Me.btnLinks)
+        Me.Controls.Add(Me.btnEdit)
+        Me.Controls.Add(Me.btnNew)
         Me.Controls.Add(Me.btnDelete)
         Me.Controls.Add(Me.treeview_elements)
         Me.Controls.Add(Me.Label97)
@@ -91,7 +127,10 @@ Partial Class frmTabDetailedDescription
 
     End Sub
     Friend WithEvents treeview_elements As System.Windows.Forms.TreeView
+    Friend WithEvents btnNew As System.Windows.Forms.Button
+    Friend WithEvents btnEdit As System.Windows.Forms.Button
     Friend WithEvents btnDelete As System.Windows.Forms.Button
+    Friend WithEvents btnLinks As System.Windows.Forms.Button
     Friend WithEvents Label97 As System.Windows.Forms.Label
     Friend WithEvents button_example As System.Windows.Forms.Button
 End Class

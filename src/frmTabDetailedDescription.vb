@@ -79,24 +79,26 @@ Public Class frmTabDetailedDescription
     End Function
 
 #Region "Tree and collections"
-    Private Function newNode(ByVal sKind As String, ByVal oItem As Object) As TreeNode
-        Dim sText As String
+    Private Shared Function nodeText(ByVal sKind As String, ByVal oItem As Object) As String
         Select Case sKind
             Case "entity"
-                sText = CType(oItem, EAdetailClass).EntityLabel
+                Return CType(oItem, EAdetailClass).EntityLabel
             Case "attribute"
-                sText = CType(oItem, AttribClass).Label
+                Return CType(oItem, AttribClass).Label
             Case "enum"
-                sText = "Enumerated: " & CType(oItem, AttribDomain_Enum).DomainValue
+                Return "Enumerated: " & CType(oItem, AttribDomain_Enum).DomainValue
             Case "range"
                 Dim r As AttribDomain_Range = CType(oItem, AttribDomain_Range)
-                sText = "Range: min = " & r.DomMinimum & "  max = " & r.DomMaximum
+                Return "Range: min = " & r.DomMinimum & "  max = " & r.DomMaximum
             Case "codeset"
-                sText = "Codeset: " & Split(CStr(oItem), sPdelim)(0)
+                Return "Codeset: " & Split(CStr(oItem), sPdelim)(0)
             Case Else
-                sText = "Unrepresentable: " & Microsoft.VisualBasic.Left(CStr(oItem), 60)
+                Return "Unrepresentable: " & Microsoft.VisualBasic.Left(CStr(oItem), 60)
         End Select
-        Dim n As New TreeNode(sText)
+    End Function
+
+    Private Function newNode(ByVal sKind As String, ByVal oItem As Object) As TreeNode
+        Dim n As New TreeNode(nodeText(sKind, oItem))
         n.Name = sKind
         n.Tag = oItem
         Return n
@@ -318,6 +320,97 @@ Public Class frmTabDetailedDescription
     Private Sub setButtons()
         Dim n As TreeNode = treeview_elements.SelectedNode
         btnDelete.Enabled = (n IsNot Nothing AndAlso n.Parent IsNot Nothing)
+        btnEdit.Enabled = btnDelete.Enabled
+        ' Codeset and unrepresentable values hold no branches.
+        btnLinks.Enabled = btnDelete.Enabled AndAlso n.Name <> "codeset" AndAlso n.Name <> "unrep"
+    End Sub
+
+    ''' <summary>
+    ''' After a change in the tree: collections, positions and the document follow it.
+    ''' </summary>
+    Private Sub treeChanged()
+        rebuildCollections()
+        editXMLFile()
+        setButtons()
+    End Sub
+
+    Private Sub addNode(ByVal oParent As TreeNode, ByVal n As TreeNode)
+        oParent.Nodes.Add(n)
+        treeChanged()
+        treeview_elements.SelectedNode = n
+    End Sub
+
+    ' The nearest entity or enumerated/range node at or above n (Nothing if none).
+    Private Shared Function attribParent(ByVal n As TreeNode) As TreeNode
+        Do While n IsNot Nothing AndAlso n.Name <> "entity" AndAlso n.Name <> "enum" AndAlso n.Name <> "range"
+            n = n.Parent
+        Loop
+        Return n
+    End Function
+
+    Private Sub btnNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNew.Click
+        Dim d As New dialog_newEA()
+        ' The choice is Shared and outlives the dialog, so closing it with no button is a cancel.
+        dialog_newEA.selection = "cancel"
+        d.ShowDialog()
+        Select Case d.getSelection()
+            Case "entity"
+                Dim f As New frmEAdetail()
+                f.ShowDialog()
+                If f.getUpdated() Then addNode(selectedNode4Add, newNode("entity", f.getEntity()))
+            Case "attribute"
+                ' frmAttributes offers selectedNode as the parent.
+                selectedNode = attribParent(treeview_elements.SelectedNode)
+                Dim f As New frmAttributes()
+                f.ShowDialog()
+                selectedNode = treeview_elements.SelectedNode
+                If f.getUpdated() Then addNode(selectedNode4Add, newNode("attribute", f.getAttrib()))
+            Case "domainvalue"
+                Dim n As TreeNode = treeview_elements.SelectedNode
+                If n Is Nothing OrElse n.Name <> "attribute" Then
+                    MessageBox.Show("Select the attribute the domain value belongs to", "Selection error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    Exit Sub
+                End If
+                Dim f As New frmDomainValue("", Nothing)
+                f.ShowDialog()
+                If f.getUpdated() Then addNode(n, newNode(f.getDomainType(), f.getDomainValue()))
+        End Select
+    End Sub
+
+    Private Sub btnEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEdit.Click
+        Dim n As TreeNode = treeview_elements.SelectedNode
+        If n Is Nothing OrElse n.Parent Is Nothing Then
+            MessageBox.Show("No entity, attribute or domain value selected for editing", "Selection error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End If
+        Select Case n.Name
+            Case "entity"
+                ' Edited in place; Cancel changes nothing.
+                Dim f As New frmEAdetail(CType(n.Tag, EAdetailClass))
+                f.ShowDialog()
+                If Not f.getUpdated() Then Exit Sub
+            Case "attribute"
+                ' A copy is edited, since frmAttributes changes the dates it is given even on
+                ' Cancel. The node keeps its place: the parent shown is matched by text only.
+                Dim att As AttribClass = CType(n.Tag, AttribClass).Duplicate()
+                att.ValueDates = New Specialized.StringCollection
+                For Each sDate As String In CType(n.Tag, AttribClass).ValueDates
+                    att.ValueDates.Add(sDate)
+                Next
+                selectedNode = n.Parent
+                Dim f As New frmAttributes(att)
+                f.ShowDialog()
+                selectedNode = n
+                If Not f.getUpdated() Then Exit Sub
+                n.Tag = f.getAttrib()
+            Case Else
+                Dim f As New frmDomainValue(n.Name, n.Tag)
+                f.ShowDialog()
+                If Not f.getUpdated() Then Exit Sub
+                n.Tag = f.getDomainValue()
+        End Select
+        n.Text = nodeText(n.Name, n.Tag)
+        treeChanged()
     End Sub
 
     Private Sub btnDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDelete.Click
@@ -329,9 +422,26 @@ Public Class frmTabDetailedDescription
         End If
         ' The node goes with its branches; positions after it shift, so all is rebuilt.
         n.Remove()
-        rebuildCollections()
-        editXMLFile()
-        setButtons()
+        treeChanged()
+    End Sub
+
+    ''' <summary>
+    ''' Lists what hangs under the selected entity, attribute, or enumerated/range value.
+    ''' </summary>
+    Private Sub btnLinks_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLinks.Click
+        Dim n As TreeNode = treeview_elements.SelectedNode
+        If Not btnLinks.Enabled Then Exit Sub
+        ' frmEAlinks takes the position of the node's object in its collection.
+        Dim c As Collection = cEAdomains
+        Dim sRoot As String = "domain"
+        If n.Name = "entity" Then c = cEAentities : sRoot = "entity"
+        If n.Name = "attribute" Then c = cEAttribs : sRoot = "attribute"
+        Dim i As Integer = 1
+        Do Until c(i) Is n.Tag
+            i += 1
+        Loop
+        Dim f As New frmEAlinks(n.Text, i, sRoot)
+        f.ShowDialog()
     End Sub
 
     Private Sub frmTabDetailedDescription_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Leave

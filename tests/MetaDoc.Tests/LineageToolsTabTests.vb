@@ -1,0 +1,154 @@
+Imports System.Xml
+
+''' <summary>
+''' The Analytical Tools, Lineage and Taxonomy tabs: each dialog filled as a user does and
+''' confirmed, then the XML the tab's editXMLFile writes (dialogs.md §1.2-1.5).
+''' </summary>
+Public Class LineageToolsTabTests
+
+    ''' <summary>A new record with the named tab's form shown.</summary>
+    Private Shared Function NewRecordOnTab(ByVal sTab As String) As frmMain
+        Dim f = UI.MainWindow()
+        UI.Answering(Sub() f.tool_New.PerformClick(), DialogResult.No)
+        f.form_Treeview.SelectedNode = f.form_Treeview.Nodes.Find(sTab, True)(0)
+        Return f
+    End Function
+
+    ''' <summary>Fills a citation dialog with the given title and presses OK.</summary>
+    Private Shared Function Cite(ByVal w As Form, ByVal sTitle As String) As Boolean
+        Dim d = TryCast(w, frmCiteInfo)
+        If d Is Nothing Then Return False
+        d.txtOrigin.Text = "Smith, J."
+        d.txtPubDate.Text = "1998"
+        d.txtTitle.Text = sTitle
+        d.btnOK.PerformClick()
+        Return True
+    End Function
+
+    Private Shared Function Text(ByVal sPath As String) As String
+        Return frmMain.xmlDoc.SelectSingleNode(sPath).InnerText
+    End Function
+
+    <Fact>
+    Public Sub AnalyticalToolAddedThroughTheTabIsWrittenAsTool()
+        NewRecordOnTab("frmTabAnalyticalTools")
+        Dim shown = UI.Answering(Sub() frmMain.f16.btnToolAdd.PerformClick(), DialogResult.Cancel,
+                                 Function(w)
+                                     Dim d = TryCast(w, frmTools)
+                                     If d Is Nothing Then Return False
+                                     d.txtDesc.Text = "Reprojection script"
+                                     d.txtLink.Text = "http://example.org/tool"
+                                     d.txtAccess.Text = "Run from the command line"
+                                     d.txtOS.Text = "Any computer with a shell"
+                                     d.btnOK.PerformClick()
+                                     Return True
+                                 End Function)
+        Assert.Empty(shown)
+        Assert.Equal({"Reprojection script"}, frmMain.f16.lboxTool.Items.Cast(Of String).ToArray())
+        frmMain.f16.editXMLFile()
+
+        Dim xTool = Assert.Single(frmMain.xmlDoc.SelectNodes("/metadata/idinfo/tool").Cast(Of XmlNode))
+        Assert.Equal("secinfo", xTool.PreviousSibling.Name)
+        Assert.Equal("Reprojection script", xTool.SelectSingleNode("tooldesc").InnerText)
+        Assert.Equal("http://example.org/tool", xTool.SelectSingleNode("toolacc/onlink").InnerText)
+        Assert.Equal("Run from the command line", xTool.SelectSingleNode("toolacc/toolinst").InnerText)
+        Assert.Equal("Any computer with a shell", xTool.SelectSingleNode("toolacc/toolcomp").InnerText)
+        ' No contact and no citation entered: neither is written.
+        Assert.Null(xTool.SelectSingleNode("toolcont"))
+        Assert.Null(xTool.SelectSingleNode("toolcite"))
+    End Sub
+
+    <Fact>
+    Public Sub SourceAndProcessStepAddedThroughTheTabAreWrittenToLineage()
+        NewRecordOnTab("frmTabLineage")
+        Dim shown = UI.Answering(Sub() frmMain.f24.btnAddSource.PerformClick(), DialogResult.Cancel,
+                                 Function(w)
+                                     If Cite(w, "Road map of the county") Then Return True
+                                     Dim t = TryCast(w, frmTimePeriod)
+                                     If t IsNot Nothing Then
+                                         t.txtDate.Text = "1998"
+                                         t.btnOK.PerformClick()
+                                         Return True
+                                     End If
+                                     Dim d = TryCast(w, frmSourceInfo)
+                                     If d Is Nothing Then Return False
+                                     d.txtScale.Text = "24000"
+                                     d.cboxMedia.Text = "paper"
+                                     d.rdoTSingle.Checked = True
+                                     d.cboxCurrent.Text = "publication date"
+                                     d.txtCiteAbbrv.Text = "MAP1"
+                                     d.txtContrib.Text = "road network"
+                                     ' The citation and date dialogs open from here: press from the queue.
+                                     d.BeginInvoke(New MethodInvoker(Sub()
+                                                                         d.btnSourceCite.PerformClick()
+                                                                         d.btnAddTime.PerformClick()
+                                                                         d.btnOK.PerformClick()
+                                                                     End Sub))
+                                     Return True
+                                 End Function)
+        Assert.Empty(shown)
+        Assert.Equal({"MAP1:  road network"}, frmMain.f24.lboxLinSource.Items.Cast(Of String).ToArray())
+
+        shown = UI.Answering(Sub() frmMain.f24.btnAddProc.PerformClick(), DialogResult.Cancel,
+                             Function(w)
+                                 Dim d = TryCast(w, frmProcessStep)
+                                 If d Is Nothing Then Return False
+                                 d.txtDesc.Text = "Digitized the roads."
+                                 d.txtUsed.Text = "MAP1"
+                                 d.cboxDate.Text = "200403"
+                                 d.btnOK.PerformClick()
+                                 Return True
+                             End Function)
+        Assert.Empty(shown)
+        Assert.Equal({"Digitized the roads."}, frmMain.f24.lboxProcess.Items.Cast(Of String).ToArray())
+        frmMain.f24.editXMLFile()
+
+        Dim sSrc = "/metadata/dataqual/lineage/srcinfo"
+        Assert.Equal(1, frmMain.xmlDoc.SelectNodes(sSrc).Count)
+        Assert.Equal("Smith, J.", Text(sSrc & "/srccite/citeinfo/origin"))
+        Assert.Equal("Road map of the county", Text(sSrc & "/srccite/citeinfo/title"))
+        Assert.Null(frmMain.xmlDoc.SelectSingleNode(sSrc & "/srccite/citeinfo/lworkcit"))
+        Assert.Equal("24000", Text(sSrc & "/srcscale"))
+        Assert.Equal("paper", Text(sSrc & "/typesrc"))
+        Assert.Equal("1998", Text(sSrc & "/srctime/timeinfo/sngdate/caldate"))
+        Assert.Equal("publication date", Text(sSrc & "/srctime/srccurr"))
+        Assert.Equal("MAP1", Text(sSrc & "/srccitea"))
+        Assert.Equal("road network", Text(sSrc & "/srccontr"))
+
+        Dim xStep = Assert.Single(frmMain.xmlDoc.SelectNodes("/metadata/dataqual/lineage/procstep").Cast(Of XmlNode))
+        Assert.Equal("srcinfo", xStep.PreviousSibling.Name)
+        Assert.Equal("Digitized the roads.", xStep.SelectSingleNode("procdesc").InnerText)
+        Assert.Equal("MAP1", xStep.SelectSingleNode("srcused").InnerText)
+        Assert.Equal("200403", xStep.SelectSingleNode("procdate").InnerText)
+        Assert.Null(xStep.SelectSingleNode("proccont"))
+    End Sub
+
+    <Fact>
+    Public Sub ClassificationSystemAddedThroughTheTabIsWrittenAsClasssys()
+        NewRecordOnTab("frmTabTaxonomy")
+        Dim shown = UI.Answering(Sub() frmMain.f14.btnAddTaxSys.PerformClick(), DialogResult.Cancel,
+                                 Function(w)
+                                     If Cite(w, "A classification of roses") Then Return True
+                                     Dim d = TryCast(w, frmTaxSysClass)
+                                     If d Is Nothing Then Return False
+                                     d.txtMods.Text = "Genus Rosa split in two"
+                                     ' The citation dialog opens from here: press from the queue.
+                                     d.BeginInvoke(New MethodInvoker(Sub()
+                                                                         d.btnCite.PerformClick()
+                                                                         d.btnOK.PerformClick()
+                                                                     End Sub))
+                                     Return True
+                                 End Function)
+        Assert.Empty(shown)
+        Assert.Equal({"cite: Smith, J. — A classification of roses", "  modifications: Genus Rosa split in two"},
+                     frmMain.f14.lboxTaxSys.Items.Cast(Of String).ToArray())
+        frmMain.f14.editXMLFile()
+
+        Dim xSys = Assert.Single(frmMain.xmlDoc.SelectNodes("/metadata/idinfo/taxonomy/taxonsys/classsys").Cast(Of XmlNode))
+        Assert.Equal("A classification of roses", xSys.SelectSingleNode("classcit/citeinfo/title").InnerText)
+        Assert.Equal("Smith, J.", xSys.SelectSingleNode("classcit/citeinfo/origin").InnerText)
+        Assert.Equal("1998", xSys.SelectSingleNode("classcit/citeinfo/pubdate").InnerText)
+        Assert.Equal("Genus Rosa split in two", xSys.SelectSingleNode("classmod").InnerText)
+    End Sub
+
+End Class
