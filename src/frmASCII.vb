@@ -52,6 +52,7 @@ Public Class frmASCII
         nGenPos = 0
         'if digital object is attached to an ASCII file
         'load dialog fields with digital object values
+        sDFields = oDigiForm.DataFields()
         If oDigiForm.ASCIIstruct Then
             txtDelim.Text = oDigiForm.RecordDelim
             numHeader.Value = oDigiForm.NumHeaders()
@@ -81,7 +82,6 @@ Public Class frmASCII
                 cboxQuote.SelectedIndex = nPos
             End If
 
-            sDFields = oDigiForm.DataFields()
             nCount = sDFields.Count()
             For nGenPos = 0 To nCount - 1
                 ' Each field is one string split on sPdelim; the first part is the field name

@@ -38,6 +38,9 @@ Partial Class frmTabDistributors
         Me.txtTechReq = New System.Windows.Forms.TextBox
         Me.Label6 = New System.Windows.Forms.Label
         Me.lboxStdOrder = New System.Windows.Forms.ListBox
+        Me.btnAddStdOrder = New System.Windows.Forms.Button
+        Me.btnEditStdOrder = New System.Windows.Forms.Button
+        Me.btnDelStdOrder = New System.Windows.Forms.Button
         Me.button_example = New System.Windows.Forms.Button
         Me.pnlDistrib.SuspendLayout()
         Me.SuspendLayout()
@@ -102,10 +105,13 @@ Partial Class frmTabDistributors
         Me.pnlDistrib.Controls.Add(Me.txtTechReq)
         Me.pnlDistrib.Controls.Add(Me.Label6)
         Me.pnlDistrib.Controls.Add(Me.lboxStdOrder)
+        Me.pnlDistrib.Controls.Add(Me.btnAddStdOrder)
+        Me.pnlDistrib.Controls.Add(Me.btnEditStdOrder)
+        Me.pnlDistrib.Controls.Add(Me.btnDelStdOrder)
         Me.pnlDistrib.Enabled = False
         Me.pnlDistrib.Location = New System.Drawing.Point(0, 160)
         Me.pnlDistrib.Name = "pnlDistrib"
-        Me.pnlDistrib.Size = New System.Drawing.Size(666, 350)
+        Me.pnlDistrib.Size = New System.Drawing.Size(666, 380)
         Me.pnlDistrib.TabIndex = 5
         '
         'Label2
@@ -192,6 +198,38 @@ Partial Class frmTabDistributors
         Me.lboxStdOrder.Size = New System.Drawing.Size(450, 43)
         Me.lboxStdOrder.TabIndex = 9
         '
+        'btnAddStdOrder
+        '
+        Me.btnAddStdOrder.Image = My.Resources.Resources.file_new_16x16
+        Me.btnAddStdOrder.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btnAddStdOrder.Location = New System.Drawing.Point(225, 346)
+        Me.btnAddStdOrder.Name = "btnAddStdOrder"
+        Me.btnAddStdOrder.Size = New System.Drawing.Size(75, 23)
+        Me.btnAddStdOrder.TabIndex = 10
+        Me.btnAddStdOrder.Text = "Add"
+        '
+        'btnEditStdOrder
+        '
+        Me.btnEditStdOrder.Enabled = False
+        Me.btnEditStdOrder.Image = My.Resources.Resources.file_edit_16x16
+        Me.btnEditStdOrder.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btnEditStdOrder.Location = New System.Drawing.Point(306, 346)
+        Me.btnEditStdOrder.Name = "btnEditStdOrder"
+        Me.btnEditStdOrder.Size = New System.Drawing.Size(75, 23)
+        Me.btnEditStdOrder.TabIndex = 11
+        Me.btnEditStdOrder.Text = "Edit"
+        '
+        'btnDelStdOrder
+        '
+        Me.btnDelStdOrder.Enabled = False
+        Me.btnDelStdOrder.Image = My.Resources.Resources.file_del_16x16
+        Me.btnDelStdOrder.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btnDelStdOrder.Location = New System.Drawing.Point(387, 346)
+        Me.btnDelStdOrder.Name = "btnDelStdOrder"
+        Me.btnDelStdOrder.Size = New System.Drawing.Size(75, 23)
+        Me.btnDelStdOrder.TabIndex = 12
+        Me.btnDelStdOrder.Text = "Delete"
+        '
         'button_example
         '
         Me.button_example.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
@@ -211,7 +249,7 @@ Partial Class frmTabDistributors
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.AutoScroll = True
-        Me.ClientSize = New System.Drawing.Size(666, 517)
+        Me.ClientSize = New System.Drawing.Size(666, 547)
         Me.ControlBox = False
         Me.Controls.Add(Me.button_example)
         Me.Controls.Add(Me.pnlDistrib)
@@ -243,5 +281,8 @@ Partial Class frmTabDistributors
     Friend WithEvents txtTechReq As System.Windows.Forms.TextBox
     Friend WithEvents Label6 As System.Windows.Forms.Label
     Friend WithEvents lboxStdOrder As System.Windows.Forms.ListBox
+    Friend WithEvents btnAddStdOrder As System.Windows.Forms.Button
+    Friend WithEvents btnEditStdOrder As System.Windows.Forms.Button
+    Friend WithEvents btnDelStdOrder As System.Windows.Forms.Button
     Friend WithEvents button_example As System.Windows.Forms.Button
 End Class

@@ -53,17 +53,7 @@ Public Class frmTabDistributors
         txtCustom.Text = d.CustomOrder
         txtTechReq.Text = d.TechReq
         bShowing = False
-
-        ' Standard orders are shown only; they are kept and saved as they were read.
-        lboxStdOrder.Items.Clear()
-        For Each pos As Object In d.StdOrderColl
-            Dim o As StdOrderClass = CType(cStdOrderProc(CInt(pos)), StdOrderClass)
-            If o.NonDigitalForm <> "" Then
-                lboxStdOrder.Items.Add("Non-digital form: " & o.NonDigitalForm & ", fees: " & o.Fees)
-            Else
-                lboxStdOrder.Items.Add("Digital forms: " & o.DigitalForms.Count & ", fees: " & o.Fees)
-            End If
-        Next
+        showStdOrders(d)
     End Sub
 
     Private Sub lboxDistrib_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lboxDistrib.SelectedIndexChanged
@@ -132,6 +122,86 @@ Public Class frmTabDistributors
         cDistrib.Remove(idx + 1)
         lboxDistrib.Items.RemoveAt(idx)
         showDistrib()
+        editXMLFile()
+    End Sub
+#End Region
+
+#Region "Standard orders"
+    ''' <summary>
+    ''' One row per entry of the distributor's StdOrderColl, in its order.
+    ''' </summary>
+    Private Sub showStdOrders(ByVal d As DistributorClass)
+        lboxStdOrder.Items.Clear()
+        For Each pos As Object In d.StdOrderColl
+            Dim o As StdOrderClass = CType(cStdOrderProc(CInt(pos)), StdOrderClass)
+            If o.NonDigitalForm <> "" Then
+                lboxStdOrder.Items.Add("Non-digital form: " & o.NonDigitalForm & ", fees: " & o.Fees)
+            Else
+                lboxStdOrder.Items.Add("Digital forms: " & o.DigitalForms.Count & ", fees: " & o.Fees)
+            End If
+        Next
+        btnEditStdOrder.Enabled = False
+        btnDelStdOrder.Enabled = False
+    End Sub
+
+    Private Sub lboxStdOrder_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lboxStdOrder.SelectedIndexChanged
+        btnEditStdOrder.Enabled = lboxStdOrder.SelectedIndex >= 0
+        btnDelStdOrder.Enabled = lboxStdOrder.SelectedIndex >= 0
+    End Sub
+
+    Private Sub btnAddStdOrder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddStdOrder.Click
+        Dim d As DistributorClass = selDistrib()
+        If d Is Nothing Then Exit Sub
+        Dim f As New frmStdOrder(New StdOrderClass)
+        f.ShowDialog()
+        If f.getUpdated() Then
+            cStdOrderProc.Add(f.getStdOrder())
+            d.StdOrderColl.Add(cStdOrderProc.Count)
+            showStdOrders(d)
+            editXMLFile()
+        End If
+    End Sub
+
+    Private Sub btnEditStdOrder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEditStdOrder.Click
+        Dim d As DistributorClass = selDistrib()
+        Dim idx As Integer = lboxStdOrder.SelectedIndex
+        If d Is Nothing OrElse idx = -1 Then
+            MessageBox.Show("No standard order selected for editing!", "Selection error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End If
+        Dim pos As Integer = CInt(d.StdOrderColl(idx + 1))
+        Dim o As StdOrderClass = CType(cStdOrderProc(pos), StdOrderClass)
+        ' frmStdOrder edits the order it is given, so it gets a copy and Cancel leaves the order
+        ' as it was.
+        Dim c As New StdOrderClass
+        c.NonDigitalForm = o.NonDigitalForm
+        c.Fees = o.Fees
+        c.Instructions = o.Instructions
+        c.Turnaround = o.Turnaround
+        For Each p As Object In o.DigitalForms
+            c.DigitalForms.Add(p)
+        Next
+        Dim f As New frmStdOrder(c)
+        f.ShowDialog()
+        If f.getUpdated() Then
+            ' Replaced in place: inserted before the old entry, which is then removed.
+            cStdOrderProc.Add(f.getStdOrder(), , pos)
+            cStdOrderProc.Remove(pos + 1)
+            showStdOrders(d)
+            editXMLFile()
+        End If
+    End Sub
+
+    Private Sub btnDelStdOrder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDelStdOrder.Click
+        Dim d As DistributorClass = selDistrib()
+        Dim idx As Integer = lboxStdOrder.SelectedIndex
+        If d Is Nothing OrElse idx = -1 Then
+            MessageBox.Show("No standard order selected for deletion!", "Selection error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End If
+        ' Only the reference goes; the entry stays in cStdOrderProc, so other positions hold.
+        d.StdOrderColl.Remove(idx + 1)
+        showStdOrders(d)
         editXMLFile()
     End Sub
 #End Region
