@@ -55,7 +55,7 @@ Public Class frmPlanar
         oPlanar = New PlanarClass()
     End Sub
     ''' <summary>
-    ''' indexPlanar must be a valid position in frmMetaMain.cPlanar.
+    ''' indexPlanar must be a valid position in frmTabHorizontalCoordinate.cPlanar (1-based).
     ''' </summary>
     Public Sub New(ByVal indexPlanar As Integer)
         MyBase.New()
@@ -67,7 +67,7 @@ Public Class frmPlanar
 
         oPlanar = New PlanarClass()
         ' use planar information in main form
-        oPlanar = CType(frmMetaMain.cPlanar(indexPlanar), PlanarClass)
+        oPlanar = CType(frmTabHorizontalCoordinate.cPlanar(indexPlanar), PlanarClass)
 
     End Sub
 
@@ -101,6 +101,9 @@ Public Class frmPlanar
         bLoad = True
         ' Closing without a successful OK therefore reports no change to the caller.
         bUpdate = False
+        ' A projection or grid picked in an earlier, cancelled session is not pending here.
+        bMapChange = False
+        bGridChange = False
         ' assign values from original Planar class variables oPlanar
         bMapProj = oPlanar.MapProj
         bGridSys = oPlanar.GridSys
@@ -409,7 +412,7 @@ endRoutine:
         Dim nParam As Integer = oPlanar.nParams
         Dim i As Integer = 0
         ' we will send the array sPValues
-        Dim obj As New frmPlanarParams(sPvalues)
+        Dim obj As New frmPlanarParams(CType(sPvalues.Clone(), String()))
         obj.ShowDialog()
         ' Only the first nParams entries are copied back. Clearing bMapChange lets OK pass the
         ' parameter check.
@@ -501,7 +504,7 @@ endRoutine:
         ' get the parameter list
         Dim nParam As Integer = oPlanar.nParams
         Dim i As Integer = 0
-        Dim obj As New frmPlanarParams(sPvalues)
+        Dim obj As New frmPlanarParams(CType(sPvalues.Clone(), String()))
         obj.ShowDialog()
         If frmPlanarParams.bUpdate Then
             ' make the change 

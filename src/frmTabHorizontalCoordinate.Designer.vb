@@ -37,6 +37,8 @@ Partial Class frmTabHorizontalCoordinate
         Me.pnlPlanar = New System.Windows.Forms.Panel
         Me.lblPlanar = New System.Windows.Forms.Label
         Me.lboxPlanar = New System.Windows.Forms.ListBox
+        Me.btnAddPlanar = New System.Windows.Forms.Button
+        Me.btnEditPlanar = New System.Windows.Forms.Button
         Me.btnDelPlanar = New System.Windows.Forms.Button
         Me.pnlLocal = New System.Windows.Forms.Panel
         Me.lblLocalDesc = New System.Windows.Forms.Label
@@ -182,6 +184,8 @@ Partial Class frmTabHorizontalCoordinate
         Me.pnlPlanar.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.pnlPlanar.Controls.Add(Me.lblPlanar)
         Me.pnlPlanar.Controls.Add(Me.lboxPlanar)
+        Me.pnlPlanar.Controls.Add(Me.btnAddPlanar)
+        Me.pnlPlanar.Controls.Add(Me.btnEditPlanar)
         Me.pnlPlanar.Controls.Add(Me.btnDelPlanar)
         Me.pnlPlanar.Enabled = False
         Me.pnlPlanar.Location = New System.Drawing.Point(12, 170)
@@ -205,15 +209,36 @@ Partial Class frmTabHorizontalCoordinate
         Me.lboxPlanar.Size = New System.Drawing.Size(310, 95)
         Me.lboxPlanar.TabIndex = 1
         '
+        'btnAddPlanar
+        '
+        Me.btnAddPlanar.Image = My.Resources.Resources.file_new_16x16
+        Me.btnAddPlanar.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btnAddPlanar.Location = New System.Drawing.Point(490, 8)
+        Me.btnAddPlanar.Name = "btnAddPlanar"
+        Me.btnAddPlanar.Size = New System.Drawing.Size(75, 23)
+        Me.btnAddPlanar.TabIndex = 2
+        Me.btnAddPlanar.Text = "Add"
+        '
+        'btnEditPlanar
+        '
+        Me.btnEditPlanar.Enabled = False
+        Me.btnEditPlanar.Image = My.Resources.Resources.file_edit_16x16
+        Me.btnEditPlanar.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btnEditPlanar.Location = New System.Drawing.Point(490, 37)
+        Me.btnEditPlanar.Name = "btnEditPlanar"
+        Me.btnEditPlanar.Size = New System.Drawing.Size(75, 23)
+        Me.btnEditPlanar.TabIndex = 3
+        Me.btnEditPlanar.Text = "Edit"
+        '
         'btnDelPlanar
         '
         Me.btnDelPlanar.Enabled = False
         Me.btnDelPlanar.Image = My.Resources.Resources.file_del_16x16
         Me.btnDelPlanar.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.btnDelPlanar.Location = New System.Drawing.Point(490, 8)
+        Me.btnDelPlanar.Location = New System.Drawing.Point(490, 66)
         Me.btnDelPlanar.Name = "btnDelPlanar"
         Me.btnDelPlanar.Size = New System.Drawing.Size(75, 23)
-        Me.btnDelPlanar.TabIndex = 2
+        Me.btnDelPlanar.TabIndex = 4
         Me.btnDelPlanar.Text = "Delete"
         '
         'pnlLocal
@@ -418,6 +443,8 @@ Partial Class frmTabHorizontalCoordinate
     Friend WithEvents pnlPlanar As System.Windows.Forms.Panel
     Friend WithEvents lblPlanar As System.Windows.Forms.Label
     Friend WithEvents lboxPlanar As System.Windows.Forms.ListBox
+    Friend WithEvents btnAddPlanar As System.Windows.Forms.Button
+    Friend WithEvents btnEditPlanar As System.Windows.Forms.Button
     Friend WithEvents btnDelPlanar As System.Windows.Forms.Button
     Friend WithEvents pnlLocal As System.Windows.Forms.Panel
     Friend WithEvents lblLocalDesc As System.Windows.Forms.Label

@@ -125,6 +125,46 @@ Public Class frmTabHorizontalCoordinate
         pnlLocal.Enabled = rdoLocal.Checked
     End Sub
 
+    ''' <summary>
+    ''' The list row of a planar system, as frmMain.openSRplanarUpdate writes it.
+    ''' </summary>
+    Private Function planarRow(ByVal p As PlanarClass) As String
+        If p.MapProj Then Return "Map: " & p.MapProjName
+        If p.GridSys Then
+            If p.GridName = "other grid system" Then Return "Grid: " & p.GridName
+            Return "Grid: " & p.GridName & ", Projection: " & p.GridProjName
+        End If
+        Return "Local Planar: " & Strings.Left(p.LocalDesc, 40)
+    End Function
+
+    Private Sub btnAddPlanar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddPlanar.Click
+        Dim dlg As New frmPlanar()
+        dlg.ShowDialog()
+        If dlg.getUpdated() Then
+            cPlanar.Add(dlg.getPlanar())
+            lboxPlanar.Items.Add(planarRow(dlg.getPlanar()))
+            editXMLFile()
+        End If
+    End Sub
+
+    Private Sub btnEditPlanar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEditPlanar.Click
+        Dim i As Integer = lboxPlanar.SelectedIndex
+        ' With a single system, Edit works even when nothing is selected.
+        If lboxPlanar.Items.Count = 1 Then i = 0
+        If i = -1 Then
+            MessageBox.Show("No planar coordinate system selected for editing", "Selection error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End If
+
+        ' OK writes into the stored object itself; only its row needs refreshing.
+        Dim dlg As New frmPlanar(i + 1)
+        dlg.ShowDialog()
+        If dlg.getUpdated() Then
+            lboxPlanar.Items(i) = planarRow(dlg.getPlanar())
+            editXMLFile()
+        End If
+    End Sub
+
     Private Sub btnDelPlanar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDelPlanar.Click
         Dim i As Integer = lboxPlanar.SelectedIndex
 
@@ -137,11 +177,13 @@ Public Class frmTabHorizontalCoordinate
         cPlanar.Remove(i + 1)
         lboxPlanar.Items.RemoveAt(i)
 
+        btnEditPlanar.Enabled = False
         btnDelPlanar.Enabled = False
         editXMLFile()
     End Sub
 
     Private Sub lboxPlanar_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lboxPlanar.SelectedIndexChanged
+        btnEditPlanar.Enabled = (lboxPlanar.SelectedIndex > -1)
         btnDelPlanar.Enabled = (lboxPlanar.SelectedIndex > -1)
     End Sub
 
