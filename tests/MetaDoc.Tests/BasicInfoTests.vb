@@ -18,9 +18,7 @@ Public Class BasicInfoTests
 
     <Fact>
     Public Sub APeriodEnteredOnTheTabIsSavedAndReadBack()
-        Dim f = UI.MainWindow()
-        UI.Answering(Sub() f.tool_New.PerformClick(), DialogResult.No)
-        f.form_Treeview.SelectedNode = f.form_Treeview.Nodes(0).Nodes(0)
+        Dim f = UI.NewRecordOn("frmTabBasicInfo")
         frmMain.f11.rdoTRange.Checked = True
         UI.Answering(Sub() frmMain.f11.btnAddTime.PerformClick(), DialogResult.Cancel, Dates("20030501", "20030930"))
         frmMain.f11.txtAbstract.Text = "Soundings."
@@ -35,9 +33,7 @@ Public Class BasicInfoTests
 
     <Fact>
     Public Sub TheTabRefusesAnEmptyDateAndASecondSingleDate()
-        Dim f = UI.MainWindow()
-        UI.Answering(Sub() f.tool_New.PerformClick(), DialogResult.No)
-        f.form_Treeview.SelectedNode = f.form_Treeview.Nodes(0).Nodes(0)
+        Dim f = UI.NewRecordOn("frmTabBasicInfo")
         frmMain.f11.rdoTSingle.Checked = True
         Dim shown = UI.Answering(Sub() frmMain.f11.btnAddTime.PerformClick(), DialogResult.Cancel,
                                  Function(w)

@@ -3,15 +3,6 @@ Imports System.Xml
 Public Class GPolyTests
 
     ''' <summary>
-    ''' Runs the steps of a dialog that open further dialogs once the answering timer's tick
-    ''' has returned, so that the timer can answer those too.
-    ''' </summary>
-    Private Shared Function Later(ByVal f As Form, ByVal steps As Action) As Boolean
-        f.BeginInvoke(steps)
-        Return True
-    End Function
-
-    ''' <summary>
     ''' Answers frmGPoly, frmPolyEdit and frmPolyPoints as a user entering the given rings
     ''' (outer first, then exclusion rings), each a list of "lat lon" points.
     ''' </summary>
@@ -21,7 +12,7 @@ Public Class GPolyTests
         Return Function(f As Form)
                    If TypeOf f Is frmGPoly Then
                        Dim g = DirectCast(f, frmGPoly)
-                       Return Later(g, Sub()
+                       Return UI.Later(g, Sub()
                                            g.btnOuterEdit.PerformClick()
                                            For i = 1 To rings.Length - 1
                                                g.btnExAdd.PerformClick()
@@ -32,7 +23,7 @@ Public Class GPolyTests
                        Dim pe = DirectCast(f, frmPolyEdit)
                        Dim ring = rings(r)
                        r += 1
-                       Return Later(pe, Sub()
+                       Return UI.Later(pe, Sub()
                                             pe.rdoPoints.Checked = True
                                             For Each p In ring
                                                 points.Enqueue(p)
@@ -54,9 +45,7 @@ Public Class GPolyTests
 
     ''' <summary>A new, empty record, with the Spatial Domain tab shown in the main window.</summary>
     Private Shared Sub NewRecord()
-        Dim f = UI.MainWindow()
-        UI.CallPrivate(f, "runFileInitialize", True)
-        f.form_Treeview.SelectedNode = f.form_Treeview.Nodes.Find("frmTabSpatialDomain", True)(0)
+        UI.NewRecordOn("frmTabSpatialDomain")
         Assert.True(frmMain.f12.Visible)
     End Sub
 
@@ -95,13 +84,13 @@ Public Class GPolyTests
             Function(f As Form)
                 If TypeOf f Is frmGPoly Then
                     Dim g = DirectCast(f, frmGPoly)
-                    Return Later(g, Sub()
+                    Return UI.Later(g, Sub()
                                         g.btnOuterEdit.PerformClick()
                                         g.btnOK.PerformClick()
                                     End Sub)
                 ElseIf TypeOf f Is frmPolyEdit Then
                     Dim pe = DirectCast(f, frmPolyEdit)
-                    Return Later(pe, Sub()
+                    Return UI.Later(pe, Sub()
                                          pe.lboxGPoint.SelectedIndex = 1
                                          pe.btnEdit.PerformClick()
                                          pe.btnOK.PerformClick()

@@ -6,14 +6,6 @@ Imports System.Xml
 ''' </summary>
 Public Class LineageToolsTabTests
 
-    ''' <summary>A new record with the named tab's form shown.</summary>
-    Private Shared Function NewRecordOnTab(ByVal sTab As String) As frmMain
-        Dim f = UI.MainWindow()
-        UI.Answering(Sub() f.tool_New.PerformClick(), DialogResult.No)
-        f.form_Treeview.SelectedNode = f.form_Treeview.Nodes.Find(sTab, True)(0)
-        Return f
-    End Function
-
     ''' <summary>Fills a citation dialog with the given title and presses OK.</summary>
     Private Shared Function Cite(ByVal w As Form, ByVal sTitle As String) As Boolean
         Dim d = TryCast(w, frmCiteInfo)
@@ -31,7 +23,7 @@ Public Class LineageToolsTabTests
 
     <Fact>
     Public Sub AnalyticalToolAddedThroughTheTabIsWrittenAsTool()
-        NewRecordOnTab("frmTabAnalyticalTools")
+        UI.NewRecordOn("frmTabAnalyticalTools")
         Dim shown = UI.Answering(Sub() frmMain.f16.btnToolAdd.PerformClick(), DialogResult.Cancel,
                                  Function(w)
                                      Dim d = TryCast(w, frmTools)
@@ -60,7 +52,7 @@ Public Class LineageToolsTabTests
 
     <Fact>
     Public Sub SourceAndProcessStepAddedThroughTheTabAreWrittenToLineage()
-        NewRecordOnTab("frmTabLineage")
+        UI.NewRecordOn("frmTabLineage")
         Dim shown = UI.Answering(Sub() frmMain.f24.btnAddSource.PerformClick(), DialogResult.Cancel,
                                  Function(w)
                                      If Cite(w, "Road map of the county") Then Return True
@@ -125,7 +117,7 @@ Public Class LineageToolsTabTests
 
     <Fact>
     Public Sub ClassificationSystemAddedThroughTheTabIsWrittenAsClasssys()
-        NewRecordOnTab("frmTabTaxonomy")
+        UI.NewRecordOn("frmTabTaxonomy")
         Dim shown = UI.Answering(Sub() frmMain.f14.btnAddTaxSys.PerformClick(), DialogResult.Cancel,
                                  Function(w)
                                      If Cite(w, "A classification of roses") Then Return True

@@ -68,7 +68,7 @@ Public Class MainWindowTests
     Public Sub NewAfterOpenHoldsNoneOfTheOldValues()
         Dim f = UI.MainWindow()
         OpenFile(f, "data/sample.xml")
-        f.f22.txtLogic.Text = "Changed."
+        frmMain.f22.txtLogic.Text = "Changed."
         frmMain.isFileModified = True
         Dim asked = UI.Answering(Sub() f.tool_New.PerformClick(), DialogResult.No)
         Assert.Contains("save the changes", Assert.Single(asked))
@@ -87,7 +87,7 @@ Public Class MainWindowTests
         Dim shown = OpenFile(f, "data/notxml.xml")
         Assert.Contains("Error loading XML", Assert.Single(shown))
         Assert.Equal(Path.GetFullPath("open-sample.xml"), frmMain.strFileToSave)
-        Assert.Equal("All soundings lie inside the lake.", f.f22.txtLogic.Text)
+        Assert.Equal("All soundings lie inside the lake.", frmMain.f22.txtLogic.Text)
     End Sub
 
     <Fact>

@@ -4,18 +4,9 @@ Public Class PlanarTests
 
     ' A new record, with the Horizontal Coordinate tab shown and Planar chosen.
     Private Function PlanarTab() As frmTabHorizontalCoordinate
-        Dim f = UI.MainWindow()
-        UI.CallPrivate(f, "runFileInitialize", True)
-        f.form_Treeview.SelectedNode = f.form_Treeview.Nodes(3).Nodes(0)
+        UI.NewRecordOn("frmTabHorizontalCoordinate")
         frmMain.f41.rdoPlanar.Checked = True
         Return frmMain.f41
-    End Function
-
-    ' Runs steps on the dialog once the timer's turn is over, so the dialogs they open are
-    ' answered too.
-    Private Function Later(ByVal w As Form, ByVal steps As Action) As Boolean
-        w.BeginInvoke(steps)
-        Return True
     End Function
 
     ' Fills the second page of frmPlanar and clicks OK.
@@ -51,7 +42,7 @@ Public Class PlanarTests
             Function(w)
                 Dim pl = TryCast(w, frmPlanar)
                 If pl Is Nothing Then Return TransMercator(w)
-                Return Later(pl, Sub()
+                Return UI.Later(pl, Sub()
                                      pl.rdoMap.Checked = True
                                      pl.cboxMap.SelectedItem = "Transverse Mercator"
                                      pl.btnMap.PerformClick()
@@ -62,7 +53,7 @@ Public Class PlanarTests
             Function(w)
                 Dim pl = TryCast(w, frmPlanar)
                 If pl Is Nothing Then Return TransMercator(w)
-                Return Later(pl, Sub()
+                Return UI.Later(pl, Sub()
                                      pl.rdoGrid.Checked = True
                                      pl.cboxGrid.SelectedItem = "Universal Transverse Mercator"
                                      pl.btnGrid.PerformClick()
@@ -105,7 +96,7 @@ Public Class PlanarTests
                     pp.btnOK.PerformClick()
                 ElseIf TypeOf w Is frmPlanar Then
                     Dim pl = CType(w, frmPlanar)
-                    Return Later(pl, Sub()
+                    Return UI.Later(pl, Sub()
                                          pl.rdoMap.Checked = True
                                          pl.btnAddMap.PerformClick()
                                          mapChosen = pl.cboxMap.Text

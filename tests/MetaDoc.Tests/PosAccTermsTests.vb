@@ -1,12 +1,5 @@
 Public Class PosAccTermsTests
 
-    ' Clicks OK, answering the message box it shows, and returns the one message.
-    Private Function RefusedWith(ByVal btnOK As Button) As String
-        Dim shown = UI.Answering(Sub() btnOK.PerformClick())
-        Assert.Single(shown)
-        Return shown(0)
-    End Function
-
     <Fact>
     Public Sub PosAccNewVerticalEntryGivesValueAndExplanation()
         Dim dlg As New frmPosAcc("£", "V")
@@ -28,11 +21,11 @@ Public Class PosAccTermsTests
         Assert.Equal("GPS survey", dlg.txtExplain.Text)
         For Each bad In {"-1", "abc", ""}
             dlg.txtValue.Text = bad
-            Assert.Contains("number of metres, 0 or more", RefusedWith(dlg.btnOK))
+            Assert.Contains("number of metres, 0 or more", UI.RefusedWith(dlg.btnOK))
         Next
         dlg.txtValue.Text = "0"
         dlg.txtExplain.Text = "  "
-        Assert.Contains("explanation is required", RefusedWith(dlg.btnOK))
+        Assert.Contains("explanation is required", UI.RefusedWith(dlg.btnOK))
         Assert.False(dlg.getUpdated())
         ' Cancel returns the entry passed in.
         dlg.btnCancel.PerformClick()
@@ -65,11 +58,11 @@ Public Class PosAccTermsTests
     Public Sub TermsDescRefusesNoTypeAndCountOutOfRange()
         Dim dlg As New frmTermsDesc("£", False)
         dlg.Show()
-        Assert.Contains("object type is required", RefusedWith(dlg.btnOK))
+        Assert.Contains("object type is required", UI.RefusedWith(dlg.btnOK))
         dlg.cboxType.SelectedItem = "Node"
         For Each bad In {"1000001", "-1", "2.5", ""}
             dlg.txtCount.Text = bad
-            Assert.Contains("whole number from 0 to 1,000,000", RefusedWith(dlg.btnOK))
+            Assert.Contains("whole number from 0 to 1,000,000", UI.RefusedWith(dlg.btnOK))
         Next
         Assert.False(dlg.getUpdated())
         dlg.Dispose()

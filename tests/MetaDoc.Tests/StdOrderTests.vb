@@ -11,9 +11,7 @@ Public Class StdOrderTests
     ''' A new record with the Distributors tab shown and one distributor selected.
     ''' </summary>
     Private Function DistributorsTab() As frmTabDistributors
-        Dim f = UI.MainWindow()
-        UI.CallPrivate(f, "runFileInitialize", True)
-        f.form_Treeview.SelectedNode = f.form_Treeview.Nodes.Find("frmTabDistributors", True)(0)
+        UI.NewRecordOn("frmTabDistributors")
         Dim d As New DistributorClass
         d.Distributor.Organization = "Lake Office"
         frmTabDistributors.cDistrib.Add(d)

@@ -1,12 +1,5 @@
 Public Class ToolsTaxSysTests
 
-    ' Clicks OK, answering the message box it shows, and returns the one message.
-    Private Function RefusedWith(ByVal btnOK As Button) As String
-        Dim shown = UI.Answering(Sub() btnOK.PerformClick())
-        Assert.Single(shown)
-        Return shown(0)
-    End Function
-
     <Fact>
     Public Sub ToolsNewToolFromItsFields()
         Dim dlg As New frmTools()
@@ -35,7 +28,7 @@ Public Class ToolsTaxSysTests
         dlg.Show()
         Assert.Equal("Old tool", dlg.txtDesc.Text)
         dlg.txtDesc.Text = " "
-        Assert.Contains("tool description is required", RefusedWith(dlg.btnOK))
+        Assert.Contains("tool description is required", UI.RefusedWith(dlg.btnOK))
         ' Removing the contact and editing a field, then cancelling, keeps the tab's tool.
         dlg.txtDesc.Text = "New tool"
         dlg.btnDelContact.PerformClick()
@@ -66,7 +59,7 @@ Public Class ToolsTaxSysTests
         Dim dlg As New frmTaxSysClass(New CiteInfo, False, Nothing, "")
         dlg.Show()
         dlg.txtMods.Text = "Some changes"
-        Assert.Contains("citation is required", RefusedWith(dlg.btnOK))
+        Assert.Contains("citation is required", UI.RefusedWith(dlg.btnOK))
         Assert.False(dlg.getUpdated())
         Assert.NotNull(dlg.getCiteLWC())
         dlg.Dispose()

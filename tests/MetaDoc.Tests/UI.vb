@@ -62,6 +62,34 @@ Friend Module UI
     End Function
 
     ''' <summary>
+    ''' A new, empty record (a question to save the old one answered No), with the tab whose tree
+    ''' key is sTab shown, so that its buttons can be pressed.
+    ''' </summary>
+    Public Function NewRecordOn(ByVal sTab As String) As frmMain
+        Dim f = MainWindow()
+        Answering(Sub() f.tool_New.PerformClick(), DialogResult.No)
+        f.form_Treeview.SelectedNode = f.form_Treeview.Nodes.Find(sTab, True)(0)
+        Return f
+    End Function
+
+    ''' <summary>
+    ''' For an answer whose steps open further modal windows: runs them from the message queue
+    ''' once the answering timer's tick has returned (Mono does not tick it again inside its own
+    ''' Tick), so the timer answers those too. Returns True, the window being dealt with.
+    ''' </summary>
+    Public Function Later(ByVal w As Form, ByVal steps As Action) As Boolean
+        w.BeginInvoke(steps)
+        Return True
+    End Function
+
+    ''' <summary>Presses OK, answering the one message box it shows, and returns its text.</summary>
+    Public Function RefusedWith(ByVal btnOK As Button) As String
+        Dim shown = Answering(Sub() btnOK.PerformClick())
+        Assert.Single(shown)
+        Return shown(0)
+    End Function
+
+    ''' <summary>
     ''' Answers a file dialog as a user does: types the path into its file name box and presses
     ''' its Open or Save button.
     ''' </summary>
