@@ -43,6 +43,7 @@ Public Class frmVouchers
         Else
             txtRepository.Text = oVcon.Organization
         End If
+        validateOK()
 
     End Sub
 
@@ -83,7 +84,7 @@ Public Class frmVouchers
 
     End Sub
 
-    Private Sub cboxSpecimen_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboxSpecimen.SelectedIndexChanged
+    Private Sub cboxSpecimen_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboxSpecimen.SelectedIndexChanged, cboxSpecimen.TextChanged
 
         validateOK()
 
@@ -91,9 +92,8 @@ Public Class frmVouchers
 
     Private Sub validateOK()
 
-        ' Text typed without choosing a list item leaves SelectedIndex at -1, so OK stays
-        ' disabled.
-        If cboxSpecimen.SelectedIndex = -1 Or txtRepository.Text.Trim = "" Then
+        ' A specimen picked from the list or typed as free text both count.
+        If cboxSpecimen.Text.Trim = "" Or txtRepository.Text.Trim = "" Then
             btnOK.Enabled = False
         Else
             btnOK.Enabled = True

@@ -143,4 +143,52 @@ Public Class LineageToolsTabTests
         Assert.Equal("Genus Rosa split in two", xSys.SelectSingleNode("classmod").InnerText)
     End Sub
 
+    <Fact>
+    Public Sub VoucherWithATypedSpecimenIsAddedAndOpensForEditWithOKEnabled()
+        UI.NewRecordOn("frmTabTaxonomy")
+        Dim okStates As New List(Of Boolean)
+        Dim shown = UI.Answering(Sub() frmMain.f14.btnAddVoucher.PerformClick(), DialogResult.Cancel,
+                                 Function(w)
+                                     Dim c = TryCast(w, frmContact)
+                                     If c IsNot Nothing Then
+                                         c.rdoOrganization.Checked = True
+                                         c.txtOrganization.Text = "Seed Bank"
+                                         c.btnOK.PerformClick()
+                                         Return True
+                                     End If
+                                     Dim d = TryCast(w, frmVouchers)
+                                     If d Is Nothing Then Return False
+                                     d.cboxSpecimen.Text = "seed packets"
+                                     okStates.Add(d.btnOK.Enabled)
+                                     ' The contact dialog opens from here: press from the queue.
+                                     d.BeginInvoke(New MethodInvoker(Sub()
+                                                                         d.btnEdit.PerformClick()
+                                                                         d.cboxSpecimen.Text = ""
+                                                                         okStates.Add(d.btnOK.Enabled)
+                                                                         d.cboxSpecimen.Text = "seed packets"
+                                                                         okStates.Add(d.btnOK.Enabled)
+                                                                         If d.btnOK.Enabled Then d.btnOK.PerformClick() Else d.btnCancel.PerformClick()
+                                                                     End Sub))
+                                     Return True
+                                 End Function)
+        Assert.Empty(shown)
+        Assert.Equal({False, False, True}, okStates)
+        frmMain.f14.editXMLFile()
+        Dim xVoucher = Assert.Single(frmMain.xmlDoc.SelectNodes("/metadata/idinfo/taxonomy/taxonsys/vouchers").Cast(Of XmlNode))
+        Assert.Equal("seed packets", xVoucher.SelectSingleNode("specimen").InnerText)
+        Assert.Equal("Seed Bank", xVoucher.SelectSingleNode("reposit/cntinfo/cntorgp/cntorg").InnerText)
+
+        Dim okOnEdit As Boolean = False
+        frmMain.f14.lboxVouchers.SelectedIndex = 0
+        UI.Answering(Sub() frmMain.f14.btnEditVoucher.PerformClick(), DialogResult.Cancel,
+                     Function(w)
+                         Dim d = TryCast(w, frmVouchers)
+                         If d Is Nothing Then Return False
+                         okOnEdit = d.btnOK.Enabled
+                         d.btnCancel.PerformClick()
+                         Return True
+                     End Function)
+        Assert.True(okOnEdit)
+    End Sub
+
 End Class
