@@ -40,8 +40,9 @@ Public Class EditXML
         xNode2 = frmMain.xmlDoc.SelectSingleNode(node2add + node2addafter) 'node after which to add the node
         xElem = frmMain.xmlDoc.CreateElement(nodeName) 'node to be added
         ' InnerXml parses the value as markup, so it may hold child elements such as
-        ' createCiteInfo output. Malformed text throws XmlException.
-        xElem.InnerXml = nodevalue 'value of node to be added
+        ' createCiteInfo output. A bare & that starts no entity reference is typed text, and is
+        ' escaped first; other malformed text throws XmlException.
+        xElem.InnerXml = System.Text.RegularExpressions.Regex.Replace(nodevalue, "&(?!#?\w+;)", "&amp;") 'value of node to be added
 
         'add new node
         xnode.InsertAfter(xElem, xNode2) 'insert (add) new node name and nodevalue inside node

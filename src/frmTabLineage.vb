@@ -46,11 +46,10 @@ Public Class frmTabLineage
                 Dim keywords() As String = tmpMeth.MethodID(idx - 1).Split(CStr(sPdelim))
                 tmpstring = tmpstring & "<methodid><methkt>" & keywords(0) & "</methkt>"
 
-                ' The String overload of Split is not used here, so with Option Strict Off vbCrLf
-                ' is narrowed to its first character and lines split on the carriage return only;
-                ' the Trim below strips the leftover line feed. Example: "a" & vbCrLf & "b" gives
-                ' "a" and vbLf & "b", written as "a" and "b".
-                Dim ary() As String = keywords(1).Split(vbCrLf)
+                ' Lines split on the line feed, which ends a typed line with either line end; the
+                ' Trim below strips a leftover carriage return. Example: "a" & vbCrLf & "b" gives
+                ' "a" & vbCr and "b", written as "a" and "b".
+                Dim ary() As String = keywords(1).Split(vbLf)
                 Dim i2 As Integer
                 For i2 = 1 To ary.Length
                     tmpstring = tmpstring & "<methkey>" & ary(i2 - 1).Trim & "</methkey>"

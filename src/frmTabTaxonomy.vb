@@ -354,7 +354,7 @@ Public Class frmTabTaxonomy
             Dim docFragment As XmlDocumentFragment = xmlTaxonClass.CreateDocumentFragment
             '------------if have any common names they are now all stored in a delimited string
             If curTaxa.CommonName <> "" Then
-                sComNames = Split(curTaxa.CommonName, sKdelim)
+                sComNames = Split(curTaxa.CommonName, vbLf)
                 lev2 = sComNames.GetUpperBound(0)
                 For int2 = 0 To lev2
                     strString = sComNames(int2).Trim()
@@ -417,7 +417,7 @@ Public Class frmTabTaxonomy
         ' Blank pieces, including the one after a trailing sKdelim, are skipped, so no empty
         ' common element is written.
         If oCurTaxa.CommonName <> "" Then
-            oCommNames = Split(oCurTaxa.CommonName, sKdelim)
+            oCommNames = Split(oCurTaxa.CommonName, vbLf)
             int2 = oCommNames.GetUpperBound(0)
             For int1 = 0 To int2
                 strC = oCommNames(int1).Trim()
@@ -1357,10 +1357,10 @@ Public Class frmTabTaxonomy
             Dim sTaxKey As String()
             Dim b As Integer
             sValue = sValue & "<taxonkt>" & sTax(0) & "</taxonkt>"
-            ' CChar keeps only the first character of sKdelim, the carriage return. Each later
-            ' piece therefore starts with a line feed, which Trim below removes. "a" CR LF "b"
-            ' splits into "a" and LF "b" and is written as a and b.
-            sTaxKey = sTax(1).Trim.Split(CChar(sKdelim))
+            ' The keywords split on the line feed, which ends a typed line with either line end;
+            ' Trim below removes a leftover carriage return. "a" CR LF "b" splits into "a" CR and
+            ' "b" and is written as a and b.
+            sTaxKey = sTax(1).Trim.Split(CChar(vbLf))
             For b = 0 To sTaxKey.GetUpperBound(0)
                 sValue = sValue & "<taxonkey>" & sTaxKey(b).Trim & "</taxonkey>"
             Next

@@ -82,9 +82,9 @@ Public Class frmTabVerticalCoordinate
 
         Dim s As String = txtAltRes.Text
         Dim lines() As String
-        ' Split receives only the first character of sKdelim (CR), so every piece after the first
-        ' still starts with LF; the Trim below strips it.
-        lines = s.Split(sKdelim)
+        ' Typed lines split on the line feed, which ends them with either line end; the Trim below
+        ' strips a leftover CR.
+        lines = s.Split(CChar(vbLf))
         For ii As Integer = lines.GetUpperBound(0) To 0 Step -1
             editnode.Add("/metadata/spref/vertdef/altsys", "/altdatum", "altres", lines(ii).Trim())
         Next
@@ -98,8 +98,8 @@ Public Class frmTabVerticalCoordinate
 
         Dim ss As String = txtDepthRes.Text
         Dim lines2() As String
-        ' Same CR-only split and single empty entry as the altitude list.
-        lines2 = ss.Split(sKdelim)
+        ' Same line-feed split and single empty entry as the altitude list.
+        lines2 = ss.Split(CChar(vbLf))
         For jj As Integer = lines2.GetUpperBound(0) To 0 Step -1
             editnode.Add("/metadata/spref/vertdef/depthsys", "/depthdn", "depthres", lines2(jj).Trim())
         Next

@@ -61,7 +61,7 @@ Public Class EntityTests
             Sub(w)
                 Dim d = CType(w, frmDomainValue)
                 d.txtEnumValue.Text = "P"
-                d.txtEnumDef.Text = "Paved"
+                d.txtEnumDef.Text = "Paved & sealed"
                 d.txtEnumSource.Text = "Survey"
                 d.btnOK.PerformClick()
             End Sub))
@@ -81,7 +81,8 @@ Public Class EntityTests
 
         Assert.Equal("Roads", Saved("enttyp/enttypl"))
         Assert.Equal("Surface", Saved("attr/attrlabl"))
-        Assert.Equal("Paved", Saved("attr/attrdomv/edom/edomvd"))
+        ' The tab escapes its text, and the escaped "&" is written once.
+        Assert.Equal("Paved & sealed", Saved("attr/attrdomv/edom/edomvd"))
         Assert.Equal("Lanes", Saved("attr/attrdomv/edom/attr/attrlabl"))
         Assert.Equal("10", Saved("attr/attrdomv/rdom/rdommax"))
         Assert.Equal("0.5", Saved("attr/attrdomv/rdom/attrmres"))
