@@ -21,6 +21,13 @@ Public Class frmTabCloudCover
         editnode.Edit("/metadata/dataqual/cloud", cloudValue)
     End Sub
 
+    ''' <summary>
+    ''' The percentage box is shown only while "% cover" is chosen, by the user or by Open.
+    ''' </summary>
+    Private Sub rdoCloud_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rdoCloud.CheckedChanged, MyBase.Load
+        pnlCloud.Visible = rdoCloud.Checked
+    End Sub
+
     Private Sub button_example_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles button_example.Click
         Dim form_ As New dialog_help("CloudCover")
         form_.ShowDialog()

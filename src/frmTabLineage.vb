@@ -38,7 +38,8 @@ Public Class frmTabLineage
             tmpstring = "<methtype>" & tmpMeth.MethodType & "</methtype>"
 
             Dim idx As Integer
-            For idx = tmpMeth.MethodID.Count To 1 Step -1
+            ' A method's identifiers and citations are appended to its string in list order.
+            For idx = 1 To tmpMeth.MethodID.Count
 
                 ' Each MethodID entry must hold sPdelim: text before it becomes methkt, text after
                 ' it the keyword lines. Without the delimiter keywords(1) does not exist and the
@@ -47,9 +48,10 @@ Public Class frmTabLineage
                 tmpstring = tmpstring & "<methodid><methkt>" & keywords(0) & "</methkt>"
 
                 ' Lines split on the line feed, which ends a typed line with either line end; the
-                ' Trim below strips a leftover carriage return. Example: "a" & vbCrLf & "b" gives
-                ' "a" & vbCr and "b", written as "a" and "b".
-                Dim ary() As String = keywords(1).Split(vbLf)
+                ' Trims strip a leftover carriage return and the line end that openDQ puts after
+                ' the last keyword. Example: "a" & vbCrLf & "b" gives "a" & vbCr and "b", written
+                ' as "a" and "b".
+                Dim ary() As String = keywords(1).Trim.Split(vbLf)
                 Dim i2 As Integer
                 For i2 = 1 To ary.Length
                     tmpstring = tmpstring & "<methkey>" & ary(i2 - 1).Trim & "</methkey>"
@@ -61,7 +63,7 @@ Public Class frmTabLineage
             tmpstring = tmpstring & "<methdesc>" & tmpMeth.MethodDesc & "</methdesc>"
 
             Dim j As Integer
-            For j = tmpMeth.CiteCount To 1 Step -1
+            For j = 1 To tmpMeth.CiteCount
                 tmpstring = tmpstring & "<methcite>"
                 tmpstring = tmpstring & EditNode.createCiteInfo(tmpMeth.FetchCite(j), tmpMeth.FetchLWC_b(j), tmpMeth.FetchLWC(j))
                 tmpstring = tmpstring + "</methcite>"

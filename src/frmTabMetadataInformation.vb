@@ -20,8 +20,12 @@ Public Class frmTabMetadataInformation
 
     Public Sub editXMLFile()
         editNode.Edit("/metadata/metainfo/metd", dateConverter.Convert2String(dtPick1.Value))
-        editNode.Edit("/metadata/metainfo/metrd", dateConverter.Convert2String(dtPick2.Value))
-        editNode.Edit("/metadata/metainfo/metfrd", dateConverter.Convert2String(dtPick3.Value))
+        ' A review date is written only while its box is ticked; openMR leaves the box unticked
+        ' when the element is absent. Both go back in after metd, metrd before metfrd.
+        editNode.Remove("/metadata/metainfo", "metrd")
+        editNode.Remove("/metadata/metainfo", "metfrd")
+        If chkFRevDate.Checked Then editNode.Add("/metadata/metainfo", "/metd", "metfrd", dateConverter.Convert2String(dtPick3.Value))
+        If chkRevDate.Checked Then editNode.Add("/metadata/metainfo", "/metd", "metrd", dateConverter.Convert2String(dtPick2.Value))
         editNode.Edit("/metadata/metainfo/metstdn", CStr(cboxStdName.SelectedItem))
         editNode.Edit("/metadata/metainfo/metstdv", CStr(cboxStdVer.SelectedItem))
 
@@ -72,9 +76,10 @@ Public Class frmTabMetadataInformation
         End If
     End Sub
 
-    Private Sub frmTabMetadataInformation_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Public Sub New()
+        InitializeComponent()
         ' Replaces the fixed designer dates with today, so all three pickers start on the same
-        ' date.
+        ' date. This runs when the tab is made, before Open can fill the pickers.
         dtPick1.Value = Date.Now
         dtPick2.Value = Date.Now
         dtPick3.Value = Date.Now
