@@ -55,7 +55,7 @@ Public Class frmASCII
         sDFields = oDigiForm.DataFields()
         If oDigiForm.ASCIIstruct Then
             txtDelim.Text = oDigiForm.RecordDelim
-            numHeader.Value = oDigiForm.NumHeaders()
+            numHeader.Value = CDec(Val(oDigiForm.NumHeaders()))
             txtHeader.Text = oDigiForm.Header
 
             rdoColumn.Checked = True 'default

@@ -991,15 +991,15 @@ nextTaxa:
         f25.rdoNoCloud.Checked = True
         ' Cloud Cover 0-1
         xmlList = xmlOpenDQ.SelectNodes("/dataqual/cloud") 'Cloud Cover
-        ' rdoNoCloud was checked just above, so an absent element, a non-integer or an
-        ' out-of-range value all leave Not reported selected.
+        ' rdoNoCloud was checked just above, so an absent or empty element (as Not reported is
+        ' written), a non-integer or an out-of-range value all leave Not reported selected.
         If xmlList.Count > 0 Then
             sDescript = xmlList(0).InnerText.Trim
             ' Only the exact text "Unknown" selects rdoCloudUnk; any other text goes to the
             ' integer parse.
             If sDescript = "Unknown" Then
                 f25.rdoCloudUnk.Checked = True
-            Else
+            ElseIf sDescript <> "" Then
                 Try
                     ' Set before the conversion and cleared in the catch, so it is True only after
                     ' a successful parse.

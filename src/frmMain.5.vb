@@ -366,7 +366,8 @@ L1:
 
         'Source scale
         xmlList = xmlOpenDQsrc.SelectNodes("/srcinfo/srcscale")
-        If xmlList.Count > 0 Then
+        ' An empty srcscale is a source with no scale given, and leaves ScaleDenom empty.
+        If xmlList.Count > 0 AndAlso xmlList(0).InnerText.Trim <> "" Then
             s1 = xmlList(0).InnerText.Trim
             Try
                 j = Convert.ToInt32(s1)

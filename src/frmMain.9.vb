@@ -737,10 +737,10 @@ Partial Public Class frmMain
             If sDum = "Unpublished Material" Then
                 sDum = "Unpublished material"
             End If
-            ' "Unknown" and "Unpublished material" are stored as they are. Any other value must
-            ' pass evalDate or it becomes "Unknown".
+            ' "Unknown", "Unpublished material" and an empty date (none given) are stored as they
+            ' are. Any other value must pass evalDate or it becomes "Unknown".
             Select Case sDum
-                Case "Unknown"
+                Case "Unknown", ""
                 Case "Unpublished material"
                 Case Else
                     evalDate(sDum, bCheck)
@@ -839,12 +839,12 @@ Partial Public Class frmMain
         oListXX = xmlCiteNode.SelectNodes("/citeinfo/onlink")
         iNumNum = oListXX.Count - 1
         For y = 0 To iNumNum
-            ' Each link is followed by CrLf, so the result ends with a line break. Links are not
-            ' passed through fixStringCrLf.
+            ' Each link is followed by CrLf; fixStringCrLf then drops the empty lines, so no line
+            ' break is left after the last link to be written back and grow at each save.
             sDum &= oListXX(y).InnerText & vbCrLf
         Next
 
-        oCite.URLink = sDum
+        oCite.URLink = fixStringCrLf(sDum)
 
 
         ' bCheck is True whenever the method completes, whatever evalDate returned for the
@@ -1022,8 +1022,8 @@ Partial Public Class frmMain
     ''' <summary>
     ''' Checks a time of day against the record's time convention (intTimeStyle): hh, hhmm,
     ''' hhmmss or hhmmssss, followed by +hhmm or -hhmm for local time with time differential
-    ''' factor, or by Z for universal time. "Unknown" passes; any other time that does not fit is
-    ''' reported and becomes "Unknown".
+    ''' factor, or by Z for universal time. "Unknown" and an empty time (none given) pass; any
+    ''' other time that does not fit is reported and becomes "Unknown".
     ''' </summary>
     Private Sub chkTime(ByRef sTime As String)
         Dim sPattern As String = "^\d\d(\d\d(\d\d(\d\d)?)?)?"
@@ -1036,7 +1036,7 @@ Partial Public Class frmMain
                 sPattern &= "$"
         End Select
         sTime = sTime.Trim
-        If sTime = "Unknown" Or System.Text.RegularExpressions.Regex.IsMatch(sTime, sPattern) Then Exit Sub
+        If sTime = "" Or sTime = "Unknown" Or System.Text.RegularExpressions.Regex.IsMatch(sTime, sPattern) Then Exit Sub
         MessageBox.Show(sTime & "  is not a time of day in the form of the time convention." & vbCrLf & _
             "Time set to Unknown.", "Time error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         sTime = "Unknown"

@@ -288,7 +288,8 @@ Public Class frmTabDistributors
 
     Private Function asciiXML(ByVal g As DigitalOrderClass) As String
         Dim s As String = elem("recdel", g.RecordDelim)
-        If g.NumHeaders <> "" Then s &= elem("numheadl", g.NumHeaders)
+        ' The dialog's 0 header lines is none given, and openASCIIform would refuse it.
+        If g.NumHeaders <> "" And g.NumHeaders <> "0" Then s &= elem("numheadl", g.NumHeaders)
         s &= elem("deschead", g.Header) & elem("orienta", g.Orientation) & elem("casesens", g.CaseSensitive)
         s &= elem("authent", g.Authentic) & elem("quotech", g.QuoteChar)
         ' Each row is name £ missing value £ "width" or "delim" £ value; rows read from a file

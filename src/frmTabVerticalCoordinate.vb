@@ -82,11 +82,12 @@ Public Class frmTabVerticalCoordinate
 
         Dim s As String = txtAltRes.Text
         Dim lines() As String
-        ' Typed lines split on the line feed, which ends them with either line end; the Trim below
-        ' strips a leftover CR.
+        ' Lines split on the line feed, which ends them with either line end; the Trim below
+        ' strips a leftover CR. Empty pieces, such as the one after the line end that openSRaltitude
+        ' puts after each value, are not written.
         lines = s.Split(CChar(vbLf))
         For ii As Integer = lines.GetUpperBound(0) To 0 Step -1
-            editnode.Add("/metadata/spref/vertdef/altsys", "/altdatum", "altres", lines(ii).Trim())
+            If lines(ii).Trim() <> "" Then editnode.Add("/metadata/spref/vertdef/altsys", "/altdatum", "altres", lines(ii).Trim())
         Next
 
         ' Lets put the Depth System Definition in the XML file in the correct position
@@ -98,10 +99,10 @@ Public Class frmTabVerticalCoordinate
 
         Dim ss As String = txtDepthRes.Text
         Dim lines2() As String
-        ' Same line-feed split and single empty entry as the altitude list.
+        ' Same line-feed split, with no empty entry, as the altitude list.
         lines2 = ss.Split(CChar(vbLf))
         For jj As Integer = lines2.GetUpperBound(0) To 0 Step -1
-            editnode.Add("/metadata/spref/vertdef/depthsys", "/depthdn", "depthres", lines2(jj).Trim())
+            If lines2(jj).Trim() <> "" Then editnode.Add("/metadata/spref/vertdef/depthsys", "/depthdn", "depthres", lines2(jj).Trim())
         Next
     End Sub
 

@@ -21,7 +21,7 @@ Public Class TypedTextTests
         Assert.Contains("<attracce>Checked by Smith &amp; Jones</attracce>", File.ReadAllText("ampersand.xml"))
 
         ' Open writes the record in full from the tabs, the "&" among it.
-        MainWindowTests.OpenFile(f, "ampersand.xml")
+        Assert.Empty(MainWindowTests.OpenFile(f, "ampersand.xml"))
         Assert.Equal({"95% & more:  Checked by Smith & Jones"}, frmMain.f21.lboxAttribAcc.Items.Cast(Of String).ToArray())
         Dim xSaved = MainWindowTests.SaveAs(f, "ampersand2.xml")
         Assert.Equal("95% & more", xSaved.SelectSingleNode("//qattracc/attraccv").InnerText)
