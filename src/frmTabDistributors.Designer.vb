@@ -41,8 +41,18 @@ Partial Class frmTabDistributors
         Me.btnAddStdOrder = New System.Windows.Forms.Button
         Me.btnEditStdOrder = New System.Windows.Forms.Button
         Me.btnDelStdOrder = New System.Windows.Forms.Button
+        Me.Label7 = New System.Windows.Forms.Label
+        Me.pnlTimeKind = New System.Windows.Forms.Panel
+        Me.rdoTSingle = New System.Windows.Forms.RadioButton
+        Me.rdoTRange = New System.Windows.Forms.RadioButton
+        Me.rdoTMult = New System.Windows.Forms.RadioButton
+        Me.lboxTime = New System.Windows.Forms.ListBox
+        Me.btnAddTime = New System.Windows.Forms.Button
+        Me.btnEditTime = New System.Windows.Forms.Button
+        Me.btnDelTime = New System.Windows.Forms.Button
         Me.button_example = New System.Windows.Forms.Button
         Me.pnlDistrib.SuspendLayout()
+        Me.pnlTimeKind.SuspendLayout()
         Me.SuspendLayout()
         '
         'Label1
@@ -108,10 +118,16 @@ Partial Class frmTabDistributors
         Me.pnlDistrib.Controls.Add(Me.btnAddStdOrder)
         Me.pnlDistrib.Controls.Add(Me.btnEditStdOrder)
         Me.pnlDistrib.Controls.Add(Me.btnDelStdOrder)
+        Me.pnlDistrib.Controls.Add(Me.Label7)
+        Me.pnlDistrib.Controls.Add(Me.pnlTimeKind)
+        Me.pnlDistrib.Controls.Add(Me.lboxTime)
+        Me.pnlDistrib.Controls.Add(Me.btnAddTime)
+        Me.pnlDistrib.Controls.Add(Me.btnEditTime)
+        Me.pnlDistrib.Controls.Add(Me.btnDelTime)
         Me.pnlDistrib.Enabled = False
         Me.pnlDistrib.Location = New System.Drawing.Point(0, 160)
         Me.pnlDistrib.Name = "pnlDistrib"
-        Me.pnlDistrib.Size = New System.Drawing.Size(666, 380)
+        Me.pnlDistrib.Size = New System.Drawing.Size(666, 500)
         Me.pnlDistrib.TabIndex = 5
         '
         'Label2
@@ -230,6 +246,85 @@ Partial Class frmTabDistributors
         Me.btnDelStdOrder.TabIndex = 12
         Me.btnDelStdOrder.Text = "Delete"
         '
+        'Label7
+        '
+        Me.Label7.Location = New System.Drawing.Point(9, 377)
+        Me.Label7.Name = "Label7"
+        Me.Label7.Size = New System.Drawing.Size(250, 18)
+        Me.Label7.TabIndex = 13
+        Me.Label7.Text = "Available Time Period (optional)"
+        '
+        'pnlTimeKind
+        '
+        Me.pnlTimeKind.Controls.Add(Me.rdoTSingle)
+        Me.pnlTimeKind.Controls.Add(Me.rdoTRange)
+        Me.pnlTimeKind.Controls.Add(Me.rdoTMult)
+        Me.pnlTimeKind.Location = New System.Drawing.Point(12, 395)
+        Me.pnlTimeKind.Name = "pnlTimeKind"
+        Me.pnlTimeKind.Size = New System.Drawing.Size(450, 24)
+        Me.pnlTimeKind.TabIndex = 14
+        '
+        'rdoTSingle
+        '
+        Me.rdoTSingle.Location = New System.Drawing.Point(3, 3)
+        Me.rdoTSingle.Name = "rdoTSingle"
+        Me.rdoTSingle.Size = New System.Drawing.Size(90, 18)
+        Me.rdoTSingle.TabIndex = 0
+        Me.rdoTSingle.Text = "Single Date"
+        '
+        'rdoTRange
+        '
+        Me.rdoTRange.Location = New System.Drawing.Point(100, 3)
+        Me.rdoTRange.Name = "rdoTRange"
+        Me.rdoTRange.Size = New System.Drawing.Size(110, 18)
+        Me.rdoTRange.TabIndex = 1
+        Me.rdoTRange.Text = "Range of Dates"
+        '
+        'rdoTMult
+        '
+        Me.rdoTMult.Location = New System.Drawing.Point(217, 3)
+        Me.rdoTMult.Name = "rdoTMult"
+        Me.rdoTMult.Size = New System.Drawing.Size(110, 18)
+        Me.rdoTMult.TabIndex = 2
+        Me.rdoTMult.Text = "Multiple Dates"
+        '
+        'lboxTime
+        '
+        Me.lboxTime.Location = New System.Drawing.Point(12, 421)
+        Me.lboxTime.Name = "lboxTime"
+        Me.lboxTime.Size = New System.Drawing.Size(450, 43)
+        Me.lboxTime.TabIndex = 15
+        '
+        'btnAddTime
+        '
+        Me.btnAddTime.Image = My.Resources.Resources.file_new_16x16
+        Me.btnAddTime.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btnAddTime.Location = New System.Drawing.Point(225, 470)
+        Me.btnAddTime.Name = "btnAddTime"
+        Me.btnAddTime.Size = New System.Drawing.Size(75, 23)
+        Me.btnAddTime.TabIndex = 16
+        Me.btnAddTime.Text = "Add"
+        '
+        'btnEditTime
+        '
+        Me.btnEditTime.Image = My.Resources.Resources.file_edit_16x16
+        Me.btnEditTime.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btnEditTime.Location = New System.Drawing.Point(306, 470)
+        Me.btnEditTime.Name = "btnEditTime"
+        Me.btnEditTime.Size = New System.Drawing.Size(75, 23)
+        Me.btnEditTime.TabIndex = 17
+        Me.btnEditTime.Text = "Edit"
+        '
+        'btnDelTime
+        '
+        Me.btnDelTime.Image = My.Resources.Resources.file_del_16x16
+        Me.btnDelTime.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btnDelTime.Location = New System.Drawing.Point(387, 470)
+        Me.btnDelTime.Name = "btnDelTime"
+        Me.btnDelTime.Size = New System.Drawing.Size(75, 23)
+        Me.btnDelTime.TabIndex = 18
+        Me.btnDelTime.Text = "Delete"
+        '
         'button_example
         '
         Me.button_example.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
@@ -249,7 +344,7 @@ Partial Class frmTabDistributors
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.AutoScroll = True
-        Me.ClientSize = New System.Drawing.Size(666, 547)
+        Me.ClientSize = New System.Drawing.Size(666, 667)
         Me.ControlBox = False
         Me.Controls.Add(Me.button_example)
         Me.Controls.Add(Me.pnlDistrib)
@@ -262,6 +357,7 @@ Partial Class frmTabDistributors
         Me.Text = "Distributors"
         Me.pnlDistrib.ResumeLayout(False)
         Me.pnlDistrib.PerformLayout()
+        Me.pnlTimeKind.ResumeLayout(False)
         Me.ResumeLayout(False)
 
     End Sub
@@ -284,5 +380,14 @@ Partial Class frmTabDistributors
     Friend WithEvents btnAddStdOrder As System.Windows.Forms.Button
     Friend WithEvents btnEditStdOrder As System.Windows.Forms.Button
     Friend WithEvents btnDelStdOrder As System.Windows.Forms.Button
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents pnlTimeKind As System.Windows.Forms.Panel
+    Friend WithEvents rdoTSingle As System.Windows.Forms.RadioButton
+    Friend WithEvents rdoTRange As System.Windows.Forms.RadioButton
+    Friend WithEvents rdoTMult As System.Windows.Forms.RadioButton
+    Friend WithEvents lboxTime As System.Windows.Forms.ListBox
+    Friend WithEvents btnAddTime As System.Windows.Forms.Button
+    Friend WithEvents btnEditTime As System.Windows.Forms.Button
+    Friend WithEvents btnDelTime As System.Windows.Forms.Button
     Friend WithEvents button_example As System.Windows.Forms.Button
 End Class

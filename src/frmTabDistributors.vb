@@ -52,6 +52,18 @@ Public Class frmTabDistributors
         txtLiability.Text = d.Liability
         txtCustom.Text = d.CustomOrder
         txtTechReq.Text = d.TechReq
+        ' Flags as createTimeInfo takes them; none is checked for (False, False).
+        rdoTSingle.Checked = False
+        rdoTRange.Checked = False
+        rdoTMult.Checked = False
+        If d.boolSingle And d.boolRange Then
+            rdoTMult.Checked = True
+        ElseIf d.boolSingle Then
+            rdoTSingle.Checked = True
+        ElseIf d.boolRange Then
+            rdoTRange.Checked = True
+        End If
+        frmTimePeriod.showTime(lboxTime, d.TimeAvail, d.boolSingle, d.boolRange)
         bShowing = False
         showStdOrders(d)
     End Sub
@@ -202,6 +214,49 @@ Public Class frmTabDistributors
         ' Only the reference goes; the entry stays in cStdOrderProc, so other positions hold.
         d.StdOrderColl.Remove(idx + 1)
         showStdOrders(d)
+        editXMLFile()
+    End Sub
+#End Region
+
+#Region "Available time period"
+    ' The distributor's flags are createTimeInfo's: single (True, False), range (False, True),
+    ' multiple (True, True), none (False, False). availabl holds calendar dates only.
+
+    ''' <summary>
+    ''' A new period kind starts an empty period. The flags come from the button being checked,
+    ''' whatever the order in which its siblings are unchecked.
+    ''' </summary>
+    Private Sub rdoTime_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rdoTSingle.CheckedChanged, rdoTRange.CheckedChanged, rdoTMult.CheckedChanged
+        Dim d As DistributorClass = selDistrib()
+        If bShowing OrElse d Is Nothing OrElse Not CType(sender, RadioButton).Checked Then Exit Sub
+        d.boolSingle = sender IsNot rdoTRange
+        d.boolRange = sender IsNot rdoTSingle
+        d.TimeAvail = New Collection
+        lboxTime.Items.Clear()
+    End Sub
+
+    Private Sub btnAddTime_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddTime.Click
+        Dim d As DistributorClass = selDistrib()
+        If d Is Nothing Then Exit Sub
+        If Not (d.boolSingle Or d.boolRange) Then
+            MessageBox.Show("Choose Single Date, Range of Dates or Multiple Dates first!", "Time period error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End If
+        frmTimePeriod.addTime(lboxTime, d.TimeAvail, True, d.boolSingle, d.boolRange)
+        editXMLFile()
+    End Sub
+
+    Private Sub btnEditTime_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEditTime.Click
+        Dim d As DistributorClass = selDistrib()
+        If d Is Nothing Then Exit Sub
+        frmTimePeriod.editTime(lboxTime, d.TimeAvail, d.boolSingle, d.boolRange)
+        editXMLFile()
+    End Sub
+
+    Private Sub btnDelTime_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDelTime.Click
+        Dim d As DistributorClass = selDistrib()
+        If d Is Nothing Then Exit Sub
+        frmTimePeriod.deleteTime(lboxTime, d.TimeAvail, d.boolSingle, d.boolRange)
         editXMLFile()
     End Sub
 #End Region

@@ -3,24 +3,11 @@ Imports System.Xml
 ''' <summary>The Basic Information tab: its time period and citation, through the main window.</summary>
 Public Class BasicInfoTests
 
-    ''' <summary>Answers each date dialog with the next of the given dates.</summary>
-    Private Shared Function Dates(ParamArray sDates() As String) As Func(Of Form, Boolean)
-        Dim i As Integer = 0
-        Return Function(w)
-                   Dim dlg = TryCast(w, frmTimePeriod)
-                   If dlg Is Nothing Then Return False
-                   dlg.txtDate.Text = sDates(i)
-                   i += 1
-                   dlg.btnOK.PerformClick()
-                   Return True
-               End Function
-    End Function
-
     <Fact>
     Public Sub APeriodEnteredOnTheTabIsSavedAndReadBack()
         Dim f = UI.NewRecordOn("frmTabBasicInfo")
         frmMain.f11.rdoTRange.Checked = True
-        UI.Answering(Sub() frmMain.f11.btnAddTime.PerformClick(), DialogResult.Cancel, Dates("20030501", "20030930"))
+        UI.Answering(Sub() frmMain.f11.btnAddTime.PerformClick(), DialogResult.Cancel, UI.Dates("20030501", "20030930"))
         frmMain.f11.txtAbstract.Text = "Soundings."
         Dim xSaved = MainWindowTests.SaveAs(f, "period.xml")
         Assert.Equal("20030930", xSaved.SelectSingleNode("/metadata/idinfo/timeperd/timeinfo/rngdates/enddate").InnerText)
@@ -49,7 +36,7 @@ Public Class BasicInfoTests
         Assert.Contains("Need a Calendar Date", Assert.Single(shown))
         Assert.Equal(0, frmTabBasicInfo.IDtimeper.Count)
 
-        UI.Answering(Sub() frmMain.f11.btnAddTime.PerformClick(), DialogResult.Cancel, Dates("2004"))
+        UI.Answering(Sub() frmMain.f11.btnAddTime.PerformClick(), DialogResult.Cancel, UI.Dates("2004"))
         shown = UI.Answering(Sub() frmMain.f11.btnAddTime.PerformClick())
         Assert.Contains("already has its date", Assert.Single(shown))
         ' Unknown is written as a calendar date "Unknown", which Open reads back as unknown.

@@ -123,6 +123,33 @@ Public Class StdOrderTests
     End Sub
 
     <Fact>
+    Public Sub TheAvailableTimePeriodIsEnteredReopenedEditedAndDeleted()
+        ' A range given to a new distributor is saved, and shown again once reopened.
+        Dim tab = DistributorsTab()
+        tab.rdoTRange.Checked = True
+        UI.Answering(Sub() tab.btnAddTime.PerformClick(), DialogResult.Cancel, UI.Dates("20030501", "20030930"))
+        Dim f = UI.MainWindow()
+        Dim rng = MainWindowTests.SaveAs(f, "distrib-period.xml").SelectSingleNode("/metadata/distinfo/availabl/timeinfo/rngdates")
+        Assert.Equal("20030501|20030930", rng("begdate").InnerText & "|" & rng("enddate").InnerText)
+        MainWindowTests.OpenFile(f, "distrib-period.xml")
+        f.form_Treeview.SelectedNode = f.form_Treeview.Nodes.Find("frmTabDistributors", True)(0)
+        tab.lboxDistrib.SelectedIndex = 0
+        Assert.True(tab.rdoTRange.Checked)
+        Assert.Equal({"begin: 20030501  end: 20030930"}, tab.lboxTime.Items.Cast(Of String).ToArray())
+
+        ' An opened single date is edited, then deleted: no availabl is written.
+        MainWindowTests.OpenFile(f, "data/entdist.xml")
+        tab.lboxDistrib.SelectedIndex = 1
+        Assert.True(tab.rdoTSingle.Checked)
+        UI.Answering(Sub() tab.btnEditTime.PerformClick(), DialogResult.Cancel, UI.Dates("20040201"))
+        Assert.Equal({"20040201  "}, tab.lboxTime.Items.Cast(Of String).ToArray())
+        Assert.Equal("20040201", frmMain.xmlDoc.SelectSingleNode("//availabl/timeinfo/sngdate/caldate").InnerText)
+        tab.lboxTime.SelectedIndex = 0
+        tab.btnDelTime.PerformClick()
+        Assert.Null(MainWindowTests.SaveAs(f, "distrib-nodate.xml").SelectSingleNode("//availabl"))
+    End Sub
+
+    <Fact>
     Public Sub DataFieldRefusesAWidthOfZero()
         Dim dlg As New frmDataField("£££")
         dlg.Show()

@@ -111,6 +111,19 @@ Friend Module UI
         Return result
     End Function
 
+    ''' <summary>Answers each date dialog with the next of the given dates.</summary>
+    Public Function Dates(ParamArray sDates() As String) As Func(Of Form, Boolean)
+        Dim i As Integer = 0
+        Return Function(w)
+                   Dim dlg = TryCast(w, frmTimePeriod)
+                   If dlg Is Nothing Then Return False
+                   dlg.txtDate.Text = sDates(i)
+                   i += 1
+                   dlg.btnOK.PerformClick()
+                   Return True
+               End Function
+    End Function
+
     ''' <summary>Calls a Private routine of obj by name.</summary>
     Public Function CallPrivate(ByVal obj As Object, ByVal name As String, ByVal ParamArray args() As Object) As Object
         Dim t As Type = If(TypeOf obj Is Type, CType(obj, Type), obj.GetType())
