@@ -5,7 +5,7 @@ Public Class EntityTests
     Private Shared Function Tab() As frmTabDetailedDescription
         Dim f = UI.MainWindow()
         UI.CallPrivate(f, "initEA")
-        f.form_Treeview.SelectedNode = f.form_Treeview.Nodes.Find("frmTabDetailedDescription", True)(0)
+        UI.ShowTab(f, "frmTabDetailedDescription")
         Return frmMain.f51
     End Function
 

@@ -132,7 +132,7 @@ Public Class StdOrderTests
         Dim rng = MainWindowTests.SaveAs(f, "distrib-period.xml").SelectSingleNode("/metadata/distinfo/availabl/timeinfo/rngdates")
         Assert.Equal("20030501|20030930", rng("begdate").InnerText & "|" & rng("enddate").InnerText)
         MainWindowTests.OpenFile(f, "distrib-period.xml")
-        f.form_Treeview.SelectedNode = f.form_Treeview.Nodes.Find("frmTabDistributors", True)(0)
+        UI.ShowTab(f, "frmTabDistributors")
         tab.lboxDistrib.SelectedIndex = 0
         Assert.True(tab.rdoTRange.Checked)
         Assert.Equal({"begin: 20030501  end: 20030930"}, tab.lboxTime.Items.Cast(Of String).ToArray())

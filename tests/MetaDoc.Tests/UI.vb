@@ -68,9 +68,14 @@ Friend Module UI
     Public Function NewRecordOn(ByVal sTab As String) As frmMain
         Dim f = MainWindow()
         Answering(Sub() f.tool_New.PerformClick(), DialogResult.No)
-        f.form_Treeview.SelectedNode = f.form_Treeview.Nodes.Find(sTab, True)(0)
+        ShowTab(f, sTab)
         Return f
     End Function
+
+    ''' <summary>Shows the tab whose tree key is sTab, as a click on its tree node does.</summary>
+    Public Sub ShowTab(ByVal f As frmMain, ByVal sTab As String)
+        f.form_Treeview.SelectedNode = f.form_Treeview.Nodes.Find(sTab, True)(0)
+    End Sub
 
     ''' <summary>
     ''' For an answer whose steps open further modal windows: runs them from the message queue
