@@ -232,6 +232,16 @@ Partial Public Class frmMain
         panel72.Dock = DockStyle.Fill
         panel73.Dock = DockStyle.Fill
 
+        ' Mono raises no Leave on a form hosted in a panel; each panel's Leave raises its form's.
+        For Each p As Panel In New Panel() {panel11, panel12, panel13, panel14, panel15, panel16, panel17, panel21, panel22, panel23, panel24, panel25, panel31, panel32, panel33, panel41, panel42, panel51, panel52, panel61, panel71, panel72, panel73}
+            AddHandler p.Leave, AddressOf tabPanel_Leave
+        Next
+    End Sub
+
+    Private Sub tabPanel_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+        For Each f As Control In CType(sender, Panel).Controls
+            GetType(Control).GetMethod("OnLeave", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f, New Object() {e})
+        Next
     End Sub
 
     Private Sub TreeViewMenu()

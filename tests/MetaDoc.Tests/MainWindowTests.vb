@@ -81,6 +81,18 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Public Sub LeavingATabWritesItAndMarksTheRecordChanged()
+        Dim f = UI.NewRecordOn("frmTabBasicInfo")
+        Assert.True(frmMain.f11.txtAbstract.Focus())
+        ' Focus may have left another tab, which writes it: the record starts unchanged here.
+        frmMain.isFileModified = False
+        frmMain.f11.txtAbstract.Text = "Typed, then left."
+        f.form_Treeview.Focus()
+        Assert.True(frmMain.isFileModified)
+        Assert.Equal("Typed, then left.", frmMain.xmlDoc.SelectSingleNode("/metadata/idinfo/descript/abstract").InnerText)
+    End Sub
+
+    <Fact>
     Public Sub OpenOfAFileThatIsNotXmlKeepsTheRecord()
         Dim f = UI.MainWindow()
         OpenFile(f, "data/sample.xml")
