@@ -40,9 +40,9 @@ Public Class EditXML
         xNode2 = frmMain.xmlDoc.SelectSingleNode(node2add + node2addafter) 'node after which to add the node
         xElem = frmMain.xmlDoc.CreateElement(nodeName) 'node to be added
         ' InnerXml parses the value as markup, so it may hold child elements such as
-        ' createCiteInfo output. A bare & that starts no entity reference is typed text, and is
-        ' escaped first; other malformed text throws XmlException.
-        xElem.InnerXml = System.Text.RegularExpressions.Regex.Replace(nodevalue, "&(?!#?\w+;)", "&amp;") 'value of node to be added
+        ' createCiteInfo output. A & that starts no predefined or numeric reference, and a < that
+        ' starts no markup, are typed text, and are escaped first.
+        xElem.InnerXml = System.Text.RegularExpressions.Regex.Replace(System.Text.RegularExpressions.Regex.Replace(nodevalue, "&(?!(amp|lt|gt|quot|apos|#\d+|#x[0-9a-fA-F]+);)", "&amp;"), "<(?![A-Za-z_/!?])", "&lt;") 'value of node to be added
 
         'add new node
         xnode.InsertAfter(xElem, xNode2) 'insert (add) new node name and nodevalue inside node
@@ -146,8 +146,7 @@ Public Class EditXML
         If boolSingle = True And boolRange = True Then 'multiple times
             Dim oDateTime As SngDateTime
             sNewTime &= "<timeinfo><mdattim>"
-            ' Counts down, so dates are written in the reverse of collection order.
-            For i = timeValues.Count To 1 Step -1
+            For i = 1 To timeValues.Count
                 oDateTime = timeValues.Item(i)
                 sNewTime += "<sngdate><caldate>" & oDateTime.SngDate & "</caldate>"
                 sNewTime += "<time>" & oDateTime.TimeOfDay & "</time></sngdate>"
@@ -176,14 +175,14 @@ Public Class EditXML
         If boolSingle = True And boolRange = True Then 'multiple times
             Dim oGeolage As GeolAge
             sNewGeol &= "<timeinfo><mdattim>"
-            For i = timeValues.Count To 1 Step -1
+            For i = 1 To timeValues.Count
                 oGeolage = timeValues.Item(i)
                 sNewGeol &= "<sngdate><geolage><geolscal>" & oGeolage.TimeScale & "</geolscal>"
                 sNewGeol &= "<geolest>" & oGeolage.Estim & "</geolest><geolun>"
                 sNewGeol &= oGeolage.Uncert & "</geolun><geolexpl>" & oGeolage.Explain & "</geolexpl><geolcit>"
-                ' Citations are written in reverse order. Each one's larger work flag and larger
-                ' work citation are fetched with the same index j.
-                For j = oGeolage.GCiteCount To 1 Step -1
+                ' Each citation's larger work flag and larger work citation are fetched with the
+                ' same index j.
+                For j = 1 To oGeolage.GCiteCount
                     sNewGeol &= createCiteInfo(oGeolage.GCiteFetch(j), oGeolage.GCbFetchLWC(j), oGeolage.GCiteFetchLWC(j))
                 Next
                 sNewGeol &= "</geolcit></geolage></sngdate>"
@@ -194,7 +193,7 @@ Public Class EditXML
             sNewGeol &= "<timeinfo><sngdate><geolage><geolscal>" & oGeolage.TimeScale & "</geolscal>"
             sNewGeol &= "<geolest>" & oGeolage.Estim & "</geolest><geolun>"
             sNewGeol &= oGeolage.Uncert & "</geolun><geolexpl>" & oGeolage.Explain & "</geolexpl><geolcit>"
-            For j = oGeolage.GCiteCount To 1 Step -1
+            For j = 1 To oGeolage.GCiteCount
                 sNewGeol &= createCiteInfo(oGeolage.GCiteFetch(j), oGeolage.GCbFetchLWC(j), oGeolage.GCiteFetchLWC(j))
             Next
             sNewGeol &= "</geolcit></geolage></sngdate></timeinfo>"
@@ -204,14 +203,14 @@ Public Class EditXML
             sNewGeol &= "<timeinfo><rngdates><beggeol><geolage><geolscal>" & oGeolBeg.TimeScale & "</geolscal>"
             sNewGeol &= "<geolest>" & oGeolBeg.Estim & "</geolest><geolun>"
             sNewGeol &= oGeolBeg.Uncert & "</geolun><geolexpl>" & oGeolBeg.Explain & "</geolexpl><geolcit>"
-            For j = oGeolBeg.GCiteCount To 1 Step -1
+            For j = 1 To oGeolBeg.GCiteCount
                 sNewGeol &= createCiteInfo(oGeolBeg.GCiteFetch(j), oGeolBeg.GCbFetchLWC(j), oGeolBeg.GCiteFetchLWC(j))
             Next
             sNewGeol &= "</geolcit></geolage></beggeol>"
             sNewGeol &= "<endgeol><geolage><geolscal>" & oGeolEnd.TimeScale & "</geolscal>"
             sNewGeol &= "<geolest>" & oGeolEnd.Estim & "</geolest><geolun>"
             sNewGeol &= oGeolEnd.Uncert & "</geolun><geolexpl>" & oGeolEnd.Explain & "</geolexpl><geolcit>"
-            For k = oGeolEnd.GCiteCount To 1 Step -1
+            For k = 1 To oGeolEnd.GCiteCount
                 sNewGeol &= createCiteInfo(oGeolEnd.GCiteFetch(k), oGeolEnd.GCbFetchLWC(k), oGeolEnd.GCiteFetchLWC(k))
             Next
             sNewGeol &= "</geolcit></geolage></endgeol>"

@@ -827,10 +827,11 @@ nextTaxa:
         iMax = xmlList.Count - 1
         sDescript = ""
         For iTools = 0 To iMax
-            ' Each online link is followed by sKdelim. With no onlink, ToolLink is empty.
+            ' Each online link is followed by sKdelim; fixStringCrLf then drops the empty lines, so
+            ' no line break is left after the last link. With no onlink, ToolLink is empty.
             sDescript = sDescript & xmlList(iTools).InnerText.Trim & sKdelim
         Next
-        xmlClass.ToolLink = sDescript
+        xmlClass.ToolLink = fixStringCrLf(sDescript)
 
         xmlList = xmlDocument.SelectNodes("/tool/toolacc/toolinst") ' tool access instructions
         If xmlList.Count > 0 Then

@@ -359,11 +359,11 @@ XitSub:
             Dim tArray11() As String
             ' The same conversion means only vbCr splits the keywords, so each keyword after the
             ' first begins with vbLf, which Trim removes. For example, "a" & vbCrLf & "b" gives
-            ' "a" and vbLf & "b", written as tempkey "a" and "b". An empty keyword part still
-            ' yields one empty tempkey.
+            ' "a" and vbLf & "b", written as tempkey "a" and "b". An empty keyword part, such as
+            ' the one after the sKdelim that openIDkeywords puts after each keyword, is not written.
             tArray11 = tArray1(1).Split(sKdelim)
             For j11 = 0 To tArray11.GetLength(0) - 1
-                efTa = efTa & "<tempkey>" & tArray11(j11).Trim & "</tempkey>"
+                If tArray11(j11).Trim <> "" Then efTa = efTa & "<tempkey>" & tArray11(j11).Trim & "</tempkey>"
             Next
             editNode.Add("/metadata/idinfo/keywords", "temporal", "temporal", efTa)
         Next
@@ -379,7 +379,7 @@ XitSub:
             Dim tArray1() As String
             tArray1 = tArray(1).Split(sKdelim)
             For k = 0 To tArray1.GetLength(0) - 1
-                efTa = efTa & "<stratkey>" & tArray1(k).Trim & "</stratkey>"
+                If tArray1(k).Trim <> "" Then efTa = efTa & "<stratkey>" & tArray1(k).Trim & "</stratkey>"
             Next
             editNode.Add("/metadata/idinfo/keywords", "stratum", "stratum", efTa)
         Next
@@ -395,7 +395,7 @@ XitSub:
             Dim pArray1() As String
             pArray1 = pArray(1).Split(sKdelim)
             For X = 0 To pArray1.GetLength(0) - 1
-                efPa = efPa & "<placekey>" & pArray1(X).Trim & "</placekey>"
+                If pArray1(X).Trim <> "" Then efPa = efPa & "<placekey>" & pArray1(X).Trim & "</placekey>"
             Next
             editNode.Add("/metadata/idinfo/keywords", "place", "place", efPa)
         Next
@@ -411,7 +411,7 @@ XitSub:
             Dim tArray1() As String
             tArray1 = tArray(1).Split(sKdelim)
             For a = 0 To tArray1.GetLength(0) - 1
-                efTa = efTa & "<themekey>" & tArray1(a).Trim & "</themekey>"
+                If tArray1(a).Trim <> "" Then efTa = efTa & "<themekey>" & tArray1(a).Trim & "</themekey>"
             Next
             editNode.Add("/metadata/idinfo/keywords", "theme", "theme", efTa)
         Next

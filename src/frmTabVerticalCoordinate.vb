@@ -72,9 +72,9 @@ Public Class frmTabVerticalCoordinate
 
     Public Sub editXMLFile()
         ' Lets put the Altitude System Definition in the XML file in the correct position
-        editnode.Edit("/metadata/spref/vertdef/altsys/altdatum", cboxAltDatum.SelectedItem)
+        editnode.Edit("/metadata/spref/vertdef/altsys/altdatum", cboxAltDatum.Text)
         editnode.Edit("/metadata/spref/vertdef/altsys/altunits", cboxAltUnits.SelectedItem)
-        editnode.Edit("/metadata/spref/vertdef/altsys/altenc", cboxAltEncode.SelectedItem)
+        editnode.Edit("/metadata/spref/vertdef/altsys/altenc", cboxAltEncode.Text)
 
         ' The old altres entries are removed before the list is re-added, so each Leave rewrites
         ' them rather than appending.
@@ -91,9 +91,9 @@ Public Class frmTabVerticalCoordinate
         Next
 
         ' Lets put the Depth System Definition in the XML file in the correct position
-        editnode.Edit("/metadata/spref/vertdef/depthsys/depthdn", cboxDepthDatum.SelectedItem)
+        editnode.Edit("/metadata/spref/vertdef/depthsys/depthdn", cboxDepthDatum.Text)
         editnode.Edit("/metadata/spref/vertdef/depthsys/depthdu", cboxDepthUnits.SelectedItem)
-        editnode.Edit("/metadata/spref/vertdef/depthsys/depthem", cboxDepthEncode.SelectedItem)
+        editnode.Edit("/metadata/spref/vertdef/depthsys/depthem", cboxDepthEncode.Text)
 
         editnode.Remove("/metadata/spref/vertdef/depthsys", "depthres")
 

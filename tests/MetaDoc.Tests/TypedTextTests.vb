@@ -48,4 +48,16 @@ Public Class TypedTextTests
         Assert.Equal({"soil texture", "organic matter"}, frmMain.xmlDoc.SelectNodes("//method/methodid/methkey").Cast(Of XmlNode).Select(Function(x) x.InnerText).ToArray())
     End Sub
 
+    <Fact>
+    Public Sub TypedVerticalDatumsAndEncodingsAreSaved()
+        Dim f = UI.NewRecordOn("frmTabVerticalCoordinate")
+        frmMain.f42.cboxAltDatum.Text = "Local Mean Sea Level 1990"
+        frmMain.f42.cboxAltEncode.Text = "Elevations in a separate table"
+        frmMain.f42.cboxDepthDatum.Text = "Lake level 1990"
+        frmMain.f42.cboxDepthEncode.Text = "Depths in a separate table"
+        Dim xSaved = MainWindowTests.SaveAs(f, "vertdatum.xml")
+        Assert.Equal({"Local Mean Sea Level 1990", "Elevations in a separate table", "Lake level 1990", "Depths in a separate table"},
+                     {"altdatum", "altenc", "depthdn", "depthem"}.Select(Function(s) xSaved.SelectSingleNode("//vertdef//" & s).InnerText))
+    End Sub
+
 End Class
