@@ -93,6 +93,7 @@ Partial Public Class frmMain
         f14.lboxTaxKey.Items.Clear()
         f14.lboxTaxSys.Items.Clear()
         f14.lboxTaxIDRef.Items.Clear()
+        f14.lboxTaxID.Items.Clear()
         f14.lboxVouchers.Items.Clear()
         f14.lboxLinneaus.Items.Clear()
 
@@ -233,6 +234,8 @@ Partial Public Class frmMain
         frmTabDistributors.cStdOrderProc = New Collection
         frmTabDistributors.cDigitalForm = New Collection
         frmTabDistributors.cDTransOpt = New Collection
+        ' Unselecting first shows no distributor's fields, as Items.Clear need not.
+        f61.lboxDistrib.SelectedIndex = -1
         f61.lboxDistrib.Items.Clear()
     End Sub
 #End Region

@@ -33,8 +33,7 @@ Public Class frmMethodID
     ' and keywords "soil".
     arr = Split(sKeyDesc, sKdelim)
     m = cboxThesaurus.FindStringExact(arr(0))
-    ' A name not in the list is only typed in, so SelectedIndex stays -1 and OK stays disabled
-    ' until a listed thesaurus is picked.
+    ' A name not in the list is put in as typed text, which OK saves as it does a listed one.
     If m = -1 Then
       cboxThesaurus.SelectedText = arr(0)
     Else
@@ -75,13 +74,13 @@ Public Class frmMethodID
     Return sKeyDesc
   End Function
 
-  Private Sub cboxThesaurus_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboxThesaurus.SelectedIndexChanged
+  Private Sub cboxThesaurus_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboxThesaurus.SelectedIndexChanged, cboxThesaurus.TextChanged
     validateOK()
   End Sub
 
   Private Sub validateOK()
     ' Trim keeps whitespace-only keywords from enabling OK.
-    If txtKeywords.Text.Trim = "" Or cboxThesaurus.SelectedIndex = -1 Then
+    If txtKeywords.Text.Trim = "" Or cboxThesaurus.Text.Trim = "" Then
       btnOK.Enabled = False
     Else
       btnOK.Enabled = True

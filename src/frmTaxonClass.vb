@@ -26,8 +26,7 @@ Public Class frmTaxonClass
         If Not (oTaxRank.RankName = "") Then
             sRankTyp = oTaxRank.RankName
             ' FindStringExact returns -1 for a rank not in the list; that name is shown as typed
-            ' text with SelectedIndex left at -1, so OK stays disabled until a listed rank is
-            ' picked.
+            ' text, which OK saves as it does a listed rank.
             iLoc = cboxRName.FindStringExact(sRankTyp)
             If iLoc = -1 Then
                 cboxRName.Text = sRankTyp
@@ -96,13 +95,13 @@ Public Class frmTaxonClass
         Me.Close()
     End Sub
 
-    Private Sub txtRValue_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtRValue.TextChanged
+    Private Sub txtRValue_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtRValue.TextChanged, cboxRName.TextChanged
         validateOK()
     End Sub
 
     Private Sub validateOK()
         ' A value of only spaces counts as empty here.
-        If cboxRName.SelectedIndex = -1 Or txtRValue.Text.Trim = "" Then
+        If cboxRName.Text.Trim = "" Or txtRValue.Text.Trim = "" Then
             btnOK.Enabled = False
         Else
             btnOK.Enabled = True

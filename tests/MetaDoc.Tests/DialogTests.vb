@@ -81,7 +81,7 @@ Public Class DialogTests
     End Sub
 
     <Fact>
-    Public Sub MethodIDNeedsKeywordsAndAListedThesaurus()
+    Public Sub MethodIDNeedsKeywordsAndAThesaurus()
         Dim dlg As New frmMethodID()
         dlg.Show()
         dlg.txtKeywords.Text = "soil"

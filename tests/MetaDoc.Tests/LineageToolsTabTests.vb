@@ -191,4 +191,116 @@ Public Class LineageToolsTabTests
         Assert.True(okOnEdit)
     End Sub
 
+    ''' <summary>Opens a copy of sBase with the given taxonomy, through File > Open.</summary>
+    Private Shared Sub OpenWithTaxonomy(ByVal f As frmMain, ByVal sBase As String, ByVal sTaxonomy As String)
+        Dim xmlIn As New XmlDocument
+        xmlIn.Load(sBase)
+        xmlIn.SelectSingleNode("//idinfo").InnerXml &= "<taxonomy>" & sTaxonomy & "</taxonomy>"
+        xmlIn.Save("taxonomy.xml")
+        Assert.Empty(MainWindowTests.OpenFile(f, "taxonomy.xml"))
+    End Sub
+
+    <Fact>
+    Public Sub OpeningASecondRecordShowsOnlyItsRowsAndEditsTheChosenOne()
+        Dim f = UI.MainWindow()
+        Dim sIders = "<taxonsys><ider><cntinfo><cntperp><cntper>{0}</cntper></cntperp><cntvoice>1</cntvoice></cntinfo></ider>" &
+                     "<ider><cntinfo><cntperp><cntper>{1}</cntper></cntperp><cntvoice>2</cntvoice></cntinfo></ider></taxonsys>"
+        OpenWithTaxonomy(f, "data/entdist.xml", String.Format(sIders, "Ann Lee", "Bo Chen"))
+        UI.ShowTab(f, "frmTabDistributors")
+        frmMain.f61.lboxDistrib.SelectedIndex = 0
+        Assert.Equal(1, frmMain.f61.lboxStdOrder.Items.Count)
+
+        OpenWithTaxonomy(f, "data/sample.xml", String.Format(sIders, "Cy Diaz", "Di Park"))
+        Assert.Empty(frmMain.f61.lboxStdOrder.Items)
+        Assert.Equal("", frmMain.f61.txtResDesc.Text)
+        UI.ShowTab(f, "frmTabTaxonomy")
+        Assert.Equal({"Cy Diaz", "Di Park"}, frmMain.f14.lboxTaxID.Items.Cast(Of String).ToArray())
+        Dim sEdited As String = ""
+        frmMain.f14.lboxTaxID.SelectedIndex = 0
+        UI.Answering(Sub() frmMain.f14.btnEditTaxID.PerformClick(), DialogResult.Cancel,
+                     Function(w)
+                         Dim c = TryCast(w, frmContact)
+                         If c Is Nothing Then Return False
+                         sEdited = c.txtPerson.Text
+                         c.btnCancel.PerformClick()
+                         Return True
+                     End Function)
+        Assert.Equal("Cy Diaz", sEdited)
+        frmMain.f14.lboxTaxID.SelectedIndex = 1
+        frmMain.f14.btnDelTaxID.PerformClick()
+        frmMain.f14.editXMLFile()
+        Assert.Equal("Cy Diaz", Text("//taxonsys/ider/cntinfo/cntperp/cntper"))
+        Assert.Single(frmMain.xmlDoc.SelectNodes("//taxonsys/ider"))
+    End Sub
+
+    <Fact>
+    Public Sub ARankNotInTheListIsAddedAndAnOpenedOneEdited()
+        Dim f = UI.MainWindow()
+        OpenWithTaxonomy(f, "data/sample.xml", "<taxoncl><taxonrn>Species</taxonrn><taxonrv>Quercus alba</taxonrv>" &
+                         "<taxoncl><taxonrn>Subspecies</taxonrn><taxonrv>Quercus alba alba</taxonrv></taxoncl></taxoncl>")
+        UI.ShowTab(f, "frmTabTaxonomy")
+        ' Species, then Subspecies: a Variety under the Species, then the Subspecies edited.
+        For Each row In {0, 1}
+            frmMain.f14.lboxLinneaus.SelectedIndex = row
+            Dim bOK As Boolean = False
+            UI.Answering(Sub() If row = 0 Then frmMain.f14.btnAddTaxRank.PerformClick() Else frmMain.f14.btnEditTaxRank.PerformClick(),
+                         DialogResult.Cancel,
+                         Function(w)
+                             Dim d = TryCast(w, frmTaxonClass)
+                             If d Is Nothing Then Return False
+                             If row = 0 Then d.cboxRName.Text = "Variety"
+                             d.txtRValue.Text = If(row = 0, "Quercus alba var. repanda", "Quercus alba subsp. alba")
+                             bOK = d.btnOK.Enabled
+                             If bOK Then d.btnOK.PerformClick() Else d.btnCancel.PerformClick()
+                             Return True
+                         End Function)
+            Assert.True(bOK)
+        Next
+        frmMain.f14.editXMLFile()
+        Assert.Equal("Quercus alba subsp. alba", Text("//taxoncl/taxoncl[taxonrn='Subspecies']/taxonrv"))
+        Assert.Equal("Quercus alba var. repanda", Text("//taxoncl[taxonrv='Quercus alba']/taxoncl[taxonrn='Variety']/taxonrv"))
+    End Sub
+
+    <Fact>
+    Public Sub AMethodIdentifierWithATypedThesaurusIsSavedAndReopensEditable()
+        Dim f = UI.NewRecordOn("frmTabLineage")
+        Dim okStates As New List(Of Boolean)
+        Dim sShown As String = ""
+        Dim answer = Function(w As Form)
+                         Dim id = TryCast(w, frmMethodID)
+                         If id IsNot Nothing Then
+                             If id.txtKeywords.Text = "" Then
+                                 id.txtKeywords.Text = "soil moisture"
+                                 id.cboxThesaurus.Text = "GCMD Science Keywords"
+                             End If
+                             sShown = id.cboxThesaurus.Text
+                             okStates.Add(id.btnOK.Enabled)
+                             If id.btnOK.Enabled Then id.btnOK.PerformClick() Else id.btnCancel.PerformClick()
+                             Return True
+                         End If
+                         Dim m = TryCast(w, frmMethod)
+                         If m Is Nothing Then Return False
+                         ' The identifier dialog opens from here: press from the queue.
+                         Return UI.Later(m, Sub()
+                                                m.cboxMType.SelectedIndex = 0
+                                                m.txtMDesc.Text = "Soil cores"
+                                                m.lboxMID.SelectedIndex = m.lboxMID.Items.Count - 1
+                                                If m.lboxMID.Items.Count = 0 Then m.btnAddID.PerformClick() Else m.btnEditID.PerformClick()
+                                                m.btnOK.PerformClick()
+                                            End Sub)
+                     End Function
+        UI.Answering(Sub() frmMain.f24.btnAddMeth.PerformClick(), DialogResult.Cancel, answer)
+        MainWindowTests.SaveAs(f, "methkt.xml")
+        Assert.Equal("GCMD Science Keywords", Text("//method/methodid/methkt"))
+
+        MainWindowTests.OpenFile(f, "methkt.xml")
+        UI.ShowTab(f, "frmTabLineage")
+        frmMain.f24.lboxMeth.SelectedIndex = 0
+        UI.Answering(Sub() frmMain.f24.btnEditMeth.PerformClick(), DialogResult.Cancel, answer)
+        Assert.Equal({True, True}, okStates)
+        Assert.Equal("GCMD Science Keywords", sShown)
+        Assert.Equal("GCMD Science Keywords", Text("//method/methodid/methkt"))
+        Assert.Equal("soil moisture", Text("//method/methodid/methkey"))
+    End Sub
+
 End Class
