@@ -106,6 +106,8 @@ Partial Public Class frmMain
     ''' </summary>
     Private Sub form_Treeview_AfterSelect(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles form_Treeview.AfterSelect
 
+        ' The tab shown until now is left, written as leaving it writes it.
+        raiseTabFocus(form_TabControl.SelectedTab, "OnLeave")
         'when on a parent node, refreshes the nodes
         'when on a child node, finds its parent node and displays the list of siblings, and specifies the appropriate tab of the parent
 
@@ -364,6 +366,7 @@ Partial Public Class frmMain
                 f73.Show()
 
         End Select
+        raiseTabFocus(form_TabControl.TabPages(tabName), "OnEnter")
 
 
     End Sub
@@ -394,6 +397,13 @@ Partial Public Class frmMain
         Catch ex As Exception
 
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' A tab left for another tab is written; a form hidden as the tabs are rebuilt is not.
+    ''' </summary>
+    Private Sub form_TabControl_Deselecting(ByVal sender As Object, ByVal e As System.Windows.Forms.TabControlCancelEventArgs) Handles form_TabControl.Deselecting
+        raiseTabFocus(e.TabPage, "OnLeave")
     End Sub
 
 #End Region
@@ -499,6 +509,8 @@ Partial Public Class frmMain
     End Sub
     Private Function runFileClose() As Integer
         Dim myConfirm As Integer
+        ' The toolbar and the menus take no focus: the tab that holds it is written first.
+        If form_TabControl.ContainsFocus Then raiseTabFocus(form_TabControl.SelectedTab, "OnLeave")
         myConfirm = confirmation()
         If myConfirm = 1 Then Return 1
         Return 0
@@ -612,6 +624,9 @@ Partial Public Class frmMain
 
     End Sub
     Private Sub runFileOpen()
+        ' The file dialog does not give the focus back at once: the tab that holds it is written
+        ' before the dialog shows.
+        If form_TabControl.ContainsFocus Then raiseTabFocus(form_TabControl.SelectedTab, "OnLeave")
         xmlInputDOM = New xmlDocument
         'read the file
         If OpenFileDialog1.ShowDialog() = DialogResult.OK Then
@@ -733,6 +748,8 @@ Partial Public Class frmMain
             strFileToSave = OpenFileDialog1.FileName
             isFileNamed = True
             isFileModified = False
+            ' The tab still shown now holds the opened record, and is entered again.
+            raiseTabFocus(form_TabControl.SelectedTab, "OnEnter")
 
         End If
     End Sub

@@ -244,6 +244,20 @@ Partial Public Class frmMain
         Next
     End Sub
 
+    ''' <summary>
+    ''' Raises sEvent ("OnEnter" or "OnLeave") on the tab form shown on page. Under Mono a shown tab
+    ''' form's field takes the focus with no Enter, and the panel then raises no Leave, so frmMain
+    ''' raises them as it shows a tab and leaves it.
+    ''' </summary>
+    Private Sub raiseTabFocus(ByVal page As TabPage, ByVal sEvent As String)
+        If page Is Nothing Then Exit Sub
+        For Each p As Control In page.Controls
+            For Each f As Control In p.Controls
+                If f.Visible Then GetType(Control).GetMethod(sEvent, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f, New Object() {EventArgs.Empty})
+            Next
+        Next
+    End Sub
+
     Private Sub TreeViewMenu()
 
         ' The tree layout is taken from the application's appSettings, so it can change without

@@ -26,9 +26,8 @@ Public Class frmTabVectorInformation
     End Sub
 
     Sub editXMLFile()
-        ' Both possible children are removed first, so leaving the page replaces earlier content,
-        ' and nothing is written when the method is neither Point nor Vector.
-        editnode.Remove("/metadata/spdoinfo", "rastinfo")
+        ' ptvctinf is removed first, so leaving the page replaces earlier content, and nothing is
+        ' written when the method is neither Point nor Vector. rastinfo is the Raster tab's.
         editnode.Remove("/metadata/spdoinfo", "ptvctinf")
 
         If frmMain.f31.cboxDirect.SelectedItem = "Point" Or frmMain.f31.cboxDirect.SelectedItem = "Vector" Then

@@ -196,8 +196,9 @@ Public Class LineageToolsTabTests
         Dim xmlIn As New XmlDocument
         xmlIn.Load(sBase)
         xmlIn.SelectSingleNode("//idinfo").InnerXml &= "<taxonomy>" & sTaxonomy & "</taxonomy>"
-        xmlIn.Save("taxonomy.xml")
-        Assert.Empty(MainWindowTests.OpenFile(f, "taxonomy.xml"))
+        ' Named after sBase: the record open before is written into its own file as it is left.
+        xmlIn.Save("taxonomy-" & IO.Path.GetFileName(sBase))
+        Assert.Empty(MainWindowTests.OpenFile(f, "taxonomy-" & IO.Path.GetFileName(sBase)))
     End Sub
 
     <Fact>

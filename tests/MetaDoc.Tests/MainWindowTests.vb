@@ -93,6 +93,21 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Public Sub TextTypedBeforeNewOpenOrCloseIsAskedToBeSaved()
+        Dim f = UI.NewRecordOn("frmTabBasicInfo")
+        For Each closing As Action In New Action() {Sub() f.tool_New.PerformClick(), Sub() f.OpenToolStripMenuItem.PerformClick(), Sub() f.Close()}
+            Assert.True(frmMain.f11.txtAbstract.Focus())
+            frmMain.isFileModified = False
+            frmMain.f11.txtAbstract.Text = "Typed, then closed."
+            ' Cancel keeps the record and the window.
+            Dim asked = UI.Answering(closing, DialogResult.Cancel, Function(w) UI.ChooseFile(w, Path.GetFullPath("data/sample.xml")))
+            Assert.Contains("has been changed", Assert.Single(asked))
+            Assert.Equal("Typed, then closed.", frmMain.xmlDoc.SelectSingleNode("/metadata/idinfo/descript/abstract").InnerText)
+        Next
+        Assert.True(f.Visible)
+    End Sub
+
+    <Fact>
     Public Sub OpenOfAFileThatIsNotXmlKeepsTheRecord()
         Dim f = UI.MainWindow()
         OpenFile(f, "data/sample.xml")

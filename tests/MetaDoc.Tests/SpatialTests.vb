@@ -43,4 +43,32 @@ Public Class SpatialTests
                      From s In {"westbc", "eastbc", "northbc", "southbc"} Select saved.SelectSingleNode("//bounding/" & s).InnerText)
     End Sub
 
+    <Fact>
+    Public Sub LeavingTheReferenceMethodAndVectorTabsKeepsTheRasterBlock()
+        Dim xmlIn As New XmlDocument
+        xmlIn.Load("data/sample.xml")
+        xmlIn.SelectSingleNode("//spdoinfo/direct").InnerText = "Raster"
+        xmlIn.SelectSingleNode("//spdoinfo").InnerXml &= "<rastinfo><rasttype>Pixel</rasttype><rowcount>10</rowcount><colcount>20</colcount><vrtcount>0</vrtcount></rastinfo>"
+        xmlIn.Save("raster.xml")
+        Dim f = UI.MainWindow()
+        MainWindowTests.OpenFile(f, "raster.xml")
+        Dim opened = Function(sPath As String)
+                         Dim xmlOpened As New XmlDocument
+                         xmlOpened.Load(frmMain.strFileToSave)
+                         Return xmlOpened.SelectSingleNode(sPath).InnerText
+                     End Function
+        ' Typed into the field that has the focus as the tab shows, then its neighbour's tab chosen.
+        UI.ShowTab(f, "frmTabReferenceMethod")
+        frmMain.f31.txtIndirect.Text = "Tiles."
+        f.form_TabControl.SelectedIndex = 1
+        Assert.Equal("Tiles.", opened("//spdoinfo/indspref"))
+        ' Then another leaf, and again through the tree.
+        UI.ShowTab(f, "frmTabCloudCover")
+        UI.ShowTab(f, "frmTabReferenceMethod")
+        frmMain.f31.txtIndirect.Text = "Tiles of the survey."
+        UI.ShowTab(f, "frmTabCloudCover")
+        Assert.Equal("Tiles of the survey.", opened("//spdoinfo/indspref"))
+        Assert.Equal("20", opened("//spdoinfo/rastinfo/colcount"))
+    End Sub
+
 End Class
