@@ -41,8 +41,9 @@ Public Class EditXML
         xElem = frmMain.xmlDoc.CreateElement(nodeName) 'node to be added
         ' InnerXml parses the value as markup, so it may hold child elements such as
         ' createCiteInfo output. A & that starts no predefined or numeric reference, and a < that
-        ' starts no markup, are typed text, and are escaped first.
-        xElem.InnerXml = System.Text.RegularExpressions.Regex.Replace(System.Text.RegularExpressions.Regex.Replace(nodevalue, "&(?!(amp|lt|gt|quot|apos|#\d+|#x[0-9a-fA-F]+);)", "&amp;"), "<(?![A-Za-z_/!?])", "&lt;") 'value of node to be added
+        ' starts no element closed later in the value nor closes one opened before it, are typed
+        ' text, and are escaped first.
+        xElem.InnerXml = System.Text.RegularExpressions.Regex.Replace(System.Text.RegularExpressions.Regex.Replace(nodevalue, "&(?!(amp|lt|gt|quot|apos|#\d+|#x[0-9a-fA-F]+);)", "&amp;"), "<(?!(?<n>[A-Za-z_][\w.-]*)>[\s\S]*</\k<n>>)(?!/(?<c>[A-Za-z_][\w.-]*)>(?<=<\k<c>>[\s\S]*))", "&lt;") 'value of node to be added
 
         'add new node
         xnode.InsertAfter(xElem, xNode2) 'insert (add) new node name and nodevalue inside node

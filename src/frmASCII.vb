@@ -70,9 +70,9 @@ Public Class frmASCII
             txtAuthentic.Text = oDigiForm.Authentic
 
             sValue = oDigiForm.QuoteChar
-            ' FindString matches by prefix; a stored quote not in the list is added and selected
-            ' so it is kept on save.
-            nPos = cboxQuote.FindString(sValue)
+            ' Only a whole item matches, so an empty quote selects nothing; a stored quote not in
+            ' the list is added and selected so it is kept on save.
+            nPos = cboxQuote.FindStringExact(sValue)
             If nPos = -1 Then
                 If sValue <> "" Then
                     cboxQuote.Items.Add(sValue)

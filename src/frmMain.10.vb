@@ -244,8 +244,11 @@ Partial Public Class frmMain
     Private Sub initMR()
         frmTabMetadataInformation.objMRcontact = New ContactInfo
         ' Unlike the other lists, these reset to the first entry rather than to no selection, so
-        ' both lists must hold at least one item or this throws.
+        ' both lists must hold at least one item or this throws. Unselecting first puts the
+        ' entry's text back over a typed one.
+        f71.cboxStdName.SelectedIndex = -1
         f71.cboxStdName.SelectedIndex = 0
+        f71.cboxStdVer.SelectedIndex = -1
         f71.cboxStdVer.SelectedIndex = 0
         f71.txtMRcontact.Text = ""
         f71.chkRevDate.Checked = False

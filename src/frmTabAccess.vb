@@ -39,8 +39,8 @@ Public Class frmTabAccess
         '__________________ SECURITY __________________________
 
         editNode.Edit("/metadata/idinfo/secinfo/secsys", txtDataSecSys.Text.Trim)
-        ' With no selection, CStr passes Nothing rather than an empty string.
-        editNode.Edit("/metadata/idinfo/secinfo/secclass", CStr(cboxDataSecClass.SelectedItem))
+        ' The box's text, picked from the list or typed.
+        editNode.Edit("/metadata/idinfo/secinfo/secclass", cboxDataSecClass.Text)
         editNode.Edit("/metadata/idinfo/secinfo/sechandl", txtDataSecDesc.Text.Trim)
 
         ' The contact is rewritten only when a name is shown. Removing the old node first keeps

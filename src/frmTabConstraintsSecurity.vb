@@ -27,9 +27,8 @@ Public Class frmTabConstraintsSecurity
         editNode.Edit("/metadata/metainfo/metuc", txtMRuse.Text.Trim)
         editNode.Edit("/metadata/metainfo/metsi/metscs", txtMRClassSys.Text.Trim)
         editNode.Edit("/metadata/metainfo/metsi/metshd", txtMRSecDesc.Text.Trim)
-        ' SelectedItem is Nothing until a list item is picked, and CStr then gives Nothing rather
-        ' than an empty string.
-        editNode.Edit("/metadata/metainfo/metsi/metsc", CStr(cboxMRClass.SelectedItem))
+        ' The box's text, picked from the list or typed.
+        editNode.Edit("/metadata/metainfo/metsi/metsc", cboxMRClass.Text)
 
     End Sub
 

@@ -346,7 +346,8 @@ Public Class frmTabDistributors
         ' The dialog's 0 header lines is none given, and openASCIIform would refuse it.
         If g.NumHeaders <> "" And g.NumHeaders <> "0" Then s &= elem("numheadl", g.NumHeaders)
         s &= elem("deschead", g.Header) & elem("orienta", g.Orientation) & elem("casesens", g.CaseSensitive)
-        s &= elem("authent", g.Authentic) & elem("quotech", g.QuoteChar)
+        s &= elem("authent", g.Authentic)
+        If g.QuoteChar <> "" Then s &= elem("quotech", g.QuoteChar)
         ' Each row is name £ missing value £ "width" or "delim" £ value; rows read from a file
         ' carry one more £. One of dfwidthd and dfwidth is always written, as reopening needs it.
         For Each sRow As String In g.DataFields

@@ -50,11 +50,11 @@ Public Class frmTabLineage
                 ' Lines split on the line feed, which ends a typed line with either line end; the
                 ' Trims strip a leftover carriage return and the line end that openDQ puts after
                 ' the last keyword. Example: "a" & vbCrLf & "b" gives "a" & vbCr and "b", written
-                ' as "a" and "b".
+                ' as "a" and "b"; an empty line writes nothing.
                 Dim ary() As String = keywords(1).Trim.Split(vbLf)
                 Dim i2 As Integer
                 For i2 = 1 To ary.Length
-                    tmpstring = tmpstring & "<methkey>" & ary(i2 - 1).Trim & "</methkey>"
+                    If ary(i2 - 1).Trim <> "" Then tmpstring = tmpstring & "<methkey>" & ary(i2 - 1).Trim & "</methkey>"
                 Next i2
                 tmpstring = tmpstring & "</methodid>"
 

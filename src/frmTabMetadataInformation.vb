@@ -26,8 +26,8 @@ Public Class frmTabMetadataInformation
         editNode.Remove("/metadata/metainfo", "metfrd")
         If chkFRevDate.Checked Then editNode.Add("/metadata/metainfo", "/metd", "metfrd", dateConverter.Convert2String(dtPick3.Value))
         If chkRevDate.Checked Then editNode.Add("/metadata/metainfo", "/metd", "metrd", dateConverter.Convert2String(dtPick2.Value))
-        editNode.Edit("/metadata/metainfo/metstdn", CStr(cboxStdName.SelectedItem))
-        editNode.Edit("/metadata/metainfo/metstdv", CStr(cboxStdVer.SelectedItem))
+        editNode.Edit("/metadata/metainfo/metstdn", cboxStdName.Text)
+        editNode.Edit("/metadata/metainfo/metstdv", cboxStdVer.Text)
 
         ' Removing before adding keeps a single metc node. This runs on every Leave, so adding
         ' alone would pile up one contact element per visit to the tab.

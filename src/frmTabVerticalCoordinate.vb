@@ -74,7 +74,7 @@ Public Class frmTabVerticalCoordinate
         ' Lets put the Altitude System Definition in the XML file in the correct position
         editnode.Edit("/metadata/spref/vertdef/altsys/altdatum", cboxAltDatum.Text)
         editnode.Edit("/metadata/spref/vertdef/altsys/altunits", cboxAltUnits.SelectedItem)
-        editnode.Edit("/metadata/spref/vertdef/altsys/altenc", cboxAltEncode.Text)
+        editnode.Edit("/metadata/spref/vertdef/altsys/altenc", cboxAltEncode.SelectedItem)
 
         ' The old altres entries are removed before the list is re-added, so each Leave rewrites
         ' them rather than appending.
@@ -93,7 +93,7 @@ Public Class frmTabVerticalCoordinate
         ' Lets put the Depth System Definition in the XML file in the correct position
         editnode.Edit("/metadata/spref/vertdef/depthsys/depthdn", cboxDepthDatum.Text)
         editnode.Edit("/metadata/spref/vertdef/depthsys/depthdu", cboxDepthUnits.SelectedItem)
-        editnode.Edit("/metadata/spref/vertdef/depthsys/depthem", cboxDepthEncode.Text)
+        editnode.Edit("/metadata/spref/vertdef/depthsys/depthem", cboxDepthEncode.SelectedItem)
 
         editnode.Remove("/metadata/spref/vertdef/depthsys", "depthres")
 

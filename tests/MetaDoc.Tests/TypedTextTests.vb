@@ -42,22 +42,28 @@ Public Class TypedTextTests
         Assert.Equal({"plants", "Juncus"}, frmMain.xmlDoc.SelectNodes("//keywtax/taxonkey").Cast(Of XmlNode).Select(Function(x) x.InnerText).ToArray())
 
         Dim meth As New MethodClass
-        meth.MethodID.Add("None£soil texture" & vbLf & "organic matter")
+        meth.MethodID.Add("None£soil texture" & vbLf & vbLf & "organic matter")
         frmTabLineage.cMethods.Add(meth)
         frmMain.f24.editXMLFile()
         Assert.Equal({"soil texture", "organic matter"}, frmMain.xmlDoc.SelectNodes("//method/methodid/methkey").Cast(Of XmlNode).Select(Function(x) x.InnerText).ToArray())
     End Sub
 
     <Fact>
-    Public Sub TypedVerticalDatumsAndEncodingsAreSaved()
+    Public Sub TypedDatumsAreSavedTypedEncodingsAreNotAndNewResetsATypedStandard()
         Dim f = UI.NewRecordOn("frmTabVerticalCoordinate")
         frmMain.f42.cboxAltDatum.Text = "Local Mean Sea Level 1990"
         frmMain.f42.cboxAltEncode.Text = "Elevations in a separate table"
         frmMain.f42.cboxDepthDatum.Text = "Lake level 1990"
         frmMain.f42.cboxDepthEncode.Text = "Depths in a separate table"
         Dim xSaved = MainWindowTests.SaveAs(f, "vertdatum.xml")
-        Assert.Equal({"Local Mean Sea Level 1990", "Elevations in a separate table", "Lake level 1990", "Depths in a separate table"},
+        ' An encoding is one of the listed values.
+        Assert.Equal({"Local Mean Sea Level 1990", "", "Lake level 1990", ""},
                      {"altdatum", "altenc", "depthdn", "depthem"}.Select(Function(s) xSaved.SelectSingleNode("//vertdef//" & s).InnerText))
+
+        ' A standard name typed over the first entry is not kept for the next record.
+        frmMain.f71.cboxStdName.Text = "Lake survey profile"
+        UI.Answering(Sub() f.tool_New.PerformClick(), DialogResult.No)
+        Assert.Equal(frmMain.f71.cboxStdName.Items(0), frmMain.f71.cboxStdName.Text)
     End Sub
 
 End Class
