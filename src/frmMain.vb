@@ -240,7 +240,7 @@ Partial Public Class frmMain
 
     Private Sub tabPanel_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
         For Each f As Control In CType(sender, Panel).Controls
-            GetType(Control).GetMethod("OnLeave", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f, New Object() {e})
+            raiseFormEvent(f, "OnLeave")
         Next
     End Sub
 
@@ -253,9 +253,14 @@ Partial Public Class frmMain
         If page Is Nothing Then Exit Sub
         For Each p As Control In page.Controls
             For Each f As Control In p.Controls
-                If f.Visible Then GetType(Control).GetMethod(sEvent, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f, New Object() {EventArgs.Empty})
+                If f.Visible Then raiseFormEvent(f, sEvent)
             Next
         Next
+    End Sub
+
+    ''' <summary>Calls f's protected Control method sEvent ("OnEnter" or "OnLeave").</summary>
+    Private Sub raiseFormEvent(ByVal f As Control, ByVal sEvent As String)
+        GetType(Control).GetMethod(sEvent, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f, New Object() {EventArgs.Empty})
     End Sub
 
     Private Sub TreeViewMenu()
