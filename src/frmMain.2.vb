@@ -509,8 +509,9 @@ Partial Public Class frmMain
     End Sub
     Private Function runFileClose() As Integer
         Dim myConfirm As Integer
-        ' The toolbar and the menus take no focus: the tab that holds it is written first.
-        If form_TabControl.ContainsFocus Then raiseTabFocus(form_TabControl.SelectedTab, "OnLeave")
+        ' The toolbar and the menus take no focus, and a list's dialog may leave it elsewhere: the
+        ' shown tab is written first.
+        raiseTabFocus(form_TabControl.SelectedTab, "OnLeave")
         myConfirm = confirmation()
         If myConfirm = 1 Then Return 1
         Return 0
@@ -624,9 +625,9 @@ Partial Public Class frmMain
 
     End Sub
     Private Sub runFileOpen()
-        ' The file dialog does not give the focus back at once: the tab that holds it is written
-        ' before the dialog shows.
-        If form_TabControl.ContainsFocus Then raiseTabFocus(form_TabControl.SelectedTab, "OnLeave")
+        ' The file dialog does not give the focus back at once: the shown tab is written before
+        ' the dialog shows.
+        raiseTabFocus(form_TabControl.SelectedTab, "OnLeave")
         xmlInputDOM = New xmlDocument
         'read the file
         If OpenFileDialog1.ShowDialog() = DialogResult.OK Then

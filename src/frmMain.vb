@@ -258,9 +258,18 @@ Partial Public Class frmMain
         Next
     End Sub
 
-    ''' <summary>Calls f's protected Control method sEvent ("OnEnter" or "OnLeave").</summary>
+    ''' <summary>
+    ''' Calls f's protected Control method sEvent ("OnEnter" or "OnLeave"). A leave first leaves
+    ''' the field that holds the focus in f, as that field's own Leave writes it. A record written
+    ''' as it was stays as changed or unchanged as it was.
+    ''' </summary>
     Private Sub raiseFormEvent(ByVal f As Control, ByVal sEvent As String)
-        GetType(Control).GetMethod(sEvent, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f, New Object() {EventArgs.Empty})
+        Dim sBefore As String = xmlDoc.OuterXml
+        Dim isModified As Boolean = isFileModified
+        Dim mEvent As Reflection.MethodInfo = GetType(Control).GetMethod(sEvent, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+        If sEvent = "OnLeave" AndAlso TypeOf f Is ContainerControl AndAlso CType(f, ContainerControl).ActiveControl IsNot Nothing Then mEvent.Invoke(CType(f, ContainerControl).ActiveControl, New Object() {EventArgs.Empty})
+        mEvent.Invoke(f, New Object() {EventArgs.Empty})
+        If xmlDoc.OuterXml = sBefore Then isFileModified = isModified
     End Sub
 
     Private Sub TreeViewMenu()

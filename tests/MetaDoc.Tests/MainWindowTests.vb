@@ -95,16 +95,53 @@ Public Class MainWindowTests
     <Fact>
     Public Sub TextTypedBeforeNewOpenOrCloseIsAskedToBeSaved()
         Dim f = UI.NewRecordOn("frmTabBasicInfo")
+        Const sTyped As String = "Typed, then closed."
+        ' Typed in a tab that writes on its own Leave, in a field that writes on its own Leave, and
+        ' a keyword set added through its dialog, which the Keywords tab writes as it is left.
+        Dim changes As New Dictionary(Of String, Action) From {
+            {"/metadata/idinfo/descript/abstract", Sub()
+                                                       UI.ShowTab(f, "frmTabBasicInfo")
+                                                       Assert.True(frmMain.f11.txtAbstract.Focus())
+                                                       frmMain.f11.txtAbstract.Text = sTyped
+                                                   End Sub},
+            {"/metadata/metainfo/metsi/metshd", Sub()
+                                                    UI.ShowTab(f, "frmTabConstraintsSecurity")
+                                                    Assert.True(frmMain.f73.txtMRSecDesc.Focus())
+                                                    frmMain.f73.txtMRSecDesc.Text = sTyped
+                                                End Sub},
+            {"/metadata/idinfo/keywords/theme/themekey", Sub()
+                                                             UI.ShowTab(f, "frmTabKeywords")
+                                                             UI.Answering(Sub() frmMain.f13.btnThemeAdd.PerformClick(), DialogResult.OK,
+                                                                          Function(w)
+                                                                              CType(w, frmKeywords).txtKeywords.Text = sTyped
+                                                                              CType(w, frmKeywords).btnOK.PerformClick()
+                                                                              Return True
+                                                                          End Function)
+                                                         End Sub}}
         For Each closing As Action In New Action() {Sub() f.tool_New.PerformClick(), Sub() f.OpenToolStripMenuItem.PerformClick(), Sub() f.Close()}
-            Assert.True(frmMain.f11.txtAbstract.Focus())
-            frmMain.isFileModified = False
-            frmMain.f11.txtAbstract.Text = "Typed, then closed."
-            ' Cancel keeps the record and the window.
-            Dim asked = UI.Answering(closing, DialogResult.Cancel, Function(w) UI.ChooseFile(w, Path.GetFullPath("data/sample.xml")))
-            Assert.Contains("has been changed", Assert.Single(asked))
-            Assert.Equal("Typed, then closed.", frmMain.xmlDoc.SelectSingleNode("/metadata/idinfo/descript/abstract").InnerText)
+            For Each change In changes
+                UI.Answering(Sub() f.tool_New.PerformClick(), DialogResult.No)
+                change.Value.Invoke()
+                ' Cancel keeps the record and the window.
+                Dim asked = UI.Answering(closing, DialogResult.Cancel, Function(w) UI.ChooseFile(w, Path.GetFullPath("data/sample.xml")))
+                Assert.Contains("has been changed", Assert.Single(asked))
+                Assert.Equal(sTyped, frmMain.xmlDoc.SelectSingleNode(change.Key).InnerText)
+            Next
         Next
         Assert.True(f.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub ARecordJustSavedIsClosedWithNoQuestion()
+        Dim f = UI.MainWindow()
+        OpenFile(f, "data/sample.xml")
+        Assert.True(frmMain.f11.txtAbstract.Focus())
+        SaveAs(f, "saved.xml")
+        ' Tabs only visited, by leaf and by tab header, are written as they were.
+        UI.ShowTab(f, "frmTabKeywords")
+        f.form_TabControl.SelectedIndex = 0
+        UI.ShowTab(f, "frmTabDistributors")
+        Assert.Empty(UI.Answering(Sub() f.tool_New.PerformClick()))
     End Sub
 
     <Fact>
