@@ -185,7 +185,7 @@ Public Class GeolAge
 
         cGeolCite.Add(objCite)
         cGCbLWC.Add(btemp)
-        cGCiteLWC.Add(objCite)
+        cGCiteLWC.Add(New CiteInfo)
 
     End Sub
 
