@@ -21,8 +21,9 @@ Public Class frmAttribAcc
         Dim asSplit() As String
 
         ' The incoming text must hold the value and explanation joined by the delimiter; without a
-        ' delimiter there is no second element and reading asSplit(1) fails.
-        asSplit = Split(sAttrib, sDelim)
+        ' delimiter there is no second element and reading asSplit(1) fails. Only the first
+        ' delimiter splits, so the explanation may hold the delimiter too.
+        asSplit = Split(sAttrib, sDelim, 2)
         ' An empty value is shown as "Unknown", so OK then depends only on the explanation.
         If asSplit(0) = "" Then
             txtValue.Text = "Unknown"
@@ -45,11 +46,14 @@ Public Class frmAttribAcc
             MessageBox.Show("Both fields need to be filled in!", "Validation error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End If
+        If txtValue.Text.Contains(sDelim) Then
+            MessageBox.Show("The value may not contain the " & sDelim & " character!", "Validation error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End If
         'If OK then keep new attribute and return true
         bUpdate = True
         ' Stored as value, delimiter, explanation, e.g. "95%" and "Field check" give "95%£Field
-        ' check". A delimiter typed into either box adds parts, and the next load shows only the
-        ' first two.
+        ' check". The value may not hold the delimiter, so its first occurrence ends the value.
         sAttrib = txtValue.Text & sDelim & txtExplain.Text
         'Close
         Me.Close()

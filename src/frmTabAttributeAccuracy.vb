@@ -30,8 +30,9 @@ Public Class frmTabAttributeAccuracy
         ' Walks from the last entry to the first; I - 1 turns the 1-based counter into an index,
         ' so Count 3 gives 2, 1, 0.
         For I = sAttribAcc.Count To 1 Step -1
-            ' Each entry must hold the delimiter, or sInfo(1) is out of range.
-            sInfo = sAttribAcc(I - 1).Split(CChar(sPdelim))
+            ' Each entry must hold the delimiter, or sInfo(1) is out of range. The explanation
+            ' after the first delimiter may hold more.
+            sInfo = Split(sAttribAcc(I - 1), sPdelim, 2)
             EditNode.Add("/metadata/dataqual/attracc", "/attraccr", "qattracc", _
             "<attraccv>" & sInfo(0) & "</attraccv><attracce>" & sInfo(1) & "</attracce>")
         Next
@@ -45,9 +46,9 @@ Public Class frmTabAttributeAccuracy
         If frmAttribAcc.getUpdated Then 'add user into to both listbox & stringcollection
             sTempAttrib = frmAttribAcc.getAttrib
             sAttribAcc.Add(sTempAttrib)
-            ' The shown text swaps the delimiter for ":  ", so "95%£Checked" shows as "95%:
+            ' The shown text swaps the first delimiter for ":  ", so "95%£Checked" shows as "95%:
             ' Checked".
-            sTempAttrib = Replace(sTempAttrib, sPdelim, ":  ", 1, -1, Microsoft.VisualBasic.CompareMethod.Binary)
+            sTempAttrib = Replace(sTempAttrib, sPdelim, ":  ", 1, 1, Microsoft.VisualBasic.CompareMethod.Binary)
             lboxAttribAcc.Items.Add(sTempAttrib)
             editXMLFile()
         End If
@@ -88,7 +89,7 @@ Public Class frmTabAttributeAccuracy
 
             'now replace the edited line in the listbox:
             sTempAttrib = Replace(sTempAttrib, sPdelim, ":  ", _
-            1, -1, Microsoft.VisualBasic.CompareMethod.Binary)
+            1, 1, Microsoft.VisualBasic.CompareMethod.Binary)
             lboxAttribAcc.Items.RemoveAt(iSelectedIndex)
             lboxAttribAcc.Items.Insert(iSelectedIndex, sTempAttrib)
             editXMLFile()

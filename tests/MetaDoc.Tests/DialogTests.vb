@@ -39,6 +39,13 @@ Public Class DialogTests
         Assert.False(dlg2.btnOK.Enabled)
         dlg2.btnCancel.PerformClick()
         Assert.Equal("1£old", dlg2.getAttrib())
+
+        ' An explanation may hold the delimiter.
+        Dim dlg3 As New frmAttribAcc("95%£Costs £5 a sample")
+        dlg3.Show()
+        Assert.Equal("Costs £5 a sample", dlg3.txtExplain.Text)
+        dlg3.btnOK.PerformClick()
+        Assert.Equal("95%£Costs £5 a sample", dlg3.getAttrib())
     End Sub
 
     <Fact>
