@@ -84,10 +84,17 @@ Public Class frmAttributes
         ' try and set the parent node from the treenodecollection
         Dim tn As TreeNode = frmTabDetailedDescription.selectedNode
         If Not IsNothing(tn) Then
-            ' FindString picks the first item that begins with the node text, or -1, which leaves
+            ' Pick the first listed entry that is this very node, or -1, which leaves
             ' no parent chosen. Setting SelectedIndex raises SelectedIndexChanged and rechecks the
             ' OK button.
-            combo_parentnode.SelectedIndex = combo_parentnode.FindString(tn.Text)
+            Dim iSel As Integer = -1
+            For iP As Integer = 1 To parentNodes.Count
+                If parentNodes(iP) Is tn Then
+                    iSel = iP - 1
+                    Exit For
+                End If
+            Next
+            combo_parentnode.SelectedIndex = iSel
         End If
 
         ' build a one line summary e.g. domain type and value or min/max

@@ -105,6 +105,8 @@ Public Class EntityTests
     <Fact>
     Public Sub EditingAnAttributeLabelChangesIt()
         Dim t = Tab()
+        ' An entity whose label begins with the next one's is listed first among the parents.
+        AddEntity("Roads 2")
         AddEntity("Roads")
         AddAttribute("Surface")
         Dim n = t.treeview_elements.SelectedNode
