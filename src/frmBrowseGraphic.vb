@@ -43,8 +43,8 @@ Partial Public Class frmBrowseGraphic
 
         End If
 
-        ' The string must hold at least two delimiters, or reading sAr(1) or sAr(2) fails.
-        Dim sAr() As String = Split(sBrowseG, sDelim)
+        ' The string must hold at least two delimiters, or splitBrowseG fails.
+        Dim sAr() As String = splitBrowseG(sBrowseG)
 
         txtFilename.Text = sAr(0)
         txtDescribe.Text = sAr(1)
@@ -75,6 +75,11 @@ Partial Public Class frmBrowseGraphic
             Exit Sub
         End If
 
+        If txtFilename.Text.Contains(sDelim) Then
+            MessageBox.Show("The filename cannot contain the character " & sDelim & ".", "Incomplete description error", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
+            Exit Sub
+        End If
+
         If cboxFtype.Text = "" Then
             MessageBox.Show("Please choose a file type.", "Incomplete description error", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
             Exit Sub
@@ -95,6 +100,16 @@ Partial Public Class frmBrowseGraphic
 
         Me.Close()
     End Sub
+
+    ''' <summary>
+    ''' Splits filename£description£code into its three parts. The filename ends at the first
+    ''' delimiter and the code follows the last, so the description may hold the delimiter.
+    ''' </summary>
+    Public Shared Function splitBrowseG(ByVal s As String) As String()
+        Dim iFirst As Integer = s.IndexOf(sDelim)
+        Dim iLast As Integer = s.LastIndexOf(sDelim)
+        Return New String() {s.Substring(0, iFirst), s.Substring(iFirst + 1, iLast - iFirst - 1), s.Substring(iLast + 1)}
+    End Function
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
         'user has clicked cancel button - close this form,but do not save any data
         bUpdate = False
