@@ -49,7 +49,8 @@ Public Class frmEAcite
     End Function
 
     Private Sub button_example_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles button_example.Click
-        Dim d As New dialog_help("EAcite")
-        d.ShowDialog()
+        Using d As New dialog_help("EAcite")
+            d.ShowDialog()
+        End Using
     End Sub
 End Class
