@@ -22,6 +22,7 @@ Public Class frmEAover
         For I = 0 To intCount
             lboxCite.Items.Add(sCites.Item(I))
         Next
+        Call validateOK()
 
     End Sub
 
