@@ -11,6 +11,7 @@ Public Class frmGPoly
         ' mod
         sPolyCol = New Specialized.StringCollection
         iNpolyEx = 0
+        bChange = False
 
     End Sub
 
@@ -27,6 +28,7 @@ Public Class frmGPoly
         ' mod
         sPolyCol = sToEdit
         iNpolyEx = sPolyCol.Count
+        bChange = False
 
         ' Each exclusion ring takes two entries after the outer pair, so a count of 6 gives (6 -
         ' 2) / 2 = 2 rings.
@@ -91,6 +93,7 @@ Public Class frmGPoly
                 txtOuter.Text = sT
                 Panel1.Enabled = True
             End If
+            geoDialog.Dispose()
             ' otherwise edit current
         Else
             Dim geoDialog As New frmPolyEdit(sPolyCol(0), sPolyCol(1))    ' geoix editor
@@ -109,6 +112,7 @@ Public Class frmGPoly
                 txtOuter.Text = sT
 
             End If
+            geoDialog.Dispose()
         End If
 
     End Sub
@@ -137,6 +141,7 @@ Public Class frmGPoly
             sT = sT.Replace(sPdelim, "  ")
             lboxExRing.Items.Add(sT)
         End If
+        geoDialog.Dispose()
     End Sub
 
     Private Sub btnExEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExEdit.Click
@@ -179,6 +184,7 @@ Public Class frmGPoly
                 lboxExRing.Items.Insert(iI, sT)
                 lboxExRing.Items.RemoveAt(iI + 1)
             End If
+            geoDialog.Dispose()
         End If
         ' Both buttons stay disabled until the user selects a row again.
         btnExEdit.Enabled = False
@@ -250,5 +256,6 @@ Public Class frmGPoly
         Dim helpDialog As New dialog_help("GPoly")
 
         helpDialog.ShowDialog()
+        helpDialog.Dispose()
     End Sub
 End Class
