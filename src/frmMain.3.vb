@@ -65,10 +65,13 @@ Partial Public Class frmMain
                 Try
                     iDate = Convert.ToInt32(sDateAccept)
                     MessageBox.Show(iDate.ToString, "converted integer", MessageBoxButtons.OK)
+                Catch Except As System.OverflowException
+                    ' Ten-digit values above 2,147,483,647 overflow Int32; the maximum check
+                    ' below clamps them.
+                    iDate = Integer.MaxValue
                 Catch Except As System.Exception
                     bTrans = False
-                    ' A failed conversion leaves iDate at -10. That includes ten-digit values
-                    ' above 2,147,483,647, which overflow Int32. The minimum check below then
+                    ' Any other failed conversion leaves iDate at -10. The minimum check below then
                     ' still rewrites sCandidate to "cc10000" and shows its message while bTrans
                     ' stays False.
                     iDate = -10
@@ -535,7 +538,7 @@ Partial Public Class frmMain
                 End If
                 If Not f11.rdoTRange.Checked Then
                     'single or multiple dates, hopefully no conversion is necessary or applied use of rdoTUnknown
-                    For iTimeNode = 1 To iCountTime
+                    For iTimeNode = 1 To frmTabBasicInfo.IDtimeper.Count
                         Begin1 = CType(frmTabBasicInfo.IDtimeper.Item(iTimeNode), SngDateTime)
                         BuiltString = Begin1.SngDate & "  " & Begin1.TimeOfDay
                         f11.lboxTime.Items.Add(BuiltString)
@@ -558,7 +561,7 @@ Partial Public Class frmMain
                     frmTabBasicInfo.IDtimeper = New Collection
                 End If
                 If Not f11.rdoTRange.Checked Then
-                    For iTimeNode = 1 To iCountTime
+                    For iTimeNode = 1 To frmTabBasicInfo.IDtimeper.Count
                         beginG = CType(frmTabBasicInfo.IDtimeper.Item(iTimeNode), GeolAge)
                         BuiltString = beginG.TimeScale & "  " & beginG.Estim
                         f11.lboxTime.Items.Add(BuiltString)
