@@ -329,7 +329,7 @@ Partial Public Class frmMain
                 sWarning = "UTM Zone Number of " & sValue & " below minimum of -60." & ControlChars.CrLf
                 sWarning = sWarning & "Value truncated to -60."
                 MessageBox.Show(sWarning, sCaption, MessageBoxButtons.OK, MessageBoxIcon.Error)
-                sIntegerVal = "0"
+                sIntegerVal = "-60"
             Else
                 sIntegerVal = sValue
             End If
