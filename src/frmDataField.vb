@@ -15,7 +15,7 @@ Public Class frmDataField
         InitializeComponent()
         bUpdate = False
         sDataField = sField
-        ' A new field is "£££"; one read from a file has a fifth, empty part, which is ignored.
+        ' A new field is "£££".
         Dim p() As String = Split(sField, sPdelim)
         txtName.Text = p(0)
         txtMissing.Text = p(1)

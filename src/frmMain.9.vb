@@ -314,7 +314,7 @@ Partial Public Class frmMain
                 ' A "delim" marker with its text value is kept as written. Only the numeric width
                 ' below is checked.
                 sTemp1 &= sTdelim & sPdelim & sHold1
-            Else
+            ElseIf oList(x).SelectNodes("dfwidth").Count > 0 Then
                 oNode = oList(x).SelectNodes("dfwidth")
                 sHold1 = oNode(0).InnerText.Trim
                 chkInteger(sHold1, yda, yF)
@@ -342,7 +342,7 @@ Partial Public Class frmMain
                     sHold1 = ""
                 End If
             End If
-            sArray = Split(sHold1, sPdelim)
+            sArray = Split(sTemp1, sPdelim)
             yda = sArray.GetLength(0)
             If yda < 4 Then
                 sTemp1 &= sPdelim
@@ -686,6 +686,10 @@ Partial Public Class frmMain
             End If
             If s1.Length > 6 Then
                 iDay = Convert.ToInt32(Mid(s1, 7, 2))
+            End If
+            If iYr < 1 OrElse iMonth < 1 OrElse iMonth > 12 OrElse iDay < 1 OrElse _
+                    iDay > Date.DaysInMonth(iYr, iMonth) Then
+                bCheck = False
             End If
         Else
             sTemp = "Metadata date not an integer." & vbCrLf & _

@@ -348,8 +348,8 @@ Public Class frmTabDistributors
         s &= elem("deschead", g.Header) & elem("orienta", g.Orientation) & elem("casesens", g.CaseSensitive)
         s &= elem("authent", g.Authentic)
         If g.QuoteChar <> "" Then s &= elem("quotech", g.QuoteChar)
-        ' Each row is name £ missing value £ "width" or "delim" £ value; rows read from a file
-        ' carry one more £. One of dfwidthd and dfwidth is always written, as reopening needs it.
+        ' Each row is name £ missing value £ "width" or "delim" £ value. One of dfwidthd and
+        ' dfwidth is always written, as reopening needs it.
         For Each sRow As String In g.DataFields
             Dim p() As String = Split(sRow, frmMain.sPdelim)
             s &= "<datafiel>" & elem("dfieldnm", p(0)) & elem("missingv", p(1))
