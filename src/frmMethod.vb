@@ -44,6 +44,7 @@ Public Class frmMethod
         oCite = New CiteInfo
         bLWC = False
         oLWC = New CiteInfo
+        bUpdate = False
 
         ' For a new method the lists start empty and the fields stay blank.
         If sEditType = "N" Then
@@ -285,7 +286,7 @@ Public Class frmMethod
     Private Sub txtMDesc_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtMDesc.TextChanged
         ' This is the same rule as in cboxMType_SelectedIndexChanged, so either control can enable
         ' OK.
-        If txtMDesc.Text.Trim = "" Or cboxMType.SelectedIndex = -1 Then
+        If txtMDesc.Text.Trim = "" Or (cboxMType.SelectedIndex = -1 And cboxMType.Text = "") Then
             btnOK.Enabled = False
         Else
             btnOK.Enabled = True
@@ -293,7 +294,7 @@ Public Class frmMethod
     End Sub
 
     Private Sub cboxMType_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboxMType.SelectedIndexChanged
-        If txtMDesc.Text.Trim = "" Or cboxMType.SelectedIndex = -1 Then
+        If txtMDesc.Text.Trim = "" Or (cboxMType.SelectedIndex = -1 And cboxMType.Text = "") Then
             btnOK.Enabled = False
         Else
             btnOK.Enabled = True
