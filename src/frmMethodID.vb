@@ -11,6 +11,7 @@ Public Class frmMethodID
     ' This call is required by the Windows Form Designer.
     InitializeComponent()
     sKeyDesc = ""
+    bUpdate = False
     ' Add any initialization after the InitializeComponent() call.
 
   End Sub
@@ -21,6 +22,7 @@ Public Class frmMethodID
     InitializeComponent()
     ' Add any initialization after the InitializeComponent() call.
     sKeyDesc = sKeyToEdit
+    bUpdate = False
   End Sub
 
   Private Sub frmMethodID_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -29,9 +31,9 @@ Public Class frmMethodID
     If sKeyDesc = "" Then
       Exit Sub
     End If
-    ' The entry must hold the delimiter, since arr(1) is read: "None£soil" gives thesaurus "None"
-    ' and keywords "soil".
-    arr = Split(sKeyDesc, sKdelim)
+    ' Split at the first delimiter only: "None£soil" gives thesaurus "None"
+    ' and keywords "soil"; without a delimiter only the thesaurus is set.
+    arr = Split(sKeyDesc, sKdelim, 2)
     m = cboxThesaurus.FindStringExact(arr(0))
     ' A name not in the list is put in as typed text, which OK saves as it does a listed one.
     If m = -1 Then
@@ -39,7 +41,9 @@ Public Class frmMethodID
     Else
       cboxThesaurus.SelectedIndex = m
     End If
-    txtKeywords.Text = arr(1)
+    If arr.Length > 1 Then
+      txtKeywords.Text = arr(1)
+    End If
   End Sub
 
   Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
@@ -90,5 +94,6 @@ Public Class frmMethodID
   Private Sub button_example_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles button_example.Click
     Dim d As New dialog_help("MethodID")
     d.ShowDialog()
+    d.Dispose()
   End Sub
 End Class

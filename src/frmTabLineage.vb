@@ -41,10 +41,10 @@ Public Class frmTabLineage
             ' A method's identifiers and citations are appended to its string in list order.
             For idx = 1 To tmpMeth.MethodID.Count
 
-                ' Each MethodID entry must hold sPdelim: text before it becomes methkt, text after
-                ' it the keyword lines. Without the delimiter keywords(1) does not exist and the
-                ' rewrite throws.
-                Dim keywords() As String = tmpMeth.MethodID(idx - 1).Split(CStr(sPdelim))
+                ' Each MethodID entry must hold sPdelim: text before its first one becomes methkt,
+                ' all text after it the keyword lines. Without the delimiter keywords(1) does not
+                ' exist and the rewrite throws.
+                Dim keywords() As String = Split(tmpMeth.MethodID(idx - 1), sPdelim, 2)
                 tmpstring = tmpstring & "<methodid><methkt>" & keywords(0) & "</methkt>"
 
                 ' Lines split on the line feed, which ends a typed line with either line end; the
