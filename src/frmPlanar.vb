@@ -482,6 +482,10 @@ endRoutine:
         Dim sChoice As String = sPvalues(0)
 
         If sChoice = "" Then
+            sChoice = cboxGrid.Text
+            sPvalues(0) = sChoice
+        End If
+        If sChoice = "" Then
             sChoice = "Please specify a grid system."
             MessageBox.Show(sChoice, "Error in selecting parameters to enter", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Return
