@@ -690,8 +690,8 @@ Public Class frmPlanarParams
         ' Runs on both checking and unchecking. Because the two buttons share pnlOblique, picking
         ' one unchecks the other, so a single click raises both handlers: one turns its widgets on
         ' and the other turns its own set off. The key is the projection name from index 1 when
-        ' filled, otherwise the system name. Only "Mercator", "Oblique Mercator" and "Polar
-        ' Stereographic" are acted on.
+        ' filled, otherwise the system name. Only "Mercator", "Oblique Mercator", "Polar
+        ' Stereographic" and "Universal Polar Stereographic" are acted on.
         Dim sTemp As String
         sTemp = sParArray(0)
         If sParArray(1) = "" Then
@@ -715,7 +715,7 @@ Public Class frmPlanarParams
                     chkAzLong.Checked = True
                     numAzLong.Value = 0
                     numAzLong.Enabled = True
-                Case "Polar Stereographic"
+                Case "Polar Stereographic", "Universal Polar Stereographic"
                     Call setStdParallel(1)
             End Select
         Else
@@ -729,7 +729,7 @@ Public Class frmPlanarParams
                     numAzAngle.Enabled = False
                     chkAzLong.Checked = False
                     numAzLong.Enabled = False
-                Case "Polar Stereographic"
+                Case "Polar Stereographic", "Universal Polar Stereographic"
                     chkStd1.Checked = False
                     numStdP1.Enabled = False
             End Select
@@ -766,7 +766,7 @@ Public Class frmPlanarParams
                     chkObLiLong2.Checked = True
                     numObLiLong2.Value = 0
                     numObLiLong2.Enabled = True
-                Case "Polar Stereographic"
+                Case "Polar Stereographic", "Universal Polar Stereographic"
                     chkProjOrig.Checked = True
                     numProjOrig.Enabled = True
                     numProjOrig.Value = 0
@@ -786,7 +786,7 @@ Public Class frmPlanarParams
                     numObLiLong1.Enabled = False
                     chkObLiLong2.Checked = False
                     numObLiLong2.Enabled = False
-                Case "Polar Stereographic"
+                Case "Polar Stereographic", "Universal Polar Stereographic"
                     chkProjOrig.Checked = False
                     numProjOrig.Enabled = False
             End Select
