@@ -41,7 +41,9 @@ Public Class frmStdOrder
         txtFees.Text = ""
         txtOrder.Text = ""
         txtTurnaround.Text = ""
-        cDigiFormIndex = oStdOrder.DigitalForms
+        For Each formKey As Object In oStdOrder.DigitalForms
+            cDigiFormIndex.Add(formKey)
+        Next
         numberOfDFs = cDigiFormIndex.Count
         ' A non-digital form takes precedence over any digital forms. Panel1 is disabled so the
         ' delivery type cannot be switched for an existing order.
