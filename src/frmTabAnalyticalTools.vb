@@ -130,10 +130,10 @@ Public Class frmTabAnalyticalTools
             sSecInfo = ""
 
             ' Tool Description
-            sSecInfo = sSecInfo & "<tooldesc>" & myTool.ToolDesc & "</tooldesc>"
+            sSecInfo = sSecInfo & "<tooldesc>" & System.Security.SecurityElement.Escape(myTool.ToolDesc) & "</tooldesc>"
 
             ' Tool Access
-            sSecInfo = sSecInfo & "<toolacc><onlink>" & myTool.ToolLink & "</onlink><toolinst>" & myTool.ToolAccess & "</toolinst><toolcomp>" & myTool.ToolOS & "</toolcomp></toolacc>"
+            sSecInfo = sSecInfo & "<toolacc><onlink>" & System.Security.SecurityElement.Escape(myTool.ToolLink) & "</onlink><toolinst>" & System.Security.SecurityElement.Escape(myTool.ToolAccess) & "</toolinst><toolcomp>" & System.Security.SecurityElement.Escape(myTool.ToolOS) & "</toolcomp></toolacc>"
 
             ' Tool Contact
             If myTool.boolContact Then
