@@ -52,6 +52,7 @@ Public Class frmTabAttributeAccuracy
             lboxAttribAcc.Items.Add(sTempAttrib)
             editXMLFile()
         End If
+        frmAttribAcc.Dispose()
     End Sub
     Private Sub btnEditAttribAcc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEditAttribAcc.Click
         Dim iRows As Integer, frmAttribAcc As frmAttribAcc
@@ -94,6 +95,7 @@ Public Class frmTabAttributeAccuracy
             lboxAttribAcc.Items.Insert(iSelectedIndex, sTempAttrib)
             editXMLFile()
         End If
+        frmAttribAcc.Dispose()
 
         'Must call the buttons disabled here:
         btnEditAttribAcc.Enabled = False
@@ -133,6 +135,7 @@ Public Class frmTabAttributeAccuracy
     Private Sub button_example_Click(ByVal sender As System.Object, ByVal e As EventArgs) Handles button_example.Click
         Dim dialog As New dialog_help("AttributeAccuracy")
         dialog.ShowDialog()
+        dialog.Dispose()
     End Sub
 
 End Class
