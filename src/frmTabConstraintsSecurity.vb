@@ -37,6 +37,7 @@ Public Class frmTabConstraintsSecurity
         Dim newForm As dialog_help
         newForm = New dialog_help("ConstraintsSecurity")
         newForm.ShowDialog()
+        newForm.Dispose()
 
     End Sub
 End Class
