@@ -50,11 +50,12 @@ Public Class frmTabMiscellaneous
             Dim sStream As String = BrGraphicForm.getBrowseG
             sBrowseGraphics.Add(sStream) 'send the stream to a variable for the save writing
             ' now put the display portion (tne name and desciption) into a listbox
-            Dim BrStr() As String = Split(sStream, sPdelim)
-            ' The list shows only the first two delimited fields of the stream.
+            Dim BrStr() As String = frmBrowseGraphic.splitBrowseG(sStream)
+            ' The list shows only the name and the description.
             sStream = BrStr(0) & "    " & BrStr(1)
             Me.lboxBrGraphic.Items.Add(sStream)
         End If
+        BrGraphicForm.Dispose()
     End Sub
 
     Private Sub btnGraphicEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGraphicEdit.Click
@@ -81,7 +82,7 @@ Public Class frmTabMiscellaneous
                 'get the new Graphic stream via the property page
                 sBrowseGraphics.Insert(iVariableindexNUM, EditBrowseGraphicFrame.getBrowseG)
                 ' now put the display portion (tne new name and desciption) back into the listbox
-                Dim GraphS() As String = Split(EditBrowseGraphicFrame.getBrowseG, sPdelim)
+                Dim GraphS() As String = frmBrowseGraphic.splitBrowseG(EditBrowseGraphicFrame.getBrowseG)
                 sVariableStream = GraphS(0) & "    " & GraphS(1)
                 ' The new entry goes in at the same index first, which pushes the old entry to
                 ' index+1; the two RemoveAt calls below depend on that order.
@@ -91,6 +92,7 @@ Public Class frmTabMiscellaneous
                 sBrowseGraphics.RemoveAt(iConstant)
                 Me.lboxBrGraphic.Items.RemoveAt(iConstant)
             End If
+            EditBrowseGraphicFrame.Dispose()
             ' The buttons are turned off because the selection no longer matches after the insert
             ' and remove.
             Me.btnGraphicEdit.Enabled = False
@@ -125,6 +127,7 @@ Public Class frmTabMiscellaneous
         Xreffrm.ShowDialog()
         'get back data 
         If Xreffrm.getUpdated() = False Then
+            Xreffrm.Dispose()
             Exit Sub
         End If
         XrefData = Xreffrm.getNewCite
@@ -132,6 +135,7 @@ Public Class frmTabMiscellaneous
         If bXreflwc = True Then
             XrefLWCData = Xreffrm.getNewLWC
         End If
+        Xreffrm.Dispose()
 
         'save the data
         XRefBase.Add(XrefData)
@@ -196,6 +200,7 @@ Public Class frmTabMiscellaneous
                 Me.btnXRefEdit.Enabled = False
                 Me.btnXRefDelete.Enabled = False
             End If
+            EditXRefFrame.Dispose()
         End If
     End Sub
 
@@ -259,13 +264,12 @@ Public Class frmTabMiscellaneous
 
         ' sBrowseGraphics is 0-based, so item i-1 is read.
         For i As Integer = sBrowseGraphics.Count To 1 Step -1
-            ' Each stored graphic needs at least three fields, because index 2 is read. CChar uses
-            ' only the first character of sPdelim.
-            graphicKeys = sBrowseGraphics(i - 1).Split(CChar(sPdelim))
+            ' Each stored graphic needs at least three fields.
+            graphicKeys = frmBrowseGraphic.splitBrowseG(sBrowseGraphics(i - 1))
             graphicText = ""
-            graphicText = graphicText & "<browsen>" & graphicKeys(0) & "</browsen>" & _
-                "<browsed>" & graphicKeys(1) & "</browsed>" & _
-                "<browset>" & graphicKeys(2) & "</browset>"
+            graphicText = graphicText & "<browsen>" & System.Security.SecurityElement.Escape(graphicKeys(0)) & "</browsen>" & _
+                "<browsed>" & System.Security.SecurityElement.Escape(graphicKeys(1)) & "</browsed>" & _
+                "<browset>" & System.Security.SecurityElement.Escape(graphicKeys(2)) & "</browset>"
             editNode.Add("/metadata/idinfo", "/native", "browse", graphicText)
         Next
     End Sub
