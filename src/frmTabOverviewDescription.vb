@@ -128,10 +128,10 @@ Public Class frmTabOverviewDescription
             eao = CType(cEAttrOver.Item(i), EAoverClass)
             sAdd = ""
 
-            sAdd = sAdd & "<eaover>" & eao.Overview & "</eaover>"
+            sAdd = sAdd & "<eaover>" & System.Security.SecurityElement.Escape(eao.Overview) & "</eaover>"
             For j = 1 To eao.DetailCite.Count
                 ' DetailCite is read from index 0, unlike the 1-based collection above.
-                sAdd = sAdd & "<eadetcit>" & eao.DetailCite.Item(j - 1) & "</eadetcit>"
+                sAdd = sAdd & "<eadetcit>" & System.Security.SecurityElement.Escape(eao.DetailCite.Item(j - 1)) & "</eadetcit>"
             Next
 
             editNode.Add("/metadata/eainfo", "/detailed", "overview", sAdd)
