@@ -39,7 +39,7 @@ Public Class frmTabPositionalAccuracy
             ' An entry without the delimiter leaves sArray(1) out of range, and pieces after the
             ' second are dropped.
             sArray = sHorPos.Split(delemi)
-            EditNode.Add("/metadata/dataqual/posacc/horizpa", "/horizpar", "qhorizpa", "<horizpav>" & sArray(0) & "</horizpav><horizpae>" & sArray(1) & "</horizpae>")
+            EditNode.Add("/metadata/dataqual/posacc/horizpa", "/horizpar", "qhorizpa", "<horizpav>" & sArray(0) & "</horizpav><horizpae>" & System.Security.SecurityElement.Escape(sArray(1)) & "</horizpae>")
         Next
 
         '##VERTICAL SUBSET---------------
@@ -48,7 +48,7 @@ Public Class frmTabPositionalAccuracy
             delemi = New Char() {CChar(sPdelim)}
             ' Same split rule as the horizontal entries.
             sTArray = sVertPos.Split(delemi)
-            EditNode.Add("/metadata/dataqual/posacc/vertacc", "/vertaccr", "qvertpa", "<vertaccv>" & sTArray(0) & "</vertaccv><vertacce>" & sTArray(1) & "</vertacce>")
+            EditNode.Add("/metadata/dataqual/posacc/vertacc", "/vertaccr", "qvertpa", "<vertaccv>" & sTArray(0) & "</vertaccv><vertacce>" & System.Security.SecurityElement.Escape(sTArray(1)) & "</vertacce>")
         Next
     End Sub
 
@@ -68,6 +68,7 @@ Public Class frmTabPositionalAccuracy
             lboxHPosAcc.Items.Add(sLegalStr)
             editXMLFile()
         End If
+        legDia.Dispose()
     End Sub
 
     Private Sub btnEditHPosAcc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEditHPosAcc.Click
@@ -94,6 +95,7 @@ Public Class frmTabPositionalAccuracy
                 lboxHPosAcc.Items.Insert(lboxCurrentItem, sLegalStr)
                 editXMLFile()
             End If
+            legDia.Dispose()
             ' Both buttons stay off until the selection changes again.
             btnEditHPosAcc.Enabled = False
             btnDelHPosAcc.Enabled = False
@@ -135,6 +137,7 @@ Public Class frmTabPositionalAccuracy
             lboxVPosAcc.Items.Add(sLegalStr)
             editXMLFile()
         End If
+        legDia.Dispose()
     End Sub
 
     Private Sub btnEditVPosAcc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEditVPosAcc.Click
@@ -160,6 +163,7 @@ Public Class frmTabPositionalAccuracy
                 lboxVPosAcc.Items.Insert(lboxCurrentItem, sLegalStr)
                 editXMLFile()
             End If
+            legDia.Dispose()
             btnEditVPosAcc.Enabled = False
             btnDelVPosAcc.Enabled = False
         Else
