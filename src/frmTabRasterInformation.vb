@@ -28,6 +28,7 @@ Public Class frmTabRasterInformation
     Private Sub button_example_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles button_example.Click
         Dim dHelp As New dialog_help("RasterInformation")
         dHelp.ShowDialog()
+        dHelp.Dispose()
 
     End Sub
 End Class
