@@ -338,8 +338,8 @@ Public Class frmTabTaxonomy
             oSubDoc = xmlTaxonClass.GetElementsByTagName("taxoncl")
             ' Every taxoncl must already have taxonrn and taxonrv children, and
             ' xmlNewTaxonClassNode always creates both.
-            oSubDoc.Item(ltaxN).SelectSingleNode("taxonrn").InnerXml = curTaxa.RankName
-            oSubDoc.Item(ltaxN).SelectSingleNode("taxonrv").InnerXml = curTaxa.RankValue
+            oSubDoc.Item(ltaxN).SelectSingleNode("taxonrn").InnerText = curTaxa.RankName
+            oSubDoc.Item(ltaxN).SelectSingleNode("taxonrv").InnerText = curTaxa.RankValue
             '----completely re-do the common names for this rank
             Dim oComName As XmlNodeList
             Dim sComNames() As String
@@ -522,8 +522,7 @@ Public Class frmTabTaxonomy
 
         ' Row 0 is the root, so the whole document is saved as it stands.
         If iTaxa = 0 Then
-            SaveTaxonDialog.ShowDialog()
-            fileName = SaveTaxonDialog.FileName
+            If SaveTaxonDialog.ShowDialog() = Windows.Forms.DialogResult.OK Then fileName = SaveTaxonDialog.FileName
             ' An empty file name aborts the save with a message.
             If fileName <> "" Then
                 'save entire XML to file
@@ -595,8 +594,7 @@ Public Class frmTabTaxonomy
         ' Reparsing into a new document makes the outermost copied node the file's root element.
         xmlNewTree.LoadXml(strT)
 
-        SaveTaxonDialog.ShowDialog()
-        fileName = SaveTaxonDialog.FileName
+        If SaveTaxonDialog.ShowDialog() = Windows.Forms.DialogResult.OK Then fileName = SaveTaxonDialog.FileName
         If fileName <> "" Then
             'save this XML to file
             xmlNewTree.Save(fileName)
@@ -686,9 +684,9 @@ Public Class frmTabTaxonomy
             'if just read in an exported taxonomy then have the export xml structure
             If int4 = 0 Then
                 ' An empty tree is simply replaced by the imported one.
-                strExpTax = xmlNewTree.DocumentElement.OuterXml
-                ' Loading the imported root's OuterXml instead of the whole file drops any
-                ' declaration or comments around it. That keeps InnerXml starting with
+                strExpTax = xmlNewTree.GetElementsByTagName("taxoncl").Item(0).OuterXml
+                ' Loading the first imported taxoncl's OuterXml instead of the whole file drops
+                ' any declaration, comments or other elements around it. That keeps InnerXml starting with
                 ' "<taxoncl>", as editXMLFile expects.
                 xmlTaxonClass.LoadXml(strExpTax)
                 foundExpXML = True
@@ -754,8 +752,8 @@ Public Class frmTabTaxonomy
                 oSubDoc = xmlNewTree.GetElementsByTagName("taxoncl")
                 int1 = oSubDoc.Count - 1
                 ' The comparison is exact and case-sensitive on the whole text node.
-                strT = "taxonrn[text() = '" & strR & "']"
-                strU = "taxonrv[text() = '" & strV & "']"
+                strT = "taxonrn[text() = " & xpathLiteral(strR) & "]"
+                strU = "taxonrv[text() = " & xpathLiteral(strV) & "]"
                 foundMatch = False
                 foundEmpirePresent = False
                 int2 = 0
@@ -831,6 +829,13 @@ Public Class frmTabTaxonomy
             End If
         End If
     End Sub
+
+    ' ------------------------
+    Private Function xpathLiteral(ByVal s As String) As String
+        If Not s.Contains("'") Then Return "'" & s & "'"
+        If Not s.Contains("""") Then Return """" & s & """"
+        Return "concat('" & s.Replace("'", "',""'"",'") & "')"
+    End Function
 
     ' ------------------------
     Public Sub lboxLinneausBuild()
@@ -1356,13 +1361,13 @@ Public Class frmTabTaxonomy
             Dim sTax As String() = sTaxKeywords.Item(i - 1).Split(CChar(sPdelim))
             Dim sTaxKey As String()
             Dim b As Integer
-            sValue = sValue & "<taxonkt>" & sTax(0) & "</taxonkt>"
+            sValue = sValue & "<taxonkt>" & System.Security.SecurityElement.Escape(sTax(0)) & "</taxonkt>"
             ' The keywords split on the line feed, which ends a typed line with either line end;
             ' Trim below removes a leftover carriage return. "a" CR LF "b" splits into "a" CR and
             ' "b" and is written as a and b.
             sTaxKey = sTax(1).Trim.Split(CChar(vbLf))
             For b = 0 To sTaxKey.GetUpperBound(0)
-                sValue = sValue & "<taxonkey>" & sTaxKey(b).Trim & "</taxonkey>"
+                sValue = sValue & "<taxonkey>" & System.Security.SecurityElement.Escape(sTaxKey(b).Trim) & "</taxonkey>"
             Next
             editNode.Add("/metadata/idinfo/taxonomy", "keywtax", "keywtax", sValue)
         Next
@@ -1372,7 +1377,7 @@ Public Class frmTabTaxonomy
             Dim sValue As String = ""
             ' Collection items are 1-based and StringCollection items 0-based, so item i of
             ' cntVouchers and item i - 1 of sVSpecimen belong to the same voucher.
-            sValue = sValue & "<specimen>" & sVSpecimen.Item(i - 1) & "</specimen>"
+            sValue = sValue & "<specimen>" & System.Security.SecurityElement.Escape(sVSpecimen.Item(i - 1)) & "</specimen>"
             sValue = sValue & "<reposit>"
             sValue = sValue & editNode.createContactInfo(CType(cntVouchers.Item(i), ContactInfo))
             sValue = sValue & "</reposit>"
@@ -1402,7 +1407,7 @@ Public Class frmTabTaxonomy
             sValue = sValue & editNode.createCiteInfo(CType(citeTaxSys.Item(i), CiteInfo), CBool(boolTaxSys.Item(i)), CType(citeTaxSysLWC.Item(i), CiteInfo))
             sValue = sValue & "</classcit>"
             ' sTaxSysMods is 0-based, so index i - 1 pairs with item i of the three Collections.
-            sValue = sValue & "<classmod>" & sTaxSysMods.Item(i - 1) & "</classmod>"
+            sValue = sValue & "<classmod>" & System.Security.SecurityElement.Escape(sTaxSysMods.Item(i - 1)) & "</classmod>"
             editNode.Add("/metadata/idinfo/taxonomy/taxonsys", "classsys", "classsys", sValue)
         Next
 
