@@ -114,6 +114,7 @@ Public Class frmTaxKey
         FileHelp = New dialog_help("TaxKey")
 
         FileHelp.ShowDialog()
+        FileHelp.Dispose()
 
     End Sub
 
