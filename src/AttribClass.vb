@@ -89,8 +89,8 @@ Public Class AttribClass
         Get
             Return Me.dValueAcc
         End Get
-        Set(ByVal strValue As Decimal)
-            Me.dValueAcc = strValue
+        Set(ByVal Value As Decimal)
+            Me.dValueAcc = Value
         End Set
     End Property
     Public Property AccExplain() As String

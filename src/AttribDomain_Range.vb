@@ -69,8 +69,8 @@ Public Class AttribDomain_Range
         Get
             Return Me.dMeasResolve
         End Get
-        Set(ByVal strValue As Decimal)
-            Me.dMeasResolve = strValue
+        Set(ByVal Value As Decimal)
+            Me.dMeasResolve = Value
         End Set
     End Property
 

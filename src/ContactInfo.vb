@@ -26,8 +26,8 @@ Public Class ContactInfo
         Get
             Return Me.m_bConPrimPerson
         End Get
-        Set(ByVal strValue As Boolean)
-            Me.m_bConPrimPerson = strValue
+        Set(ByVal Value As Boolean)
+            Me.m_bConPrimPerson = Value
         End Set
     End Property
     Public Property Person() As String

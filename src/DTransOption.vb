@@ -24,16 +24,16 @@ Public Class DTransOption
         Get
             Return Me.bOnline
         End Get
-        Set(ByVal strValue As Boolean)
-            Me.bOnline = strValue
+        Set(ByVal Value As Boolean)
+            Me.bOnline = Value
         End Set
     End Property
     Public Property boolOffline() As Boolean
         Get
             Return Me.bOffline
         End Get
-        Set(ByVal strValue As Boolean)
-            Me.bOffline = strValue
+        Set(ByVal Value As Boolean)
+            Me.bOffline = Value
         End Set
     End Property
     'online stuff

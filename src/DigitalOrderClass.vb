@@ -83,8 +83,8 @@ Public Class DigitalOrderClass
         Get
             Return Me.bASCII
         End Get
-        Set(ByVal strValue As Boolean)
-            Me.bASCII = strValue
+        Set(ByVal Value As Boolean)
+            Me.bASCII = Value
         End Set
     End Property
     Public Property RecordDelim() As String

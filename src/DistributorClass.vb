@@ -80,16 +80,16 @@ Public Class DistributorClass
         Get
             Return Me.bSingle
         End Get
-        Set(ByVal strValue As Boolean)
-            Me.bSingle = strValue
+        Set(ByVal Value As Boolean)
+            Me.bSingle = Value
         End Set
     End Property
     Public Property boolRange() As Boolean
         Get
             Return Me.bRange
         End Get
-        Set(ByVal strValue As Boolean)
-            Me.bRange = strValue
+        Set(ByVal Value As Boolean)
+            Me.bRange = Value
         End Set
     End Property
     Public Property TimeAvail() As Collection
