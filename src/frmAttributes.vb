@@ -70,9 +70,9 @@ Public Class frmAttributes
         combo_parentnode.Items.Clear()
 
         ' Load the Parent node combobox with possible parents from the Tree View
-        Dim tastyMorsel As TreeNode
-        For Each tastyMorsel In frmTabDetailedDescription.treeNodes
-            recursiveTreeView(tastyMorsel)
+        Dim topNode As TreeNode
+        For Each topNode In frmTabDetailedDescription.treeNodes
+            recursiveTreeView(topNode)
         Next
 
         If combo_parentnode.Items.Count = 0 Then
