@@ -465,7 +465,6 @@ Partial Public Class frmMain
         Dim xmlTime As XmlDocument
         Dim xmlTimeInfo As XmlDocument
         Dim iTimeNode, iListIndex As Integer
-        Dim iCountTime As Integer
         Dim xmlList As XmlNodeList
         Dim TimeObj As CiteInfo
         Dim srcObjTime As SourceClass
@@ -488,7 +487,6 @@ Partial Public Class frmMain
         sXValue = ""
         iListIndex = 0
         iTimeNode = 0
-        iCountTime = 0
 
         ' sTimeInfo is the timeperd outer markup, so its root element is timeperd.
         xmlTime.LoadXml(sTimeInfo)
@@ -522,7 +520,6 @@ Partial Public Class frmMain
             '    the amount of copying from another object;  put another way,
             '    using the class data in the class code would be easier
             frmTabBasicInfo.IDtimeper = collTime
-            iCountTime = frmTabBasicInfo.IDtimeper.Count
             BuiltString = ""
             Dim Begin1, End1 As SngDateTime
 
