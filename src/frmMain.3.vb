@@ -202,9 +202,8 @@ Partial Public Class frmMain
                     ' child element; bare text or several children throw here.
                     xmlNodeOL.LoadXml(sXValue)
 
-                    ' The same CiteInfo instance is passed again and stored in objCitationLWork as
-                    ' well as objCitation. The author, date and title shown below are read after
-                    ' this second parse.
+                    ' openCite puts a new CiteInfo in the variable, so objCitation keeps the main
+                    ' citation. The author, date and title shown below are read from it.
                     openCite(xmlNodeOL, CiteInfo, bCiteOL)
 
                     If bCiteOL Then
