@@ -183,17 +183,9 @@ Public Class frmTabDistributors
         End If
         Dim pos As Integer = CInt(d.StdOrderColl(idx + 1))
         Dim o As StdOrderClass = CType(cStdOrderProc(pos), StdOrderClass)
-        ' frmStdOrder edits the order it is given, so it gets a copy and Cancel leaves the order
-        ' as it was.
-        Dim c As New StdOrderClass
-        c.NonDigitalForm = o.NonDigitalForm
-        c.Fees = o.Fees
-        c.Instructions = o.Instructions
-        c.Turnaround = o.Turnaround
-        For Each p As Object In o.DigitalForms
-            c.DigitalForms.Add(p)
-        Next
-        Dim f As New frmStdOrder(c)
+        ' frmStdOrder works on its own list of digital forms and writes the order only on OK,
+        ' so Cancel leaves the order as it was.
+        Dim f As New frmStdOrder(o)
         f.ShowDialog()
         If f.getUpdated() Then
             ' Replaced in place: inserted before the old entry, which is then removed.

@@ -105,6 +105,19 @@ Public Class StdOrderTests
         Dim nr = so.SelectNodes("digform/digtopt/onlinopt/computer/networka/networkr")
         Assert.Equal({"https://lakes.example/d.csv", "ftp://lakes.example/"}, nr.Cast(Of XmlNode).Select(Function(x) x.InnerText))
         Assert.Equal(1, frmTabDistributors.cDTransOpt.Count)
+
+        ' Cancel leaves the order as it was, a digital form deleted in the dialog included.
+        tab.lboxStdOrder.SelectedIndex = 0
+        Assert.Empty(UI.Answering(Sub() tab.btnEditStdOrder.PerformClick(), DialogResult.Cancel,
+            Function(w)
+                Dim s = TryCast(w, frmStdOrder)
+                If s Is Nothing Then Return False
+                s.lboxDigital.SelectedIndex = 0
+                s.btnDelDigital.PerformClick()
+                s.btnCancel.PerformClick()
+                Return True
+            End Function))
+        Assert.Equal(1, SavedOrder().SelectNodes("digform").Count)
     End Sub
 
     <Fact>
