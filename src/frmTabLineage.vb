@@ -35,7 +35,7 @@ Public Class frmTabLineage
             tmpMeth = cMethods.Item(i)
             Dim tmpstring As String = ""
 
-            tmpstring = "<methtype>" & tmpMeth.MethodType & "</methtype>"
+            tmpstring = "<methtype>" & System.Security.SecurityElement.Escape(tmpMeth.MethodType) & "</methtype>"
 
             Dim idx As Integer
             ' A method's identifiers and citations are appended to its string in list order.
@@ -45,7 +45,7 @@ Public Class frmTabLineage
                 ' all text after it the keyword lines. Without the delimiter keywords(1) does not
                 ' exist and the rewrite throws.
                 Dim keywords() As String = Split(tmpMeth.MethodID(idx - 1), sPdelim, 2)
-                tmpstring = tmpstring & "<methodid><methkt>" & keywords(0) & "</methkt>"
+                tmpstring = tmpstring & "<methodid><methkt>" & System.Security.SecurityElement.Escape(keywords(0)) & "</methkt>"
 
                 ' Lines split on the line feed, which ends a typed line with either line end; the
                 ' Trims strip a leftover carriage return and the line end that openDQ puts after
@@ -54,13 +54,13 @@ Public Class frmTabLineage
                 Dim ary() As String = keywords(1).Trim.Split(vbLf)
                 Dim i2 As Integer
                 For i2 = 1 To ary.Length
-                    If ary(i2 - 1).Trim <> "" Then tmpstring = tmpstring & "<methkey>" & ary(i2 - 1).Trim & "</methkey>"
+                    If ary(i2 - 1).Trim <> "" Then tmpstring = tmpstring & "<methkey>" & System.Security.SecurityElement.Escape(ary(i2 - 1).Trim) & "</methkey>"
                 Next i2
                 tmpstring = tmpstring & "</methodid>"
 
             Next idx
 
-            tmpstring = tmpstring & "<methdesc>" & tmpMeth.MethodDesc & "</methdesc>"
+            tmpstring = tmpstring & "<methdesc>" & System.Security.SecurityElement.Escape(tmpMeth.MethodDesc) & "</methdesc>"
 
             Dim j As Integer
             For j = 1 To tmpMeth.CiteCount
@@ -85,7 +85,7 @@ Public Class frmTabLineage
             tmpstring = tmpstring & EditNode.createCiteInfo(tmpSrc.SourceCite, tmpSrc.boolLWC, tmpSrc.SourceLWC)
             tmpstring = tmpstring + "</srccite>"
 
-            tmpstring = tmpstring + "<srcscale>" & tmpSrc.ScaleDenom & "</srcscale><typesrc>" & tmpSrc.Media & "</typesrc>"
+            tmpstring = tmpstring + "<srcscale>" & tmpSrc.ScaleDenom & "</srcscale><typesrc>" & System.Security.SecurityElement.Escape(tmpSrc.Media) & "</typesrc>"
 
             tmpstring = tmpstring + "<srctime>"
             ' Gregorian decides whether the source time period goes through createTimeInfo or
@@ -95,9 +95,9 @@ Public Class frmTabLineage
             Else
                 tmpstring = tmpstring & EditNode.createGeoTimeInfo(tmpSrc.TimePeriod, tmpSrc.boolSingle, tmpSrc.boolRange)
             End If
-            tmpstring = tmpstring + "<srccurr>" & tmpSrc.Currentness & "</srccurr></srctime>"
+            tmpstring = tmpstring + "<srccurr>" & System.Security.SecurityElement.Escape(tmpSrc.Currentness) & "</srccurr></srctime>"
 
-            tmpstring = tmpstring + "<srccitea>" & tmpSrc.CiteAbbrv & "</srccitea><srccontr>" & tmpSrc.Contrib & "</srccontr>"
+            tmpstring = tmpstring + "<srccitea>" & System.Security.SecurityElement.Escape(tmpSrc.CiteAbbrv) & "</srccitea><srccontr>" & System.Security.SecurityElement.Escape(tmpSrc.Contrib) & "</srccontr>"
 
             EditNode.Add("/metadata/dataqual/lineage", "/method", "srcinfo", tmpstring)
 
@@ -108,11 +108,11 @@ Public Class frmTabLineage
             Dim tmpProc As ProcessClass
             tmpProc = cProcess.Item(l)
             Dim tmpstring As String = ""
-            tmpstring = "<procdesc>" & tmpProc.Description & "</procdesc>"
-            tmpstring = tmpstring + "<srcused>" & tmpProc.UsedAbbrv & "</srcused>"
+            tmpstring = "<procdesc>" & System.Security.SecurityElement.Escape(tmpProc.Description) & "</procdesc>"
+            tmpstring = tmpstring + "<srcused>" & System.Security.SecurityElement.Escape(tmpProc.UsedAbbrv) & "</srcused>"
             tmpstring = tmpstring + "<procdate>" & tmpProc.ProcessDate & "</procdate>"
             tmpstring = tmpstring + "<proctime>" & tmpProc.ProcessTime & "</proctime>"
-            tmpstring = tmpstring + "<srcprod>" & tmpProc.ProducedAbbrv & "</srcprod>"
+            tmpstring = tmpstring + "<srcprod>" & System.Security.SecurityElement.Escape(tmpProc.ProducedAbbrv) & "</srcprod>"
 
             ' The contact block is written only when a person or an organization is given;
             ' otherwise proccont is left out.

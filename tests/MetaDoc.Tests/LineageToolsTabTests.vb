@@ -69,7 +69,7 @@ Public Class LineageToolsTabTests
                                      d.rdoTSingle.Checked = True
                                      d.cboxCurrent.Text = "publication date"
                                      d.txtCiteAbbrv.Text = "MAP1"
-                                     d.txtContrib.Text = "road network"
+                                     d.txtContrib.Text = "<i>road</i> network"
                                      ' The citation and date dialogs open from here: press from the queue.
                                      d.BeginInvoke(New MethodInvoker(Sub()
                                                                          d.btnSourceCite.PerformClick()
@@ -79,20 +79,20 @@ Public Class LineageToolsTabTests
                                      Return True
                                  End Function)
         Assert.Empty(shown)
-        Assert.Equal({"MAP1:  road network"}, frmMain.f24.lboxLinSource.Items.Cast(Of String).ToArray())
+        Assert.Equal({"MAP1:  <i>road</i> network"}, frmMain.f24.lboxLinSource.Items.Cast(Of String).ToArray())
 
         shown = UI.Answering(Sub() frmMain.f24.btnAddProc.PerformClick(), DialogResult.Cancel,
                              Function(w)
                                  Dim d = TryCast(w, frmProcessStep)
                                  If d Is Nothing Then Return False
-                                 d.txtDesc.Text = "Digitized the roads."
+                                 d.txtDesc.Text = "Digitized the <i>roads</i>."
                                  d.txtUsed.Text = "MAP1"
                                  d.cboxDate.Text = "200403"
                                  d.btnOK.PerformClick()
                                  Return True
                              End Function)
         Assert.Empty(shown)
-        Assert.Equal({"Digitized the roads."}, frmMain.f24.lboxProcess.Items.Cast(Of String).ToArray())
+        Assert.Equal({"Digitized the <i>roads</i>."}, frmMain.f24.lboxProcess.Items.Cast(Of String).ToArray())
         frmMain.f24.editXMLFile()
 
         Dim sSrc = "/metadata/dataqual/lineage/srcinfo"
@@ -105,11 +105,12 @@ Public Class LineageToolsTabTests
         Assert.Equal("1998", Text(sSrc & "/srctime/timeinfo/sngdate/caldate"))
         Assert.Equal("publication date", Text(sSrc & "/srctime/srccurr"))
         Assert.Equal("MAP1", Text(sSrc & "/srccitea"))
-        Assert.Equal("road network", Text(sSrc & "/srccontr"))
+        ' Typed text that looks like markup is written as text.
+        Assert.Equal("<i>road</i> network", Text(sSrc & "/srccontr"))
 
         Dim xStep = Assert.Single(frmMain.xmlDoc.SelectNodes("/metadata/dataqual/lineage/procstep").Cast(Of XmlNode))
         Assert.Equal("srcinfo", xStep.PreviousSibling.Name)
-        Assert.Equal("Digitized the roads.", xStep.SelectSingleNode("procdesc").InnerText)
+        Assert.Equal("Digitized the <i>roads</i>.", xStep.SelectSingleNode("procdesc").InnerText)
         Assert.Equal("MAP1", xStep.SelectSingleNode("srcused").InnerText)
         Assert.Equal("200403", xStep.SelectSingleNode("procdate").InnerText)
         Assert.Null(xStep.SelectSingleNode("proccont"))
