@@ -15,10 +15,10 @@ Public Class frmTabRasterInformation
 
             rastinfo = ("<rasttype>" & cboxRasType.SelectedItem & "</rasttype>")
             ' Value.ToString writes digits without the displayed thousands separator, so 1,024 is
-            ' written as 1024; a zero count is still written.
-            rastinfo = (rastinfo + "<rowcount>" + numRasRow.Value.ToString + "</rowcount>")
-            rastinfo = (rastinfo + "<colcount>" + numRasCol.Value.ToString + "</colcount>")
-            rastinfo = (rastinfo + "<vrtcount>" + numRasVert.Value.ToString + "</vrtcount>")
+            ' written as 1024; as the counts' tooltip says, a zero count is left out.
+            If numRasRow.Value > 0 Then rastinfo = (rastinfo + "<rowcount>" + numRasRow.Value.ToString + "</rowcount>")
+            If numRasCol.Value > 0 Then rastinfo = (rastinfo + "<colcount>" + numRasCol.Value.ToString + "</colcount>")
+            If numRasVert.Value > 0 Then rastinfo = (rastinfo + "<vrtcount>" + numRasVert.Value.ToString + "</vrtcount>")
 
             editnode.Add("/metadata/spdoinfo", "/direct", "rastinfo", rastinfo)
         End If

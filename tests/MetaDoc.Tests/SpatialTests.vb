@@ -69,6 +69,10 @@ Public Class SpatialTests
         UI.ShowTab(f, "frmTabCloudCover")
         Assert.Equal("Tiles of the survey.", opened("//spdoinfo/indspref"))
         Assert.Equal("20", opened("//spdoinfo/rastinfo/colcount"))
+        ' The opened vertical count of 0 is left out, as the counts' tooltip says.
+        Dim xmlSaved As New XmlDocument
+        xmlSaved.Load(frmMain.strFileToSave)
+        Assert.Null(xmlSaved.SelectSingleNode("//spdoinfo/rastinfo/vrtcount"))
     End Sub
 
 End Class
