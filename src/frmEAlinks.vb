@@ -74,12 +74,12 @@ Public Class frmEAlinks
 
     ElseIf sRootType = "domain" Then
         ' cEAdomtype and cEAdomains share an index, and the type string picks the class the domain
-        ' entry is read as. Any type other than "enum" is read as a range.
+        ' entry is read as. Codeset and unrepresentable entries are plain strings with no branches.
         sDomType = frmTabDetailedDescription.cEAdomtypes.Item(iRootIndex)
         If sDomType = "enum" Then
             Dom = frmTabDetailedDescription.cEAdomains.Item(iRootIndex)
             coll = Dom.MoreAttributes
-        Else
+        ElseIf sDomType = "range" Then
             Rng = frmTabDetailedDescription.cEAdomains.Item(iRootIndex)
             coll = Rng.MoreAttributes
         End If
